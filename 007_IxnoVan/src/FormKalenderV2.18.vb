@@ -1,0 +1,4 @@
+Partial Public Class FormKalenderV2
+    Inherits Qios.DevSuite.Components.Ribbon.QRibbonForm
+
+End Class

@@ -1,0 +1,55 @@
+Partial Class FormKalenderV2
+    Inherits Qios.DevSuite.Components.Ribbon.QRibbonForm
+    Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
+    Friend WithEvents EinstellungenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents StatusStrip1 As System.Windows.Forms.StatusStrip
+    Friend WithEvents ToolStripContainer1 As System.Windows.Forms.ToolStripContainer
+    Friend WithEvents SplitContainer1 As System.Windows.Forms.SplitContainer
+    Friend WithEvents AnsichtToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MonthCalendar1 As System.Windows.Forms.MonthCalendar
+    Friend WithEvents ListView_Ressourcen As System.Windows.Forms.ListView
+    Friend WithEvents TStripMenuItem_OptimaleBreite As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TStripComboBox_Breite As System.Windows.Forms.ToolStripComboBox
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents TStripMenuItem_KalenderRechtsZeigen As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator3 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents TStripMenuItem_TageNebeneinander As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ColumnHeader1 As System.Windows.Forms.ColumnHeader
+
+    Friend WithEvents Panel_Kalender As System.Windows.Forms.Panel
+    Friend WithEvents Panel_Ueberschrift As System.Windows.Forms.Panel
+    Friend WithEvents PicBox_Kalender As System.Windows.Forms.PictureBox
+    Friend WithEvents PicBox_Ueberschrift As PictureBox
+    Friend WithEvents TStripMenuItem_BreiteAngeben As ToolStripMenuItem
+    Friend WithEvents TStripMenuItem_Breite50 As ToolStripMenuItem
+    Friend WithEvents TStripMenuItem_Breite100 As ToolStripMenuItem
+    Friend WithEvents TStripMenuItem_Breite150 As ToolStripMenuItem
+    Friend WithEvents TStripMenuItem_Breite200 As ToolStripMenuItem
+    Friend WithEvents TStripMenuItem_Breite300 As ToolStripMenuItem
+    Friend WithEvents ToolStripProgressBar1 As ToolStripProgressBar
+    Friend WithEvents RessourcenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ReihenfolgeToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents GruppeToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator5 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents PatientendatenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AnzeigeeinstellungToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents TermineingabeToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents SucheToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents DruckeinstellungenToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents LokaleDatenbankToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents AktualisierenToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents AktIntervallToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ErinnernToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents SprachenToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents TimerAkt As System.Windows.Forms.Timer
+    Friend WithEvents TimerErinnern As Timer
+    Friend WithEvents HintergrundToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents HintergrundNeuToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents DateiToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents BearbeitenToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents SchließenToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents AusschneidenToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents KopierenToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents EinfügenToolStripMenuItem1 As ToolStripMenuItem
+    Friend WithEvents SymbolleistenToolStripMenuItem As ToolStripMenuItem
+End Class

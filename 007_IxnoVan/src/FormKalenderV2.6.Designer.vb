@@ -1,0 +1,56 @@
+Partial Class FormKalenderV2
+    Inherits Qios.DevSuite.Components.Ribbon.QRibbonForm
+
+    Friend WithEvents SB1ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SB2ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator9 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ContMen_RM_Grid As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents NeuerTerminToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ZuDatumToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents searchContextMenuStrip As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents SucheNachFreiemTerminToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SucheNachFreiemTerminAbAktDatumToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents LöschenToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents UmschaltenErledigtOffenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TerminEinfügenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AusschneidenToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator6 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents TerminKopierenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents FolgeterminToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator10 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ExtrasToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DatenbankReorganisierenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStrip1 As System.Windows.Forms.ToolStrip
+    Friend WithEvents ToolStripButton_1Tag As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButton_5Tage As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButton_7Tage As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButton_14Tage As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButton_31Tage As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator4 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents TStripMenuItem_OptimaleHoehe As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TerminÖffnenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripButton_zurueck As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButton_Weiter As System.Windows.Forms.ToolStripButton
+    Friend WithEvents AlteTermineArchivierenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents btn_anwenden As Qios.DevSuite.Components.QButton
+    Friend WithEvents Timer_BackgroundBMP As System.Windows.Forms.Timer
+    Friend WithEvents AktualisierenToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AnimationToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents EinstellungenToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents WeiterToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ZurückToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStrip_Filter As System.Windows.Forms.ToolStrip
+    Friend WithEvents ToolStrip_btn_AddFilter As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripDropDownButton1 As System.Windows.Forms.ToolStripDropDownButton
+    Friend WithEvents SmallImageList As System.Windows.Forms.ImageList
+    Private WithEvents misc32icons As System.Windows.Forms.ImageList
+    Private WithEvents largeImages As System.Windows.Forms.ImageList
+    Friend WithEvents ToolStrip_btn_FilterSpeichern As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStrip_btn_FilterLoeschen As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator11 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStrip_combo_Ansicht As System.Windows.Forms.ToolStripComboBox
+    Friend WithEvents ToolStrip_btn_OK As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStrip_btn_cancel As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator12 As System.Windows.Forms.ToolStripSeparator
+End Class
