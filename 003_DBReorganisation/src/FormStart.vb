@@ -124,10 +124,9 @@ Public Class FormStart
         End Try
 
         If dlgOpen.ShowDialog = Windows.Forms.DialogResult.OK Then
-            ' This splits at the last backslash, so DB_Pfad has no trailing backslash. That
-            ' matches the "\" joins used elsewhere.
-            DB_Pfad = dlgOpen.FileName.Substring(0, dlgOpen.FileName.LastIndexOf("\"))
-            DB_Datei = dlgOpen.FileName.Substring(dlgOpen.FileName.LastIndexOf("\") + 1)
+            ' DB_Pfad has no trailing separator. That matches the "\" joins used elsewhere.
+            DB_Pfad = Path.GetDirectoryName(dlgOpen.FileName)
+            DB_Datei = Path.GetFileName(dlgOpen.FileName)
             txt_Datei.Text = DB_Pfad & "\" & DB_Datei
         End If
 

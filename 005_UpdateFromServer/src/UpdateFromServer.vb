@@ -94,7 +94,7 @@ Public Class UpdateFromServer
     End Sub
 
     Private Shared Function IsInsideFolder(ByVal baseFolder As String, ByVal path As String) As Boolean
-        Dim fullBase As String = System.IO.Path.GetFullPath(baseFolder).TrimEnd("\"c) & "\"
+        Dim fullBase As String = System.IO.Path.GetFullPath(baseFolder.TrimEnd("\"c) & "\")
         Dim fullPath As String = System.IO.Path.GetFullPath(path)
         ' The trailing backslash keeps a sibling folder such as "C:\App2" from matching the base
         ' "C:\App".
@@ -113,7 +113,7 @@ Public Class UpdateFromServer
                     If Not IsInsideFolder(System.Windows.Forms.Application.StartupPath, strTarget) Then
                         Throw New System.IO.IOException("Ungültiger Dateipfad: " & row.Cells(0).Value.ToString)
                     End If
-                    System.IO.Directory.CreateDirectory((System.Windows.Forms.Application.StartupPath & "\" & row.Cells(0).Value).ToString.Substring(0, (System.Windows.Forms.Application.StartupPath & "\" & row.Cells(0).Value).ToString.LastIndexOf("\")))
+                    System.IO.Directory.CreateDirectory(System.IO.Path.GetDirectoryName(strTarget))
                     System.IO.File.Copy(dbsource & row.Cells(0).Value, System.Windows.Forms.Application.StartupPath & "\" & row.Cells(0).Value, True)
 
                     row.Cells(1).Value = "complete"
