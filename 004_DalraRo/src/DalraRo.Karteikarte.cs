@@ -3,7 +3,6 @@ namespace DalraRo {
     using System.Runtime.InteropServices;
     
     
-    [System.Diagnostics.DebuggerStepThroughAttribute()]
     [System.CodeDom.Compiler.GeneratedCodeAttribute("System.Runtime.InteropServices", "4.0.0.0")]
     [System.Runtime.InteropServices.TypeLibImportClassAttribute(typeof(KarteikarteClass))]
     [System.Runtime.InteropServices.CoClassAttribute(typeof(KarteikarteClass))]

@@ -2,7 +2,6 @@ namespace DalraRo {
     using System.Runtime.InteropServices;
     
     
-    [System.Diagnostics.DebuggerStepThroughAttribute()]
     [System.CodeDom.Compiler.GeneratedCodeAttribute("System.Runtime.InteropServices", "4.0.0.0")]
     [System.Runtime.InteropServices.TypeLibImportClassAttribute(typeof(KassenPrueferClass))]
     [System.Runtime.InteropServices.CoClassAttribute(typeof(KassenPrueferClass))]

@@ -14,15 +14,12 @@ namespace DalraRo
     public class EZObjectListClass : IEZObjectList, EZObjectList
     {
         /// <summary>
-        /// Indexer maps to a fixed DispId, so script callers reach it by that id rather than by
+        /// get_Item maps to a fixed DispId, so script callers reach it by that id rather than by
         /// name; renaming in C# does not change the call.
         /// </summary>
-        public virtual extern TMObject this[int index]
-        {
-            [MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), DispId(0x10017)]
-            [return: MarshalAs(UnmanagedType.Interface)]
-            get;
-        }
+        [SpecialName, MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), DispId(0x10017)]
+        [return: MarshalAs(UnmanagedType.Interface)]
+        public virtual extern TMObject get_Item(int index);
         /// <summary>
         /// PreserveSig keeps the raw COM signature here, so a failing HRESULT is not turned into
         /// the declared return value by this declaration itself; the DispId is what binds the call.

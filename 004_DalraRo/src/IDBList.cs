@@ -14,8 +14,8 @@ namespace DalraRo
         /// DispId 23 sits out of sequence with the other members; keep it as declared, since calls
         /// are resolved by this number and not by position.
         /// </summary>
-        [DispId(23), MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)] [return: MarshalAs(UnmanagedType.Interface)]
-        TMScript.TMObject get_Item(int index);
+        [DispId(23)]
+        TMScript.TMObject this[int index] { [MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)] [return: MarshalAs(UnmanagedType.Interface)] get; }
         /// <summary>
         /// Omitting preselect passes a missing VARIANT; the result is a new DBList rather than a
         /// change to this one.

@@ -105,7 +105,7 @@ namespace DalraRo
 
         public void Dispose()
         {
-            this.Finalize();
+            this.ReleaseSinks();
             System.GC.SuppressFinalize(this);
         }
     }

@@ -400,6 +400,8 @@ namespace DalraRo
         [MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
         [DispId(5)]
         public virtual extern void removeListStoreWatch();
+
+        public virtual extern event IDBObserverEvents_UpdateEventHandler Update;
     }
     
     /// <summary>

@@ -64,7 +64,7 @@ namespace DalraRo
     /// members), which must stay as declared in the type library.
     /// </summary>
     [Guid("B9218561-B989-11D1-945C-0040055DBCBC"), TypeLibType(TypeLibTypeFlags.FCanCreate), ClassInterface(ClassInterfaceType.None), ComImport]
-    public class PatientClass : IPatient, Patient
+    public partial class PatientClass : IPatient, Patient
     {
         /// <summary>
         /// Both limits are optional; when omitted the COM side receives its own defaults rather

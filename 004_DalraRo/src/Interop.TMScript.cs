@@ -105,15 +105,12 @@ namespace DalraRo
         object CreateTransientObject();
 
         /// <summary>
-        /// The indexer uses DispId 0x20017, not the default-member id. Because of this, late-bound
+        /// Item uses DispId 0x20017, not the default-member id. Because of this, late-bound
         /// callers reach it by name rather than through a default property.
         /// </summary>
         [DispId(0x00020017)]
-        TMScript.TMObject this[int index]
-        {
-            [return: MarshalAs(UnmanagedType.Interface)]
-            get;
-        }
+        [return: MarshalAs(UnmanagedType.Interface)]
+        TMScript.TMObject get_Item(int index);
 
         /// <summary>
         /// preselect is sent as a VARIANT. Leaving it out sends a missing argument, not a null
