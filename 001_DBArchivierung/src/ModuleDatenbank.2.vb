@@ -82,20 +82,20 @@ Partial Module ModuleDatenbank
             ' throws and ends in the Catch.
             Select Case gibDatenbanktyp()
                 Case DBTYP_MYSQL
-                    command = New ByteFX.Data.MySqlClient.MySqlCommand()
+                    command = New MySql.Data.MySqlClient.MySqlCommand()
                     command.Connection = globaleConnection
                     ' This command runs the count query sqlCheckTerminAnzahl, not a delete; its
                     ' only parameter takes the appointment ID.
-                    deleteTerminRessourcenCommand = New ByteFX.Data.MySqlClient.MySqlCommand(sqlCheckTerminAnzahl)
+                    deleteTerminRessourcenCommand = New MySql.Data.MySqlClient.MySqlCommand(sqlCheckTerminAnzahl)
                     deleteTerminRessourcenCommand.Connection = globaleConnection
-                    deleteTerminRessourcenCommand.Parameters.Add(New ByteFX.Data.MySqlClient.MySqlParameter("@p_t_id", ByteFX.Data.MySqlClient.MySqlDbType.Int32))
+                    deleteTerminRessourcenCommand.Parameters.Add(New MySql.Data.MySqlClient.MySqlParameter("@p_t_id", MySql.Data.MySqlClient.MySqlDbType.Int32))
                     ' This command runs sqlDeleteTermin, which removes one resource-appointment
                     ' link. Parameter 0 takes the resource ID and parameter 1 the appointment ID,
                     ' in placeholder order.
-                    deleteSecondaryPrimaryCommand = New ByteFX.Data.MySqlClient.MySqlCommand(sqlDeleteTermin)
+                    deleteSecondaryPrimaryCommand = New MySql.Data.MySqlClient.MySqlCommand(sqlDeleteTermin)
                     deleteSecondaryPrimaryCommand.Connection = globaleConnection
-                    deleteSecondaryPrimaryCommand.Parameters.Add(New ByteFX.Data.MySqlClient.MySqlParameter("@p_r_id", ByteFX.Data.MySqlClient.MySqlDbType.Int32))
-                    deleteSecondaryPrimaryCommand.Parameters.Add(New ByteFX.Data.MySqlClient.MySqlParameter("@p_t_id", ByteFX.Data.MySqlClient.MySqlDbType.Int32))
+                    deleteSecondaryPrimaryCommand.Parameters.Add(New MySql.Data.MySqlClient.MySqlParameter("@p_r_id", MySql.Data.MySqlClient.MySqlDbType.Int32))
+                    deleteSecondaryPrimaryCommand.Parameters.Add(New MySql.Data.MySqlClient.MySqlParameter("@p_t_id", MySql.Data.MySqlClient.MySqlDbType.Int32))
 
                 Case DBTYP_OLEDB
                     command = New OleDbCommand()
@@ -308,16 +308,16 @@ Partial Module ModuleDatenbank
 
             Select Case gibDatenbanktyp()
                 Case DBTYP_MYSQL
-                    theCommand = New ByteFX.Data.MySqlClient.MySqlCommand(sqlUpdate)
+                    theCommand = New MySql.Data.MySqlClient.MySqlCommand(sqlUpdate)
                     theCommand.Connection = globaleConnection
                     theCommand.Parameters.Clear()
-                    theCommand.Parameters.Add(New ByteFX.Data.MySqlClient.MySqlParameter("@p1", dieRes.getKat_ID()))
-                    theCommand.Parameters.Add(New ByteFX.Data.MySqlClient.MySqlParameter("@p2", dieRes.getLevel()))
-                    theCommand.Parameters.Add(New ByteFX.Data.MySqlClient.MySqlParameter("@p3", dieRes.getName()))
-                    theCommand.Parameters.Add(New ByteFX.Data.MySqlClient.MySqlParameter("@p4", dieRes.getFarbe()))
-                    theCommand.Parameters.Add(New ByteFX.Data.MySqlClient.MySqlParameter("@p5", dieRes.getAnzahlPrimary()))
-                    theCommand.Parameters.Add(New ByteFX.Data.MySqlClient.MySqlParameter("@p6", dieRes.getReihenfolge()))
-                    theCommand.Parameters.Add(New ByteFX.Data.MySqlClient.MySqlParameter("@p7", dieRes.getIntervall()))
+                    theCommand.Parameters.Add(New MySql.Data.MySqlClient.MySqlParameter("@p1", dieRes.getKat_ID()))
+                    theCommand.Parameters.Add(New MySql.Data.MySqlClient.MySqlParameter("@p2", dieRes.getLevel()))
+                    theCommand.Parameters.Add(New MySql.Data.MySqlClient.MySqlParameter("@p3", dieRes.getName()))
+                    theCommand.Parameters.Add(New MySql.Data.MySqlClient.MySqlParameter("@p4", dieRes.getFarbe()))
+                    theCommand.Parameters.Add(New MySql.Data.MySqlClient.MySqlParameter("@p5", dieRes.getAnzahlPrimary()))
+                    theCommand.Parameters.Add(New MySql.Data.MySqlClient.MySqlParameter("@p6", dieRes.getReihenfolge()))
+                    theCommand.Parameters.Add(New MySql.Data.MySqlClient.MySqlParameter("@p7", dieRes.getIntervall()))
 
                 Case DBTYP_OLEDB
                     theCommand = New OleDbCommand(sqlUpdate)
@@ -386,12 +386,12 @@ Partial Module ModuleDatenbank
 
             Select Case gibDatenbanktyp()
                 Case DBTYP_MYSQL
-                    theCommand = New ByteFX.Data.MySqlClient.MySqlCommand(sqlInsert)
+                    theCommand = New MySql.Data.MySqlClient.MySqlCommand(sqlInsert)
                     theCommand.Connection = globaleConnection
                     theCommand.Parameters.Clear()
                     ' A string shorter than five characters throws here and ends in the message
                     ' box; exactly five characters stores an empty name.
-                    theCommand.Parameters.Add(New ByteFX.Data.MySqlClient.MySqlParameter("@p1", neueKat.Substring(5)))
+                    theCommand.Parameters.Add(New MySql.Data.MySqlClient.MySqlParameter("@p1", neueKat.Substring(5)))
                 Case DBTYP_OLEDB
                     theCommand = New OleDbCommand(sqlInsert)
                     theCommand.Connection = globaleConnection
@@ -443,7 +443,7 @@ Partial Module ModuleDatenbank
 
             Select Case gibDatenbanktyp()
                 Case DBTYP_MYSQL
-                    theCommand = New ByteFX.Data.MySqlClient.MySqlCommand(sqlGetRe)
+                    theCommand = New MySql.Data.MySqlClient.MySqlCommand(sqlGetRe)
                     theCommand.Connection = globaleConnection
                 Case DBTYP_OLEDB
                     theCommand = New OleDbCommand(sqlGetRe)
@@ -502,9 +502,9 @@ Partial Module ModuleDatenbank
 
             Select Case gibDatenbanktyp()
                 Case DBTYP_MYSQL
-                    theCommand = New ByteFX.Data.MySqlClient.MySqlCommand(sqlUpdate)
+                    theCommand = New MySql.Data.MySqlClient.MySqlCommand(sqlUpdate)
                     theCommand.Connection = globaleConnection
-                    theCommand.Parameters.Add(New ByteFX.Data.MySqlClient.MySqlParameter("@p1", dieKat.Substring(5)))
+                    theCommand.Parameters.Add(New MySql.Data.MySqlClient.MySqlParameter("@p1", dieKat.Substring(5)))
                 Case DBTYP_OLEDB
                     theCommand = New OleDbCommand(sqlUpdate)
                     theCommand.Connection = globaleConnection
@@ -550,16 +550,16 @@ Partial Module ModuleDatenbank
 
             Select Case gibDatenbanktyp()
                 Case DBTYP_MYSQL
-                    theCommand = New ByteFX.Data.MySqlClient.MySqlCommand(sqlInsertGruppe)
+                    theCommand = New MySql.Data.MySqlClient.MySqlCommand(sqlInsertGruppe)
                     theCommand.Connection = globaleConnection
                     theCommand.Parameters.Clear()
-                    theCommand.Parameters.Add(New ByteFX.Data.MySqlClient.MySqlParameter("@p1", neueGruppe.getName()))
+                    theCommand.Parameters.Add(New MySql.Data.MySqlClient.MySqlParameter("@p1", neueGruppe.getName()))
 
-                    dieResCommand = New ByteFX.Data.MySqlClient.MySqlCommand(sqlInsertRes)
+                    dieResCommand = New MySql.Data.MySqlClient.MySqlCommand(sqlInsertRes)
                     dieResCommand.Connection = globaleConnection
                     dieResCommand.Parameters.Clear()
-                    dieResCommand.Parameters.Add(New ByteFX.Data.MySqlClient.MySqlParameter("@p_g_id", ByteFX.Data.MySqlClient.MySqlDbType.Int32))
-                    dieResCommand.Parameters.Add(New ByteFX.Data.MySqlClient.MySqlParameter("@p_r_id", ByteFX.Data.MySqlClient.MySqlDbType.Int32))
+                    dieResCommand.Parameters.Add(New MySql.Data.MySqlClient.MySqlParameter("@p_g_id", MySql.Data.MySqlClient.MySqlDbType.Int32))
+                    dieResCommand.Parameters.Add(New MySql.Data.MySqlClient.MySqlParameter("@p_r_id", MySql.Data.MySqlClient.MySqlDbType.Int32))
                 Case DBTYP_OLEDB
                     theCommand = New OleDbCommand(sqlInsertGruppe)
                     theCommand.Connection = globaleConnection
@@ -622,7 +622,7 @@ Partial Module ModuleDatenbank
 
             Select Case gibDatenbanktyp()
                 Case DBTYP_MYSQL
-                    theCommand = New ByteFX.Data.MySqlClient.MySqlCommand(sqlDeleteRes)
+                    theCommand = New MySql.Data.MySqlClient.MySqlCommand(sqlDeleteRes)
                     theCommand.Connection = globaleConnection
                 Case DBTYP_OLEDB
                     theCommand = New OleDbCommand(sqlDeleteRes)
@@ -671,16 +671,16 @@ Partial Module ModuleDatenbank
 
             Select Case gibDatenbanktyp()
                 Case DBTYP_MYSQL
-                    theCommand = New ByteFX.Data.MySqlClient.MySqlCommand(sqlUpdate)
+                    theCommand = New MySql.Data.MySqlClient.MySqlCommand(sqlUpdate)
                     theCommand.Connection = globaleConnection
                     theCommand.Parameters.Clear()
-                    theCommand.Parameters.Add(New ByteFX.Data.MySqlClient.MySqlParameter("@p1", dieGruppe.getName()))
+                    theCommand.Parameters.Add(New MySql.Data.MySqlClient.MySqlParameter("@p1", dieGruppe.getName()))
 
-                    dieRessourcenCommand = New ByteFX.Data.MySqlClient.MySqlCommand(sqlInsertRes)
+                    dieRessourcenCommand = New MySql.Data.MySqlClient.MySqlCommand(sqlInsertRes)
                     dieRessourcenCommand.Connection = globaleConnection
                     dieRessourcenCommand.Parameters.Clear()
-                    dieRessourcenCommand.Parameters.Add(New ByteFX.Data.MySqlClient.MySqlParameter("@p_g_id", ByteFX.Data.MySqlClient.MySqlDbType.Int32))
-                    dieRessourcenCommand.Parameters.Add(New ByteFX.Data.MySqlClient.MySqlParameter("@p_r_id", ByteFX.Data.MySqlClient.MySqlDbType.Int32))
+                    dieRessourcenCommand.Parameters.Add(New MySql.Data.MySqlClient.MySqlParameter("@p_g_id", MySql.Data.MySqlClient.MySqlDbType.Int32))
+                    dieRessourcenCommand.Parameters.Add(New MySql.Data.MySqlClient.MySqlParameter("@p_r_id", MySql.Data.MySqlClient.MySqlDbType.Int32))
                 Case DBTYP_OLEDB
                     theCommand = New OleDbCommand(sqlUpdate)
                     theCommand.Connection = globaleConnection

@@ -1,5 +1,5 @@
 Imports System.Data.OleDb
-Imports ByteFX.Data.MySqlClient
+Imports MySql.Data.MySqlClient
 
 Partial Module ModuleDatenbank
 
@@ -21,7 +21,7 @@ Partial Module ModuleDatenbank
         Try
             Select Case gibDatenbanktyp()
                 Case DBTYP_MYSQL
-                    CMD = New ByteFX.Data.MySqlClient.MySqlCommand(sql)
+                    CMD = New MySql.Data.MySqlClient.MySqlCommand(sql)
                     CMD.Connection = globaleConnection
                 Case DBTYP_OLEDB
                     CMD = New System.Data.OleDb.OleDbCommand(sql)
@@ -91,7 +91,7 @@ Partial Module ModuleDatenbank
         Try
             Select Case gibDatenbanktyp()
                 Case DBTYP_MYSQL
-                    CMD = New ByteFX.Data.MySqlClient.MySqlCommand(sql)
+                    CMD = New MySql.Data.MySqlClient.MySqlCommand(sql)
                     CMD.Connection = globaleConnection
                 Case DBTYP_OLEDB
                     CMD = New System.Data.OleDb.OleDbCommand(sql)
@@ -139,7 +139,7 @@ Partial Module ModuleDatenbank
         Try
             Select Case gibDatenbanktyp()
                 Case DBTYP_MYSQL
-                    CMD = New ByteFX.Data.MySqlClient.MySqlCommand(sql)
+                    CMD = New MySql.Data.MySqlClient.MySqlCommand(sql)
                     CMD.Connection = globaleConnection
                 Case DBTYP_OLEDB
                     CMD = New System.Data.OleDb.OleDbCommand(sql)
@@ -190,7 +190,7 @@ Partial Module ModuleDatenbank
         Try
             Select Case gibDatenbanktyp()
                 Case DBTYP_MYSQL
-                    CMD = New ByteFX.Data.MySqlClient.MySqlCommand(sql)
+                    CMD = New MySql.Data.MySqlClient.MySqlCommand(sql)
                     CMD.Connection = globaleConnection
                 Case DBTYP_OLEDB
                     CMD = New System.Data.OleDb.OleDbCommand(sql)
@@ -277,7 +277,7 @@ Partial Module ModuleDatenbank
         Try
             Select Case gibDatenbanktyp()
                 Case DBTYP_MYSQL
-                    CMD = New ByteFX.Data.MySqlClient.MySqlCommand(sql)
+                    CMD = New MySql.Data.MySqlClient.MySqlCommand(sql)
                     CMD.Connection = globaleConnection
                 Case DBTYP_OLEDB
                     CMD = New System.Data.OleDb.OleDbCommand(sql)
@@ -350,7 +350,7 @@ Partial Module ModuleDatenbank
         Try
             Select Case gibDatenbanktyp()
                 Case DBTYP_MYSQL
-                    CMD = New ByteFX.Data.MySqlClient.MySqlCommand(sql)
+                    CMD = New MySql.Data.MySqlClient.MySqlCommand(sql)
                     CMD.Connection = globaleConnection
                 Case DBTYP_OLEDB
                     CMD = New System.Data.OleDb.OleDbCommand(sql)
@@ -447,14 +447,14 @@ Partial Module ModuleDatenbank
         Try
             Select Case dbTyp
                 Case DBTYP_MYSQL
-                    CMD_Termine = New ByteFX.Data.MySqlClient.MySqlCommand(sql_termine)
+                    CMD_Termine = New MySql.Data.MySqlClient.MySqlCommand(sql_termine)
                     CMD_Termine.Connection = globaleConnection
-                    CMD_Termine.Parameters.Add(New ByteFX.Data.MySqlClient.MySqlParameter("@p_t_von", MySqlDbType.Date))
-                    CMD_Termine.Parameters.Add(New ByteFX.Data.MySqlClient.MySqlParameter("@p_t_bis", MySqlDbType.Date))
+                    CMD_Termine.Parameters.Add(New MySql.Data.MySqlClient.MySqlParameter("@p_t_von", MySqlDbType.Date))
+                    CMD_Termine.Parameters.Add(New MySql.Data.MySqlClient.MySqlParameter("@p_t_bis", MySqlDbType.Date))
 
-                    CMD_Ressourcen = New ByteFX.Data.MySqlClient.MySqlCommand(sql_ressourcen)
+                    CMD_Ressourcen = New MySql.Data.MySqlClient.MySqlCommand(sql_ressourcen)
                     CMD_Ressourcen.Connection = globaleConnection
-                    CMD_Ressourcen.Parameters.Add(New ByteFX.Data.MySqlClient.MySqlParameter("@p_t_id", MySqlDbType.Int))
+                    CMD_Ressourcen.Parameters.Add(New MySql.Data.MySqlClient.MySqlParameter("@p_t_id", MySqlDbType.Int32))
                 Case DBTYP_OLEDB
                     CMD_Termine = New System.Data.OleDb.OleDbCommand(sql_termine)
                     CMD_Termine.Connection = globaleConnection

@@ -1,8 +1,8 @@
 Option Explicit On 
 
 Imports System.Data.SqlClient
-Imports ByteFX.Data
-Imports ByteFX.Data.MySqlClient
+Imports MySql.Data
+Imports MySql.Data.MySqlClient
 
 Partial Module ModuleDatenbank
 
@@ -54,7 +54,7 @@ Partial Module ModuleDatenbank
 
                 myCmdRessource = New MySqlCommand(ressourcenIDStr)
                 myCmdRessource.Connection = globaleConnection
-                myCmdRessource.Parameters.Add(New MySqlParameter("@p_t_id", MySqlDbType.Int))
+                myCmdRessource.Parameters.Add(New MySqlParameter("@p_t_id", MySqlDbType.Int32))
             ElseIf dbTyp = DBTYP_OLEDB Then
                 cmdTermine = New OleDb.OleDbCommand(sql)
                 cmdTermine.Connection = globaleConnection
@@ -221,7 +221,7 @@ Partial Module ModuleDatenbank
                 ' The transaction has to be set on the command, or the read would run outside the
                 ' caller's transaction on the same connection.
                 cmdTermine.Transaction = myTrans
-                cmdTermine.Parameters.Add(New MySqlParameter("@p_t_id", MySqlDbType.Int))
+                cmdTermine.Parameters.Add(New MySqlParameter("@p_t_id", MySqlDbType.Int32))
             ElseIf dbTyp = DBTYP_OLEDB Then
                 cmdTermine = New OleDb.OleDbCommand(sql)
                 cmdTermine.Connection = globaleConnection
@@ -341,17 +341,17 @@ Partial Module ModuleDatenbank
             If dbTyp = DBTYP_MYSQL Then
                 myCmdTermin = New MySqlCommand(sql)
                 myCmdTermin.Connection = globaleConnection
-                myCmdTermin.Parameters.Add(New MySqlParameter("@p_r_id", MySqlDbType.Int))
+                myCmdTermin.Parameters.Add(New MySqlParameter("@p_r_id", MySqlDbType.Int32))
                 myCmdTermin.Parameters.Add(New MySqlParameter("@p_d_von", MySqlDbType.Date))
                 myCmdTermin.Parameters.Add(New MySqlParameter("@p_d_bis", MySqlDbType.Date))
 
                 myCmdRessource = New MySqlCommand(ressourcenStr)
                 myCmdRessource.Connection = globaleConnection
-                myCmdRessource.Parameters.Add(New MySqlParameter("@p_t_id", MySqlDbType.Int))
+                myCmdRessource.Parameters.Add(New MySqlParameter("@p_t_id", MySqlDbType.Int32))
 
                 myCmdRessourcePrimary = New MySqlCommand(ressourcenPrimaryStr)
                 myCmdRessourcePrimary.Connection = globaleConnection
-                myCmdRessourcePrimary.Parameters.Add(New MySqlParameter("@p_t_id", MySqlDbType.Int))
+                myCmdRessourcePrimary.Parameters.Add(New MySqlParameter("@p_t_id", MySqlDbType.Int32))
             ElseIf dbTyp = DBTYP_OLEDB Then
                 myCmdTermin = New OleDb.OleDbCommand(sql)
                 myCmdTermin.Connection = globaleConnection

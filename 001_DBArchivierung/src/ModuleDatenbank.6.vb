@@ -1,5 +1,5 @@
 Imports System.Data.OleDb
-Imports ByteFX.Data.MySqlClient
+Imports MySql.Data.MySqlClient
 
 Partial Module ModuleDatenbank
 

@@ -7,7 +7,7 @@ Imports System.Data.OleDb
 Imports System.Data.SqlClient
 
 Imports System.Windows.Forms
-Imports ByteFX.Data
+Imports MySql.Data
 
 Module ModuleDatenbank
 

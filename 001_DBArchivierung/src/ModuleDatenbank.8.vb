@@ -31,33 +31,33 @@ Partial Module ModuleDatenbank
 
 
             If DBTyp = DBTYP_MYSQL Then
-                lTerminCommand = New ByteFX.Data.MySqlClient.MySqlCommand(SQL)
+                lTerminCommand = New MySql.Data.MySqlClient.MySqlCommand(SQL)
                 lTerminCommand.Connection = globaleConnection
                 lTerminCommand.Parameters.Clear()
 
                 '-- Termineigenschaften Setzen --
-                lTerminCommand.Parameters.Add(New ByteFX.Data.MySqlClient.MySqlParameter("@p_dv", termin.getDatumVon))
-                lTerminCommand.Parameters.Add(New ByteFX.Data.MySqlClient.MySqlParameter("@p_db", termin.getDatumBis))
-                lTerminCommand.Parameters.Add(New ByteFX.Data.MySqlClient.MySqlParameter("@p_txt", termin.getText))
-                lTerminCommand.Parameters.Add(New ByteFX.Data.MySqlClient.MySqlParameter("@p_far", termin.getFarbe))
-                lTerminCommand.Parameters.Add(New ByteFX.Data.MySqlClient.MySqlParameter("@p_erl", termin.getErledigt))
-                lTerminCommand.Parameters.Add(New ByteFX.Data.MySqlClient.MySqlParameter("@p_erin", termin.getErinnern))
-                lTerminCommand.Parameters.Add(New ByteFX.Data.MySqlClient.MySqlParameter("@p_erinZ", termin.getErinnernZeit))
-                lTerminCommand.Parameters.Add(New ByteFX.Data.MySqlClient.MySqlParameter("@p_wErinZ", termin.getWiederErinnernZeit))
-                lTerminCommand.Parameters.Add(New ByteFX.Data.MySqlClient.MySqlParameter("@p_anz", termin.getAnzahl))
-                lTerminCommand.Parameters.Add(New ByteFX.Data.MySqlClient.MySqlParameter("@p_end", termin.getEnde))
-                lTerminCommand.Parameters.Add(New ByteFX.Data.MySqlClient.MySqlParameter("@p_mus", termin.getMuster))
-                lTerminCommand.Parameters.Add(New ByteFX.Data.MySqlClient.MySqlParameter("@p_arb", termin.getNurAnArbeitstage))
-                lTerminCommand.Parameters.Add(New ByteFX.Data.MySqlClient.MySqlParameter("@p_wei", termin.getSchrittweite))
-                lTerminCommand.Parameters.Add(New ByteFX.Data.MySqlClient.MySqlParameter("@p_tdm", termin.getTagDesMonats))
-                lTerminCommand.Parameters.Add(New ByteFX.Data.MySqlClient.MySqlParameter("@p_wot", termin.getWochentage))
+                lTerminCommand.Parameters.Add(New MySql.Data.MySqlClient.MySqlParameter("@p_dv", termin.getDatumVon))
+                lTerminCommand.Parameters.Add(New MySql.Data.MySqlClient.MySqlParameter("@p_db", termin.getDatumBis))
+                lTerminCommand.Parameters.Add(New MySql.Data.MySqlClient.MySqlParameter("@p_txt", termin.getText))
+                lTerminCommand.Parameters.Add(New MySql.Data.MySqlClient.MySqlParameter("@p_far", termin.getFarbe))
+                lTerminCommand.Parameters.Add(New MySql.Data.MySqlClient.MySqlParameter("@p_erl", termin.getErledigt))
+                lTerminCommand.Parameters.Add(New MySql.Data.MySqlClient.MySqlParameter("@p_erin", termin.getErinnern))
+                lTerminCommand.Parameters.Add(New MySql.Data.MySqlClient.MySqlParameter("@p_erinZ", termin.getErinnernZeit))
+                lTerminCommand.Parameters.Add(New MySql.Data.MySqlClient.MySqlParameter("@p_wErinZ", termin.getWiederErinnernZeit))
+                lTerminCommand.Parameters.Add(New MySql.Data.MySqlClient.MySqlParameter("@p_anz", termin.getAnzahl))
+                lTerminCommand.Parameters.Add(New MySql.Data.MySqlClient.MySqlParameter("@p_end", termin.getEnde))
+                lTerminCommand.Parameters.Add(New MySql.Data.MySqlClient.MySqlParameter("@p_mus", termin.getMuster))
+                lTerminCommand.Parameters.Add(New MySql.Data.MySqlClient.MySqlParameter("@p_arb", termin.getNurAnArbeitstage))
+                lTerminCommand.Parameters.Add(New MySql.Data.MySqlClient.MySqlParameter("@p_wei", termin.getSchrittweite))
+                lTerminCommand.Parameters.Add(New MySql.Data.MySqlClient.MySqlParameter("@p_tdm", termin.getTagDesMonats))
+                lTerminCommand.Parameters.Add(New MySql.Data.MySqlClient.MySqlParameter("@p_wot", termin.getWochentage))
 
 
-                lRessourceCommand = New ByteFX.Data.MySqlClient.MySqlCommand(SQLAddRessource)
+                lRessourceCommand = New MySql.Data.MySqlClient.MySqlCommand(SQLAddRessource)
                 lRessourceCommand.Connection = globaleConnection
                 lRessourceCommand.Parameters.Clear()
-                lRessourceCommand.Parameters.Add(New ByteFX.Data.MySqlClient.MySqlParameter("@p_t_id", ByteFX.Data.MySqlClient.MySqlDbType.Int32))
-                lRessourceCommand.Parameters.Add(New ByteFX.Data.MySqlClient.MySqlParameter("@p_r_id", ByteFX.Data.MySqlClient.MySqlDbType.Int32))
+                lRessourceCommand.Parameters.Add(New MySql.Data.MySqlClient.MySqlParameter("@p_t_id", MySql.Data.MySqlClient.MySqlDbType.Int32))
+                lRessourceCommand.Parameters.Add(New MySql.Data.MySqlClient.MySqlParameter("@p_r_id", MySql.Data.MySqlClient.MySqlDbType.Int32))
             ElseIf DBTyp = DBTYP_OLEDB Then
                 ' OLE DB binds parameters by position, not by name, so these Add calls must keep
                 ' the order of the placeholders in SQL.
@@ -165,12 +165,12 @@ Partial Module ModuleDatenbank
 
             If DBTyp = DBTYP_MYSQL Then
 
-                lTerminCommand = New ByteFX.Data.MySqlClient.MySqlCommand(SQL)
+                lTerminCommand = New MySql.Data.MySqlClient.MySqlCommand(SQL)
                 lTerminCommand.Connection = globaleConnection
                 lTerminCommand.Parameters.Clear()
 
                 '-- Termineigenschaften Setzen --
-                lTerminCommand.Parameters.Add(New ByteFX.Data.MySqlClient.MySqlParameter("@p5", termin.getErledigt))
+                lTerminCommand.Parameters.Add(New MySql.Data.MySqlClient.MySqlParameter("@p5", termin.getErledigt))
 
             ElseIf DBTyp = DBTYP_OLEDB Then
 
@@ -211,14 +211,14 @@ Partial Module ModuleDatenbank
 
             If DBTyp = DBTYP_MYSQL Then
 
-                lTerminCommand = New ByteFX.Data.MySqlClient.MySqlCommand(SQL)
+                lTerminCommand = New MySql.Data.MySqlClient.MySqlCommand(SQL)
                 lTerminCommand.Connection = globaleConnection
                 lTerminCommand.Parameters.Clear()
 
                 '-- Termineigenschaften Setzen --
-                lTerminCommand.Parameters.Add(New ByteFX.Data.MySqlClient.MySqlParameter("@p_erin", termin.getErinnern))
-                lTerminCommand.Parameters.Add(New ByteFX.Data.MySqlClient.MySqlParameter("@p_erinZ", termin.getErinnernZeit))
-                lTerminCommand.Parameters.Add(New ByteFX.Data.MySqlClient.MySqlParameter("@p_wErinZ", termin.getWiederErinnernZeit))
+                lTerminCommand.Parameters.Add(New MySql.Data.MySqlClient.MySqlParameter("@p_erin", termin.getErinnern))
+                lTerminCommand.Parameters.Add(New MySql.Data.MySqlClient.MySqlParameter("@p_erinZ", termin.getErinnernZeit))
+                lTerminCommand.Parameters.Add(New MySql.Data.MySqlClient.MySqlParameter("@p_wErinZ", termin.getWiederErinnernZeit))
 
             ElseIf DBTyp = DBTYP_OLEDB Then
 
@@ -294,7 +294,7 @@ Partial Module ModuleDatenbank
                 dbLoadCommand &= " LEFT JOIN Tbl_TermineRessourcen t2 ON t1.Termin_id = t2.Termin_id"
                 dbLoadCommand &= "  WHERE(t2.Termin_id Is NULL)"
 
-                lTerminCommand = New ByteFX.Data.MySqlClient.MySqlCommand(dbLoadCommand)
+                lTerminCommand = New MySql.Data.MySqlClient.MySqlCommand(dbLoadCommand)
                 lTerminCommand.Connection = globaleConnection
             ElseIf DBTyp = DBTYP_OLEDB Then
 
@@ -433,7 +433,7 @@ Partial Module ModuleDatenbank
             DBTyp = gibDatenbanktyp()
 
             If DBTyp = DBTYP_MYSQL Then
-                cmdNotResTest = New ByteFX.Data.MySqlClient.MySqlCommand(SQLCheck)
+                cmdNotResTest = New MySql.Data.MySqlClient.MySqlCommand(SQLCheck)
                 cmdNotResTest.Connection = globaleConnection
             ElseIf DBTyp = DBTYP_OLEDB Then
                 cmdNotResTest = New System.Data.OleDb.OleDbCommand(SQLCheck)

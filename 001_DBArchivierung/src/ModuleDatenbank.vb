@@ -1,7 +1,7 @@
 Imports System
 Imports System.Data
 Imports System.Data.OleDb
-Imports ByteFX.Data.MySqlClient
+Imports MySql.Data.MySqlClient
 
 
 Partial Module ModuleDatenbank
