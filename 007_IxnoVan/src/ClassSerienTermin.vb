@@ -1,5 +1,5 @@
 Public Class ClassSerienTermin
-    Inherits IxnoVan.ClassTermin
+    Inherits ClassTermin
 
     Private propSchrittweite As Integer
     Private propNurArbeitstage As Integer
