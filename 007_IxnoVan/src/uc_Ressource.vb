@@ -41,7 +41,7 @@ Public Class uc_Ressource
     Private Sub uc_Ressource_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
     
         'Runde Ecken
-        abrunden(lbl_farbe, 0, 0, lbl_farbe.Width, lbl_farbe.Height, 6)
+        SolvaNex.FormTools.abrunden(lbl_farbe, 0, 0, lbl_farbe.Width, lbl_farbe.Height, 6)
 
         FillForm(MyRessource)
 
@@ -305,7 +305,7 @@ Public Class uc_Ressource
         Me.Height = Control_large
         isLarge = True
         'Runde Ecken
-        abrunden(panel_main, 0, 0, panel_main.Width, panel_main.Height, 6)
+        SolvaNex.FormTools.abrunden(panel_main, 0, 0, panel_main.Width, panel_main.Height, 6)
     End Sub
     Public Sub SetSmall()
         Me.Height = Control_large 'Höhe temporär grösser machen (vor verkleinern)
@@ -318,7 +318,7 @@ Public Class uc_Ressource
         Me.Height = Control_small 'Höhe auf small setzen
         isLarge = False
         'Runde Ecken
-        abrunden(panel_main, 0, 0, panel_main.Width, panel_main.Height, 6)
+        SolvaNex.FormTools.abrunden(panel_main, 0, 0, panel_main.Width, panel_main.Height, 6)
     End Sub
 
     Public Sub SetChangeMode()
@@ -488,7 +488,7 @@ Public Class uc_Ressource
     ''' </summary>
     Private Sub uc_Ressource_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Resize
         'Runde Ecken
-        abrunden(panel_main, 0, 0, panel_main.Width, panel_main.Height, 6)
+        SolvaNex.FormTools.abrunden(panel_main, 0, 0, panel_main.Width, panel_main.Height, 6)
     End Sub
 
 End Class
