@@ -331,6 +331,10 @@ Public Partial Class Class_FormStyle_RoundCorner
         Panel_Rand.Region = New Region(mygp)
         mygp.Dispose()
     End Sub
+    Private Sub PicBox_Head_MouseDown(sender As System.Object, e As System.Windows.Forms.MouseEventArgs)
+        MousePos = New Point(Cursor.Position.X - ThisForm.Location.X, Cursor.Position.Y - ThisForm.Location.Y)
+        MousePressed = True
+    End Sub
     Private Sub PicBox_Head_MouseMove(sender As System.Object, e As System.Windows.Forms.MouseEventArgs) Handles PicBox_Head.MouseMove
         If MousePressed Then
             ' The form follows the cursor, keeping the offset MousePos between cursor and form
@@ -403,6 +407,10 @@ Public Partial Class Class_FormStyle_RoundCorner
         BMPGraphics.Dispose()
         Return ReturnIMG
     End Function
+    Private Sub Panel_ChangeSize_MouseDown(sender As System.Object, e As System.Windows.Forms.MouseEventArgs)
+        MousePos = e.Location
+        MousePressed = True
+    End Sub
     Private Sub Panel_ChangeSize_MouseMove(sender As System.Object, e As System.Windows.Forms.MouseEventArgs) Handles Panel_ChangeSize.MouseMove
         If MousePressed Then
             ' Each mouse move while pressed starts a new background thread.

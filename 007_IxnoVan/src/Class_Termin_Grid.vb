@@ -16,6 +16,10 @@ Imports System.Math
 ''' </summary>
 Public Class Class_Termin_Grid
 
+    Public Enum TerminGridStyle
+        PraxisPlan = 0
+    End Enum
+
     Private b As Integer 'Breite
     Private h As Integer 'Höhe
 
@@ -873,7 +877,7 @@ Public Class Class_Termin_Grid
                         If PosStarty >= Position_Y_Vorher Then
                             With Termin
                                 .PositionStart = New Point(0, PosStarty)
-                                .Hoehe = PosEndey - PosStarty
+                                .Height = PosEndey - PosStarty
                                 .PosSpalte = AktuelleSpalte
                                 .ErledigtAnzeigen = ErledigtAnzeigen
                             End With
@@ -941,9 +945,9 @@ Public Class Class_Termin_Grid
                     ' An overlapping appointment keeps one column. One without overlap spans all
                     ' columns: 88 - 2 = 86 px against 88 * 2 - 2 = 174 px.
                     If Ueberschneidungsprüfung Then
-                        .Breite = TerminBreite - 2
+                        .Width = TerminBreite - 2
                     Else
-                        .Breite = TerminBreite * DictSpalten - 2
+                        .Width = TerminBreite * DictSpalten - 2
                     End If
 
                     Try

@@ -486,7 +486,7 @@ Partial Public Class FormKalenderV2
 
             ' Every grid in the current bitmap array is tested. When several grids report a hit,
             ' the last one sets the label text.
-            For Each aGrid In BMP_KalGridZuBMPArrays.Item(BMP_Count_Akt)
+            For Each aGrid In BMP_KalGridZuBMPArrays(BMP_Count_Akt)
 
                 Was = aGrid.WhatIsClicked(New Point(AMPx_K, AMPy_K))
 

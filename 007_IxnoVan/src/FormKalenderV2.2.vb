@@ -5,10 +5,9 @@ Imports System.Web
 Imports System.Web.Services
 Imports System.math
 Imports Microsoft.Win32
-Imports Microsoft.Office.Interop.Outlook
+Imports Outlook = Microsoft.Office.Interop.Outlook
 Imports Qios.DevSuite.Components
 Imports Qios.DevSuite.Components.Ribbon
-Imports BarCode
 
 Partial Public Class FormKalenderV2
     Inherits QRibbonForm

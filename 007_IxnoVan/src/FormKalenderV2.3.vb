@@ -213,7 +213,7 @@ Partial Public Class FormKalenderV2
         AddHandler StartMenue.mi_UpdateLokal.ItemActivated, AddressOf _miUpdateLokal
         AddHandler StartMenue.mi_Einstellungen.ItemActivated, AddressOf _miEinstellungen
         AddHandler StartMenue.mi_Hilfe.ItemActivated, AddressOf _miHilfe
-        AddHandler StartMenue.mi_HilfeFooter.ItemActivated, AddressOf _miHilfeFooter
+        AddHandler StartMenue.mi_HilfeFooter.ItemActivated, AddressOf _miHilfe
         AddHandler StartMenue.mi_NeuesInIxnoVan.ItemActivated, AddressOf _miNeuesInIxnoVan
         AddHandler StartMenue.mi_KalenderINI.ItemActivated, AddressOf _miKalenderINI
         AddHandler StartMenue.mi_QuickSupport.ItemActivated, AddressOf _miQuickSupport

@@ -36,7 +36,7 @@ Partial Public Class FormKalenderV2
         btn_anwenden.PerformClick()
     End Sub
 
-    Private Sub _miTageNebeneinandern()
+    Private Sub _miTageNebeneinander()
         ' After the toggle, the menu checks are resynced so they match the new view.
         TStripMenuItem_TageNebeneinander.PerformClick()
         StartMenueCheckItems()

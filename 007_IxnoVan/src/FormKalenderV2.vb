@@ -1,5 +1,5 @@
 Imports Microsoft.office.Interop
-Imports Microsoft.Office.Interop.outlook
+Imports Outlook = Microsoft.Office.Interop.Outlook
 Imports System.Threading
 
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
@@ -103,7 +103,7 @@ Partial Public Class FormKalenderV2
     Public ClickedRess As ClassRessource
     Public ClickedGrid As Class_Termin_Grid
     Private oldClickedGrid As Class_Termin_Grid
-    Private CopiedTermin As ClassTermin
+    Friend Shared CopiedTermin As New ClassTermin
 
     ''' <summary>
     ''' The menu constants run from 0 to 15 with no gaps, and the three SEP names take numbers of

@@ -767,7 +767,7 @@ Public Class FormTermin
 
         ' Must be a positive number of minutes. A missing key converts to 0, which initZeiten
         ' cannot handle.
-        terminIntervall = CInt(Configuration.ConfigurationManager.AppSettings("Intervall_termin"))
+        terminIntervall = CInt(System.Configuration.ConfigurationManager.AppSettings("Intervall_termin"))
 
         ' Must run before setIndexBeginn and setIndexEnde, which search these lists.
         initZeiten("00:00", "23:59", terminIntervall)

@@ -426,6 +426,17 @@ Partial Public Class Form_RecallStart
         End If
     End Sub
 
+    Private Sub ll_PatFilter_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
+        ' Lists only the recalls of the patient Q-Med has open, as a search for that patient number does.
+        Dim QMedPat As ClassPPPatient = Module_DDE.GetQMedPatInfoVar()
+        If QMedPat Is Nothing OrElse QMedPat.getPatientennummer.Trim = "" Then
+            MessageBox.Show("Es ist kein Q-Med Patient geöffnet.")
+        Else
+            txt_PatNr.Text = QMedPat.getPatientennummer.Trim
+            RefreshFlowControl(Val(txt_PatNr.Text))
+        End If
+    End Sub
+
     Private Sub btn_AllDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_AllDelete.Click
         If MessageBox.Show("Wollen Sie alle angezeigten Recalls löschen?" & vbNewLine & "Diese Aktion kann nicht rückgängig gemacht werden!", "Recalls löschen", MessageBoxButtons.OKCancel, MessageBoxIcon.Warning, MessageBoxDefaultButton.Button2) = Windows.Forms.DialogResult.OK Then
             If MessageBox.Show("Alle angezeigten Recalls wirklich löschen?", "Recalls wirklich löschen", MessageBoxButtons.OKCancel, MessageBoxIcon.Warning, MessageBoxDefaultButton.Button2) = Windows.Forms.DialogResult.OK Then

@@ -22,9 +22,13 @@ Partial Public Class Form_WebApp
 
     Private FormLoadOK As Boolean = False
 
+    ' The online calendar's password at the web service, which the calendar registers with and
+    ' reads its record back with. The value is not in the sources; it stands here as a placeholder.
+    Private Const WebPass As String = "<WEBPASS_PLACEHOLDER>"
+
     ' Online-Sync (Update-Sync)
-    Private SyncRunning As Boolean = False
-    Private Logs As New Collection
+    Public SyncRunning As Boolean = False
+    Public Logs As New Collection
 
     Public Sub New()
         ' Dieser Aufruf ist für den Designer erforderlich.

@@ -155,6 +155,23 @@ Public Class contrRecall
 
     End Sub
 
+    Private Sub ll_Zuruecksetzen_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
+        ' Takes back "erledigt" for the selected step: it gets the "not done" marker 1900-01-01 again.
+        Dim lvitem As ListViewItem
+        Dim myitem As ClassRecallItem = Nothing
+        For Each lvitem In Me.lv_RecallItems.Items
+            myitem = CType(lvitem.Tag, ClassRecallItem)
+            If myitem.id = ItemID Then Exit For
+        Next
+
+        If myitem IsNot Nothing AndAlso myitem.DatErledigt.Date <> New DateTime(1900, 1, 1).Date Then
+            myitem.DatErledigt = New DateTime(1900, 1, 1)
+            Call SaveRecall()
+            Call Me.SetRecallFormItems()
+        End If
+        Me.ControlRefresh = True
+    End Sub
+
     Private Sub ll_Expand_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles ll_Expand.LinkClicked
         ' Only the exact collapsed height counts as collapsed; any other height collapses the
         ' card.

@@ -9,6 +9,17 @@ Partial Public Class contrTerminGrid
     Dim Ressource As ClassRessource
     Dim StartDatum As DateTime
     Private MyUser As ClassUser
+    ' Slot und Termin unter dem letzten Rechtsklick in diesem Grid; die Ablage für Ausschneiden,
+    ' Kopieren und Einfügen teilen sich alle Grids mit FormKalenderV2.
+    Private ClickedDate As Date, ClickedRess As ClassRessource, ClickedTermin As ClassTermin
+    Private Property CopiedTermin() As ClassTermin
+        Get
+            Return FormKalenderV2.CopiedTermin
+        End Get
+        Set(ByVal Value As ClassTermin)
+            FormKalenderV2.CopiedTermin = Value
+        End Set
+    End Property
     Dim IsSeparator As Boolean = False
     Public CallQMedProcess As Boolean = True
 

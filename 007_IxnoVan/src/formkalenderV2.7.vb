@@ -3,8 +3,6 @@ Imports Qios.DevSuite.Components.Ribbon
 Partial Public Class FormKalenderV2
     Inherits QRibbonForm
 
-    Public Const CM_PATIENT_AUFRUFEN As Int32 = 10
-    Public Const CM_WOCHENANZEIGE As Int32 = 15
 
 
     ''' <summary>
@@ -126,6 +124,7 @@ Partial Public Class FormKalenderV2
                             posx += posy
                             posy = 0
                             Dim LastGrid As Int32 = -1
+                            Dim LastGridColor As Color
                             Dim ControlCount As Int32 = ListViewRess.Count
                             ' TeilerRand is the 1-based position of the resource within the day.
                             ' The first resource gets the left border and the last (ControlCount)

@@ -285,6 +285,31 @@ Public Class frmNewRecall
         End Try
     End Sub
 
+    Private Sub btn_ok_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        Dim myDate As Date = dtp_StartDate.Value
+        Dim ri As Modul_Defs.strucRecallPatternItem
+
+        ' The recall gets the listed steps with the dates shown in the list, none of them done yet.
+        Recall = New ClassRecall
+        Recall.PatID = Val(txt_PatID.Text)
+        Recall.Bez = txt_Bez.Text
+        ReDim Recall.items(lv_RecallItems.Items.Count - 1)
+        For i As Integer = 0 To lv_RecallItems.Items.Count - 1
+            ri = lv_RecallItems.Items(i).Tag
+            myDate = CalculateDateFromRecallEntry(myDate, ri.Wert, ri.TWMJQ, False)
+            Recall.items(i) = New ClassRecallItem
+            Recall.items(i).Sort = i
+            Recall.items(i).Bez = ri.Bez
+            Recall.items(i).Memo = ""
+            Recall.items(i).TWMQJ_Wert = ri.Wert
+            Recall.items(i).TWMQJ = ri.TWMJQ
+            Recall.items(i).DatRecall = myDate
+            Recall.items(i).DatErledigt = New Date(1900, 1, 1)
+        Next
+
+        If DBRecall_SetRecall(Recall) Then Me.Close()
+    End Sub
+
     Private Sub btn_cancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_cancel.Click
         Me.Close()
     End Sub
