@@ -29,10 +29,10 @@ Public Partial Class Class_FormStyle_RoundCorner
     ''' Bitmap.FromFile throws if a file is missing and keeps the file open while the bitmap exists,
     ''' so the Styles folder must sit beside the executable.
     ''' </summary>
-    Dim bmpR As Bitmap = Bitmap.FromFile(Application.StartupPath & "\Styles\PK_Schatten_rechts.png")
-    Dim bmpU As Bitmap = Bitmap.FromFile(Application.StartupPath & "\Styles\PK_Schatten_unten.png")
-    Dim bmpL As Bitmap = Bitmap.FromFile(Application.StartupPath & "\Styles\PK_Schatten_links.png")
-    Dim bmpO As Bitmap = Bitmap.FromFile(Application.StartupPath & "\Styles\PK_Schatten_oben.png")
+    Dim bmpR As Bitmap = Bitmap.FromFile(Application.StartupPath & "/Styles/PK_Schatten_rechts.png")
+    Dim bmpU As Bitmap = Bitmap.FromFile(Application.StartupPath & "/Styles/PK_Schatten_unten.png")
+    Dim bmpL As Bitmap = Bitmap.FromFile(Application.StartupPath & "/Styles/PK_Schatten_links.png")
+    Dim bmpO As Bitmap = Bitmap.FromFile(Application.StartupPath & "/Styles/PK_Schatten_oben.png")
 
 
 #Region "New und Init"

@@ -211,7 +211,7 @@ Partial Public Class FormKalenderV2
                 ' AutoScrollPosition is negative when scrolled, hence the sign flip. It was reset
                 ' to (0,0) just above, so the offset is 0 here. The logo must exist in the startup
                 ' folder, because Image.FromFile throws if it is missing.
-                graph.DrawImage(Image.FromFile(Application.StartupPath & ("\PPlogo.jpg")), Me.Panel_Kalender.AutoScrollPosition.X * -1, Me.Panel_Kalender.AutoScrollPosition.Y * -1, Me.Panel_Kalender.Width, Me.Panel_Kalender.Height)
+                graph.DrawImage(Image.FromFile(Application.StartupPath & ("/PPlogo.jpg")), Me.Panel_Kalender.AutoScrollPosition.X * -1, Me.Panel_Kalender.AutoScrollPosition.Y * -1, Me.Panel_Kalender.Width, Me.Panel_Kalender.Height)
 
                 graph.DrawImage(img, PicBox_Kalender.ClientRectangle, 0, 0, PicBox_Kalender.Width, PicBox_Kalender.Height, GraphicsUnit.Pixel, imgAttr)
                 graph.Dispose()

@@ -427,6 +427,7 @@ Partial Public Class FormKalenderV2
         'Cockpit zeichnen
         CockpitZeichnen()
 
+        InitializeMenue()
         QRibbonApplicationButton1.Visible = True
     End Sub
     <STAThread()> _

@@ -7,7 +7,7 @@ Partial Public Class FormKalenderV2
 
 #Region "FormEvents"
 
-    Private Sub FormKalenderV2_Shown(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub FormKalenderV2_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
 
         FormLoad()
 
@@ -389,7 +389,7 @@ Partial Public Class FormKalenderV2
         End If
     End Sub
 
-    Private Sub FormKalenderNeu_Activated(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub FormKalenderNeu_Activated(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Activated
         ' AutoScrollPosition reads back negative offsets but is set with positive ones, so the
         ' values saved on Deactivate are negated here.
         Me.Panel_Kalender.AutoScrollPosition = New Point(ScrollStateX * -1, ScrollStateY * -1)
@@ -404,7 +404,7 @@ Partial Public Class FormKalenderV2
 
     End Sub
 
-    Private Sub FormKalenderNeu_Deactivate(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub FormKalenderNeu_Deactivate(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Deactivate
 
         ScrollStateY = Me.Panel_Kalender.AutoScrollPosition.Y
         ScrollStateX = Me.Panel_Kalender.AutoScrollPosition.X
@@ -414,7 +414,7 @@ Partial Public Class FormKalenderV2
         FormIsActive = False
     End Sub
 
-    Private Sub FormKalenderNeu_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub FormKalenderNeu_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
 
         ' CloseFast is set only when sign-in fails. That close skips saving the layout and signing
         ' the workstation off.
@@ -468,7 +468,7 @@ Partial Public Class FormKalenderV2
 
     Public Sub BMP_Arrays_inizialize()
         ' Each slot gets its own clone of this image, so no two slots share one bitmap object.
-        Dim Bmp As System.Drawing.Image = Image.FromFile(Application.StartupPath & "\" + "haken.jpg")
+        Dim Bmp As System.Drawing.Image = Image.FromFile(Application.StartupPath & "/" + "haken.jpg")
 
         For I As Int32 = 0 To BMP_KalGrid.Length - 1
             If BMP_KalGrid(I) IsNot Nothing Then
@@ -513,11 +513,11 @@ Partial Public Class FormKalenderV2
         Next
     End Sub
 
-    Private Sub FormKalenderV2_ResizeBegin(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub FormKalenderV2_ResizeBegin(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ResizeBegin
         ResizeIsActive = True
     End Sub
 
-    Private Sub FormKalenderNeu_Resize(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub FormKalenderNeu_Resize(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Resize
         ' During a drag only the cockpit is redrawn. The full apply runs once in ResizeEnd, after
         ' ResizeIsActive is cleared.
         If StartFinished = True And FormIsActive = True Then
@@ -529,7 +529,7 @@ Partial Public Class FormKalenderV2
         End If
     End Sub
 
-    Private Sub FormKalenderV2_ResizeEnd(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub FormKalenderV2_ResizeEnd(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ResizeEnd
         ResizeIsActive = False
         Call btn_anwenden_Click(New System.Object(), New System.EventArgs())
     End Sub

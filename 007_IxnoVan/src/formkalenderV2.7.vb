@@ -38,7 +38,7 @@ Partial Public Class FormKalenderV2
             ' are cleared and Nothing is returned. A missing file throws into the outer Catch.
             If BMP_GridCount = 0 Then
 
-                Dim b As Image = Image.FromFile(Application.StartupPath & "\haken.JPG")
+                Dim b As Image = Image.FromFile(Application.StartupPath & "/haken.jpg")
 
                 SyncLock PicBox_Kalender
                     PicBox_Kalender.Image = b.Clone
