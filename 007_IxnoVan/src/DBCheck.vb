@@ -162,12 +162,12 @@ Public Class DBCheck
         Try
             myCon.Open()
             For Each nodeTab In nodeListTab
-                tabName = nodeTab.Attributes.Item("tablename").Value
+                tabName = nodeTab.Attributes("tablename").Value
                 If existsTable(tabName) Then
                     nodeListCol = nodeTab.SelectNodes("column")
                     If nodeListCol.Count <> 0 Then
                         For Each nodeCol In nodeListCol
-                            colName = nodeCol.Attributes.Item("name").Value
+                            colName = nodeCol.Attributes("name").Value
                             ' Existing columns are never altered; only missing ones are added.
                             If existsColumn(tabName, colName) Then
 
@@ -373,47 +373,47 @@ Public Class DBCheck
         ' column.
         sqlV = sqlV & tabName & " SET "
 
-        sql = sql & colNode.Attributes.Item("name").Value & " "
+        sql = sql & colNode.Attributes("name").Value & " "
 
         ' The type is chosen from the global setting rather than DBTYP; for any other value only
         ' the column name is appended.
         Select Case gibDatenbanktyp()
             Case "MYSQL"
-                Select Case colNode.Attributes.Item("type").Value
+                Select Case colNode.Attributes("type").Value
                     ' A DATE column needs a MySQLType attribute; if it is missing, the exception
                     ' comes before the Try below and lands in checkAndUpdate's catch.
                     Case "DATE"
-                        sql = sql & colNode.Attributes.Item("MySQLType").Value
+                        sql = sql & colNode.Attributes("MySQLType").Value
                     Case "AUTOINCREMENT"
                         sql = sql & "INT AUTO_INCREMENT"
                     Case Else
-                        sql = sql & colNode.Attributes.Item("type").Value
+                        sql = sql & colNode.Attributes("type").Value
                 End Select
             Case "MSSQL"
-                Select Case colNode.Attributes.Item("type").Value
+                Select Case colNode.Attributes("type").Value
                     Case "DATE"
-                        sql = sql & colNode.Attributes.Item("MySQLType").Value
+                        sql = sql & colNode.Attributes("MySQLType").Value
                     Case "AUTOINCREMENT"
                         sql = sql & "INT AUTO_INCREMENT"
                     Case Else
-                        sql = sql & colNode.Attributes.Item("type").Value
+                        sql = sql & colNode.Attributes("type").Value
                 End Select
             Case "OLEDB"
-                sql = sql & colNode.Attributes.Item("type").Value
+                sql = sql & colNode.Attributes("type").Value
         End Select
 
         ' primarykey ?
-        ret = Boolean.Parse(colNode.Attributes.Item("primarykey").Value)
+        ret = Boolean.Parse(colNode.Attributes("primarykey").Value)
         ' The Boolean.Parse above needs primarykey to be True or False on every column.
         If ret = True Then
-            sqlPK = sqlPK & colNode.Attributes.Item("name").Value
+            sqlPK = sqlPK & colNode.Attributes("name").Value
             content = True
         End If
         ' Inhalt vorhanden ?
-        If Not colNode.Attributes.Item("value") Is Nothing Then
+        If Not colNode.Attributes("value") Is Nothing Then
             ' The value is inserted verbatim; text values must carry their own quotes in the XML,
             ' unlike insertContent, which adds them.
-            sqlV = sqlV & colNode.Attributes.Item("name").Value & "=" & colNode.Attributes.Item("value").Value
+            sqlV = sqlV & colNode.Attributes("name").Value & "=" & colNode.Attributes("value").Value
             value = True
         End If
         sqlPK = sqlPK & " )"
@@ -461,7 +461,7 @@ Public Class DBCheck
         pkName = ""
         pk = False
 
-        sql = sql & myNode.Attributes.Item("tablename").Value
+        sql = sql & myNode.Attributes("tablename").Value
         sql = sql & " ("
         ' Columns keep XML order; all primary-key columns go into one composite clause, as in (id
         ' INT AUTO_INCREMENT, name TEXT, day DATE, PRIMARY KEY ( id, day )).
@@ -469,32 +469,32 @@ Public Class DBCheck
         For Each columnNode In columnNodeList
             Select Case DBTYP
                 Case "MYSQL"
-                    sql = sql & columnNode.Attributes.Item("name").Value & " "
-                    Select Case columnNode.Attributes.Item("type").Value
+                    sql = sql & columnNode.Attributes("name").Value & " "
+                    Select Case columnNode.Attributes("type").Value
                         Case "AUTOINCREMENT"
                             sql = sql & "INT AUTO_INCREMENT, "
                         Case "DATE"
-                            sql = sql & columnNode.Attributes.Item("MySQLType").Value & ", "
+                            sql = sql & columnNode.Attributes("MySQLType").Value & ", "
                         Case Else
-                            sql = sql & columnNode.Attributes.Item("type").Value & ", "
+                            sql = sql & columnNode.Attributes("type").Value & ", "
                     End Select
 
                 Case "MSSQL"
-                    sql = sql & columnNode.Attributes.Item("name").Value & " "
-                    Select Case columnNode.Attributes.Item("type").Value
+                    sql = sql & columnNode.Attributes("name").Value & " "
+                    Select Case columnNode.Attributes("type").Value
                         Case "AUTOINCREMENT"
                             sql = sql & "INT AUTO_INCREMENT, "
                         Case "DATE"
-                            sql = sql & columnNode.Attributes.Item("MySQLType").Value & ", "
+                            sql = sql & columnNode.Attributes("MySQLType").Value & ", "
                         Case Else
-                            sql = sql & columnNode.Attributes.Item("type").Value & ", "
+                            sql = sql & columnNode.Attributes("type").Value & ", "
                     End Select
 
                 Case "OLEDB"
-                    sql = sql & columnNode.Attributes.Item("name").Value & " " & columnNode.Attributes.Item("type").Value & ", "
+                    sql = sql & columnNode.Attributes("name").Value & " " & columnNode.Attributes("type").Value & ", "
             End Select
-            If Boolean.Parse(columnNode.Attributes.Item("primarykey").Value) Then
-                pkName = pkName & columnNode.Attributes.Item("name").Value & ", "
+            If Boolean.Parse(columnNode.Attributes("primarykey").Value) Then
+                pkName = pkName & columnNode.Attributes("name").Value & ", "
                 pk = True
             End If
         Next columnNode
@@ -586,17 +586,17 @@ Public Class DBCheck
 
         sql = "INSERT INTO "
         sqlVal = " VALUES ("
-        sql = sql & myNode.Attributes.Item("tablename").Value
+        sql = sql & myNode.Attributes("tablename").Value
         sql = sql & " ("
         columnNodeList = myNode.SelectNodes("column")
         For Each columnNode In columnNodeList
-            sql = sql & columnNode.Attributes.Item("name").Value & ", "
-            If columnNode.Attributes.Item("type").Value = "TEXT" Then
+            sql = sql & columnNode.Attributes("name").Value & ", "
+            If columnNode.Attributes("type").Value = "TEXT" Then
                 ' Quotes inside the value are not escaped, so a TEXT value must not contain a
                 ' single quote.
-                sqlVal = sqlVal & "'" & columnNode.Attributes.Item("value").Value & "', "
+                sqlVal = sqlVal & "'" & columnNode.Attributes("value").Value & "', "
             Else
-                sqlVal = sqlVal & columnNode.Attributes.Item("value").Value & ", "
+                sqlVal = sqlVal & columnNode.Attributes("value").Value & ", "
             End If
         Next columnNode
         ' Columns a (TEXT, x) and b (INT, 5) give INSERT INTO t (a, b ) VALUES ('x', 5 ).
