@@ -1,0 +1,101 @@
+Imports System.IO
+Imports MySql.Data.MySqlClient
+Imports Xunit
+
+''' <summary>
+''' The calendar's database for the tests: ixnovan_test on this machine's MariaDB (user from
+''' IXNOVAN_TEST_DB_USER/_PASS, else ixnovan/ixnovan), built afresh by the program's own DBCheck from
+''' TabDefs.xml, with Kalender.ini, TabDefs.xml and Rechte.list in the program folder (getAppPath).
+''' </summary>
+Public Class DatenbankFixture
+    Implements IDisposable
+
+    Public Const Server As String = "127.0.0.1;CommandInterceptors=MariaDBCompat.ShowCollation,MariaDBCompat"
+    Public Shared ReadOnly User As String = Umgebung("IXNOVAN_TEST_DB_USER", "ixnovan")
+    Public Shared ReadOnly Pass As String = Umgebung("IXNOVAN_TEST_DB_PASS", "ixnovan")
+    Public ReadOnly AppPath As String = CStr(Rufe("ModuleGlobal", "getAppPath"))
+    Private ReadOnly Dateien() As String = {"Kalender.ini", "TabDefs.xml", "Rechte.list"}
+
+    Public Shared Function Umgebung(ByVal name As String, ByVal vorgabe As String) As String
+        Dim wert As String = Environment.GetEnvironmentVariable(name)
+        Return If(String.IsNullOrEmpty(wert), vorgabe, wert)
+    End Function
+
+    ' ModuleGlobal, ModuleINI and ModuleDatenbank are Friend, so they are called through reflection.
+    Public Shared Function Rufe(ByVal modul As String, ByVal methode As String, ByVal ParamArray args() As Object) As Object
+        Dim t As Type = GetType(IxnoVan.ClassUser).Assembly.GetType("IxnoVan." & modul, True)
+        Return t.GetMethod(methode).Invoke(Nothing, args)
+    End Function
+
+    Public Shared Function Verbindung() As MySqlConnection
+        Dim con As New MySqlConnection("server=" & Server & ";port=3306;user id=" & User & ";password=" & Pass)
+        con.Open()
+        Return con
+    End Function
+
+    Public Sub New()
+        Using con As MySqlConnection = Verbindung()
+            Call New MySqlCommand("DROP DATABASE IF EXISTS ixnovan_test", con).ExecuteNonQuery()
+            Call New MySqlCommand("CREATE DATABASE ixnovan_test", con).ExecuteNonQuery()
+        End Using
+        For Each datei As String In {"TabDefs.xml", "Rechte.list"}
+            File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, datei), AppPath & datei, True)
+        Next
+        Dim werte(,) As String = {{"Datenbank/Typ", "MYSQL"}, {"Datenbank/MYSQL/Datasource", Server},
+                                  {"Datenbank/MYSQL/Port", "3306"}, {"Datenbank/MYSQL/Database", "ixnovan_test"},
+                                  {"Datenbank/MYSQL/User", User}, {"Datenbank/MYSQL/Password", Pass}}
+        For i As Integer = 0 To werte.GetLength(0) - 1
+            Rufe("ModuleINI", "setDBSetting", AppPath & "Kalender.ini", werte(i, 0), werte(i, 1))
+        Next
+        Dim check As New IxnoVan.DBCheck(AppPath & "TabDefs.xml", Server, "ixnovan_test", "", User, Pass, "3306")
+        check.checkAndUpdate(True)
+        check.dispose()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        For Each datei As String In Dateien
+            File.Delete(AppPath & datei)
+        Next
+    End Sub
+End Class
+
+<CollectionDefinition("Datenbank")>
+Public Class DatenbankCollection
+    Implements ICollectionFixture(Of DatenbankFixture)
+End Class
+
+''' <summary>
+''' The start's database part, as FormKalenderV2_Shown runs it: the schema from TabDefs.xml (fixture),
+''' DBStart, the rights list, the first user's login.
+''' </summary>
+<Collection("Datenbank")>
+Public Class StartTests
+
+    Private Shared Function Zahl(ByVal sql As String) As Integer
+        Using con As MySqlConnection = DatenbankFixture.Verbindung()
+            con.ChangeDatabase("ixnovan_test")
+            Return CInt(New MySqlCommand(sql, con).ExecuteScalar())
+        End Using
+    End Function
+
+    <Fact>
+    Public Sub DBCheck_BuildsTheSchemaAndTheFirstUser()
+        Assert.Equal(1, Zahl("SELECT count(*) FROM tbl_user_user_name WHERE UserName = 'admin'"))
+        Assert.Equal(1, Zahl("SELECT count(*) FROM Tbl_Kategorien WHERE kategorie_id = 1"))
+        Assert.Equal(0, Zahl("SELECT count(*) FROM Tbl_Termine"))
+    End Sub
+
+    <Fact>
+    Public Sub DBStart_RightsListAndLogin()
+        Assert.True(CBool(DatenbankFixture.Rufe("ModuleDatenbank", "DBStart", False, "")))
+        DatenbankFixture.Rufe("ModuleDatenbank", "DBUser_CheckSettings")
+        Dim rechte As Integer = File.ReadAllLines(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Rechte.list")).Length
+        Assert.Equal(rechte, Zahl("SELECT count(*) FROM tbl_user_rechte"))
+
+        Dim benutzer As New IxnoVan.ClassUser
+        Assert.False(benutzer.Anmelden("admin", "falsch"))
+        Assert.True(benutzer.Anmelden("admin", "admin"))
+        Assert.True(benutzer.IstBerechtigt("Termine erstellen"))
+    End Sub
+
+End Class
