@@ -243,6 +243,7 @@ Partial Public Class FormKalenderV2
         ByVal e As System.EventArgs) _
         Handles ArchivdatenbankÖffnenToolStripMenuItem.Click
 
+        If SelectDLG Is Nothing Then SelectDLG = New Form_SelectArchivDB
         If SelectDLG.ShowDialog() = Windows.Forms.DialogResult.OK Then
             ' The global list is switched off and the current database stopped before the archive
             ' is opened.

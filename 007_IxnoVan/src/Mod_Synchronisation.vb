@@ -116,7 +116,7 @@ Module Mod_Synchronisation
             For Each GelAppointment As strucDelAppList In GeloeschteAppointmente
                 If NewAppoint.GlobalAppointmentID = GelAppointment.OutlookID Then
                     NewAppoint.Delete()
-                    Runtime.InteropServices.Marshal.ReleaseComObject(NewAppoint)
+                    If Runtime.InteropServices.Marshal.IsComObject(NewAppoint) Then Runtime.InteropServices.Marshal.ReleaseComObject(NewAppoint)
                     DBSync_DelItem(GelAppointment.ID)
                     Exit For
                 End If

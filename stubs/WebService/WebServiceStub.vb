@@ -145,7 +145,8 @@ Module WebServiceStub
                 Return Nothing
 
             Case "GetFTPUpdateServer"
-                Return FtpServer
+                ' Sent encoded with the keys Class_Update decodes it with.
+                Return SolvaNex.String2CryptedASC(FtpServer, "<KEY1_PLACEHOLDER>", "<KEY2_PLACEHOLDER>")
             Case "Get_WebTermin_Preisliste"
                 Dim Datei As String = Path.Combine(DatenOrdner, "Preisliste.rtf")
                 Return If(File.Exists(Datei), File.ReadAllBytes(Datei), New Byte() {})
