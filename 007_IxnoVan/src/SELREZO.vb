@@ -247,6 +247,8 @@ Public Class SELREZO
             Else
                 s = IO.File.CreateText(fileName)
             End If
+            ' GDT lines end in CR LF on every system, as in the ANSI branch.
+            s.NewLine = vbCrLf
 
 
             For i = 0 To a.Count - 1
@@ -323,6 +325,8 @@ Public Class SELREZO
             Else
                 s = IO.File.CreateText(fileName)
             End If
+            ' GDT lines end in CR LF on every system, as in the ANSI branch.
+            s.NewLine = vbCrLf
 
 
             For i = 0 To a.Count - 1
