@@ -489,8 +489,17 @@ Partial Public Class Form_WebApp
         End If
     End Sub
     Private Sub btn_TestnachrichtSenden_Click(sender As System.Object, e As System.EventArgs) Handles btn_TestnachrichtSenden.Click
-
-
+        ' Sends a test message from the sender address to itself through the outgoing server entered
+        ' here ("server" or "server:port"), with the user name and password entered here.
+        Try
+            Dim Server() As String = txt_emailAsrv.Text.Split(":"c)
+            Dim Smtp As New System.Net.Mail.SmtpClient(Server(0), If(Server.Length > 1, Integer.Parse(Server(1)), 25))
+            Smtp.Credentials = New System.Net.NetworkCredential(txt_emailUser.Text, txt_emailPass.Text)
+            Smtp.Send(txt_EmailName.Text, txt_EmailName.Text, "WEBtermin Testnachricht", "Dies ist eine Testnachricht der WEBtermin Verwaltung.")
+            MessageBox.Show("Die Testnachricht wurde an " & txt_EmailName.Text & " gesendet.")
+        Catch ex As Exception
+            MessageBox.Show("Die Testnachricht konnte nicht gesendet werden: " & ex.Message)
+        End Try
     End Sub
 
     Private Sub btn_AddRessource_Click(sender As System.Object, e As System.EventArgs) Handles btn_AddRessource.Click
