@@ -375,6 +375,8 @@ Partial Public Class Form_WebApp
         ' Stores the new ID under the key held in WebAPP_WebKalID.
         DBSettings_Set(WebAPP_WebKalID, WebKal.ID, "")
         txt_ID.Text = WebKal.ID
+        ' The calendar tab's lists are filled as Init fills them for a registered calendar.
+        FillTPKalenderLists()
 
 
     End Sub
