@@ -8,7 +8,7 @@ Partial Public Class FormKalenderV2
 
 #Region "btn Recalls & NewRecall clicked"
 
-    Private Sub btn_Recalls_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_Recalls.Click
+    Private Sub btn_Recalls_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_Recalls.Click, btn_RecallSystem.Click
         Dim frm_RecallStart As New Form_RecallStart()
         ' Sized to the left panel of the split container and shown non-modal at the form's
         ' position.
@@ -18,7 +18,7 @@ Partial Public Class FormKalenderV2
         frm_RecallStart.Show()
     End Sub
 
-    Private Sub btn_NewRecall_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_NewRecall.Click
+    Private Sub btn_NewRecall_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_NewRecall.Click, Btn_NeuerRecall.Click, RecallSystemToolStripMenuItem.Click
         Dim frm_Re As New frmNewRecall
         ' Modal, so the calendar waits until the new recall dialog closes.
         frm_Re.ShowDialog()

@@ -373,7 +373,7 @@ Partial Public Class Form_RecallStart
         PrintNow(True)
     End Sub
 
-    Private Sub EinverständniserklärungToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EinverständniserklärungToolStripMenuItem.Click
+    Private Sub EinverständniserklärungToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EinverständniserklärungToolStripMenuItem.Click, ToolStripButton1.Click
         Dim myform As FormEinverständniserklärung = New FormEinverständniserklärung()
         myform.ShowDialog()
         myform.Dispose()

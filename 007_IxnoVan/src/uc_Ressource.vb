@@ -369,6 +369,13 @@ Public Class uc_Ressource
 
     End Sub
 
+    Private Sub ll_UserRechte_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles ll_UserRechte.LinkClicked
+        Dim MyFormUserAdmin As New frmUserAdmin
+        MyFormUserAdmin.User = MyUser
+        MyFormUserAdmin.ShowDialog()
+        MyFormUserAdmin.Dispose()
+    End Sub
+
     Private Sub ll_delete_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles ll_delete.LinkClicked
         ' An unsaved new resource has no database row, so removing the panel is enough.
         If isNew Then
