@@ -146,12 +146,15 @@ Public Partial Class Class_FormStyle_RoundCorner
         End If
         Panel_Head.Controls.Add(PicBox_Head)
 
-        ' Windows Forms stacks earlier-added controls on top, so Panel_Rand (added first) lies
-        ' over the header and PicBox_Back (added last) lies behind everything. Its clip region
-        ' reduces Panel_Rand to a thin frame ring.
+        ' Windows Forms stacks earlier-added controls on top and PicBox_Back (added last) lies
+        ' behind everything. Its clip region reduces Panel_Rand to a thin frame ring; the header
+        ' and the size grip are put just above it, so they get the mouse even where a child's
+        ' clip region does not pass clicks through (Mono).
         ThisForm.Controls.Add(Panel_Head)
+        ThisForm.Controls.SetChildIndex(Panel_Head, ThisForm.Controls.GetChildIndex(Panel_Rand))
         If Sizable Then
             ThisForm.Controls.Add(Panel_ChangeSize)
+            ThisForm.Controls.SetChildIndex(Panel_ChangeSize, ThisForm.Controls.GetChildIndex(Panel_Rand))
         End If
         ThisForm.Controls.Add(PicBox_Back)
 
