@@ -177,6 +177,28 @@ Public Class Form_ImportRecalls
     End Sub
 
     Private Sub btn_SaveFileLines_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_SaveFileLines.Click
-
+        ' Each line (PatID, date as ddMMyyyy, content) becomes a recall with one open step on that date.
+        Dim myRecall As ClassRecall
+        Dim Felder() As String
+        Try
+            For i As Integer = 0 To Me.lbox_Result.Items.Count - 1
+                Felder = Me.lbox_Result.Items.Item(i).ToString.Split(vbTab)
+                myRecall = New ClassRecall
+                myRecall.PatID = Val(Felder(0))
+                myRecall.Bez = Felder(2)
+                ReDim myRecall.items(0)
+                myRecall.items(0) = New ClassRecallItem
+                myRecall.items(0).Bez = Felder(2)
+                myRecall.items(0).Memo = ""
+                myRecall.items(0).TWMQJ = "t"
+                myRecall.items(0).DatRecall = Convert.ToDateTime(Felder(1).Substring(0, 2) & "." & Felder(1).Substring(2, 2) & "." & Felder(1).Substring(4, 4)).Date
+                myRecall.items(0).DatErledigt = New Date(1900, 1, 1)
+                Call DBRecall_SetRecall(myRecall)
+                ProgressBar1.Value = ((i + 1) / Me.lbox_Result.Items.Count) * 100
+            Next
+            MessageBox.Show("Fertig...")
+        Catch ex As Exception
+            MessageBox.Show("Fehler beim schreiben der Datei.." & ex.Message)
+        End Try
     End Sub
 End Class
