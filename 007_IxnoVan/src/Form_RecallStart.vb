@@ -577,8 +577,9 @@ Partial Public Class Form_RecallStart
             Next
         Next
 
-        ' Re-adding controls that already belong to the panel moves each one to the end, so after
-        ' this call the panel shows them in list order.
+        ' The panel is emptied and refilled, so it shows the cards in list order (re-adding a
+        ' control that is already in the panel does not move it under Mono).
+        flow_Recalls.Controls.Clear()
         flow_Recalls.Controls.AddRange(list)
     End Sub
 
@@ -619,6 +620,7 @@ Partial Public Class Form_RecallStart
             Next
         Next
 
+        flow_Recalls.Controls.Clear()
         flow_Recalls.Controls.AddRange(list)
     End Sub
 
