@@ -6,6 +6,7 @@ Imports Xunit
 ''' The links to the practice programs and the update check: a GDT file read and answered (SELREZO),
 ''' TurboMed's patient taken over, a DDE command to Q-Med, the update's version comparison.
 ''' </summary>
+<Collection("Datenbank")>
 Public Class Issue11Tests
 
     Private Shared Function Rufe(ByVal modul As String, ByVal methode As String, ByVal ParamArray args() As Object) As Object
