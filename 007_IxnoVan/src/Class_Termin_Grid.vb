@@ -451,7 +451,7 @@ Public Class Class_Termin_Grid
     ''' <summary>
     ''' Top y of every clock hour 0 to 23, rebuilt on each Draw.
     ''' </summary>
-    Dim StdStartMtx() As Int32
+    Dim StdStartMtx(23) As Int32
     Dim YClickMatrix(,) As Integer
     Dim YClickCount As Integer
 
