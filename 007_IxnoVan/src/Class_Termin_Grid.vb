@@ -39,7 +39,7 @@ Public Class Class_Termin_Grid
     Private C_UhrAnzeigen As Boolean ' Wenn gewünscht wird die Uhrzeit angezeigt
     Private C_UhrzeitAnzahlInStunde As Int32 ' Wie oft pro Stunde die Uhrzeit angezeigt wird
     Private C_UeberschriftHoehe As Integer
-    Private C_UeberschriftFont As Font
+    Private C_UeberschriftFont As New Font("Verdana", 9, FontStyle.Regular, GraphicsUnit.Point)
     Private C_UeberschriftFontFahne As Font
     Private C_UeberschriftPosition As Point
     Private C_Mark As String ' Bereich im Raster welcher markiert wird, z.B. Mittagspause

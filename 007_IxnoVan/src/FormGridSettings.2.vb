@@ -130,7 +130,7 @@ Partial Public Class FormGridSettings
         ' Any error while drawing is swallowed, and the preview keeps its previous image.
         Try
             ' The height is fixed at 1080 and must match the Hoehe given to both grids.
-            Dim DemoBitMap As New Bitmap(Panel1.Width, 1080, Imaging.PixelFormat.Format24bppRgb)
+            Dim DemoBitMap As New Bitmap(Panel1.Width, 1080, Imaging.PixelFormat.Format32bppRgb)
             Dim DemoGrafik As Graphics = Graphics.FromImage(DemoBitMap)
 
 

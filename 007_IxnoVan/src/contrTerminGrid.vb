@@ -301,11 +301,11 @@ Partial Public Class contrTerminGrid
     ''' their values from the previous draw.
     ''' </summary>
     Private Sub DrawKalenderThread()
-        Dim bmpKal As New Bitmap(panel_Kalender.Width, panel_Kalender.Height, System.Drawing.Imaging.PixelFormat.Format24bppRgb)
+        Dim bmpKal As New Bitmap(panel_Kalender.Width, panel_Kalender.Height, System.Drawing.Imaging.PixelFormat.Format32bppRgb)
         Dim grKal As Graphics = Graphics.FromImage(bmpKal)
-        Dim bmpUeb As New Bitmap(panel_Kalender.Width, 30, System.Drawing.Imaging.PixelFormat.Format24bppRgb)
+        Dim bmpUeb As New Bitmap(panel_Kalender.Width, 30, System.Drawing.Imaging.PixelFormat.Format32bppRgb)
         Dim grUeb As Graphics = Graphics.FromImage(bmpUeb)
-        Dim bmpUebDat As New Bitmap(panel_Kalender.Width, 20, System.Drawing.Imaging.PixelFormat.Format24bppRgb)
+        Dim bmpUebDat As New Bitmap(panel_Kalender.Width, 20, System.Drawing.Imaging.PixelFormat.Format32bppRgb)
         Dim grUebDat As Graphics = Graphics.FromImage(bmpUebDat)
 
 

@@ -60,13 +60,14 @@ Partial Public Class FormKalenderV2
                 ListViewRessIsNothing = False
                 ' The date strip is 20 px high, and UeberschriftDatumZeichnen fills 15 px of it
                 ' (CM_WOCHENANZEIGE).
-                Dim BMPCont As New Bitmap(BMP_Breite, BMP_Hoehe, System.Drawing.Imaging.PixelFormat.Format24bppRgb)
+                ' 32-bit bitmaps: Mono's libgdiplus shows 24-bit ones blank in a PictureBox.
+                Dim BMPCont As New Bitmap(BMP_Breite, BMP_Hoehe, System.Drawing.Imaging.PixelFormat.Format32bppRgb)
                 Dim grCont As Graphics = Graphics.FromImage(BMPCont)
 
-                Dim BMPContU As New Bitmap(BMP_Breite, ModuleGlobal.MaskStyle.Head_Background.Height + 30, System.Drawing.Imaging.PixelFormat.Format24bppRgb)
+                Dim BMPContU As New Bitmap(BMP_Breite, ModuleGlobal.MaskStyle.Head_Background.Height + 30, System.Drawing.Imaging.PixelFormat.Format32bppRgb)
                 Dim grContU As Graphics = Graphics.FromImage(BMPContU)
 
-                Dim BMPContUD As New Bitmap(BMP_Breite, 20, System.Drawing.Imaging.PixelFormat.Format24bppRgb)
+                Dim BMPContUD As New Bitmap(BMP_Breite, 20, System.Drawing.Imaging.PixelFormat.Format32bppRgb)
                 Dim grContUD As Graphics = Graphics.FromImage(BMPContUD)
                 Dim posx As Int32 = 0
                 Dim posy As Int32 = 0
