@@ -39,7 +39,7 @@ Public Class Class_Termin_Grid
     Private C_UhrAnzeigen As Boolean ' Wenn gewünscht wird die Uhrzeit angezeigt
     Private C_UhrzeitAnzahlInStunde As Int32 ' Wie oft pro Stunde die Uhrzeit angezeigt wird
     Private C_UeberschriftHoehe As Integer
-    Private C_UeberschriftFont As Font
+    Private C_UeberschriftFont As New Font("Verdana", 9, FontStyle.Regular, GraphicsUnit.Point)
     Private C_UeberschriftFontFahne As Font
     Private C_UeberschriftPosition As Point
     Private C_Mark As String ' Bereich im Raster welcher markiert wird, z.B. Mittagspause
@@ -451,7 +451,7 @@ Public Class Class_Termin_Grid
     ''' <summary>
     ''' Top y of every clock hour 0 to 23, rebuilt on each Draw.
     ''' </summary>
-    Dim StdStartMtx() As Int32
+    Dim StdStartMtx(23) As Int32
     Dim YClickMatrix(,) As Integer
     Dim YClickCount As Integer
 
