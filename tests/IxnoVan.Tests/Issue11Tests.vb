@@ -98,6 +98,30 @@ Public Class Issue11Tests
     End Sub
 
     <Fact>
+    Public Sub QMed_GeoeffneterPatientWirdGelesen()
+        Dim ordner As String = NeuerOrdner()
+        Dim alt As String = Environment.GetEnvironmentVariable("XDG_DATA_HOME")
+        Dim fenster As String = Path.Combine(Application.StartupPath, "QMedWindows.txt")
+        Environment.SetEnvironmentVariable("XDG_DATA_HOME", ordner)
+        Directory.CreateDirectory(Path.Combine(ordner, "DDE"))
+        ' The patient Q-Med has open, as its DDE item PP_PAT gives it (master data | history lines |).
+        File.WriteAllText(Path.Combine(ordner, "DDE", "OMNIS7_DDE.txt"), "#top=Patientenakte" & Environment.NewLine &
+                          "SBPRAXIS.m_PP.PP_PAT=4711;Dr.;Frau;Muster;Erika;Hauptstr. 1;12345;Musterstadt;0123-456;02.03.1970;0|01.12.2026^B^Kontrolle||" & Environment.NewLine)
+        File.WriteAllText(fenster, "Rezept*" & Environment.NewLine)
+        Try
+            Dim patient As IxnoVan.ClassPPPatient = CType(Rufe("Module_DDE", "GetQMedPatInfoVar"), IxnoVan.ClassPPPatient)
+            Assert.Equal("4711", patient.getPatientennummer)
+            Assert.Equal("Muster", patient.getNachname)
+            Assert.Equal(New Date(1970, 3, 2), patient.getGeburtsdatum)
+            Assert.Equal("Kontrolle", patient.BDat(0).Text)
+        Finally
+            Environment.SetEnvironmentVariable("XDG_DATA_HOME", alt)
+            File.Delete(fenster)
+            Directory.Delete(ordner, True)
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub QMed_KritischesFensterSperrtBefehl()
         Dim ordner As String = NeuerOrdner()
         Dim alt As String = Environment.GetEnvironmentVariable("XDG_DATA_HOME")
