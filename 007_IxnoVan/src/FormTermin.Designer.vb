@@ -501,7 +501,7 @@ Partial Class FormTermin
         Me.fwQMedFile.Filter = "*.txt"
         Me.fwQMedFile.IncludeSubdirectories = True
         Me.fwQMedFile.NotifyFilter = System.IO.NotifyFilters.LastAccess
-        Me.fwQMedFile.Path = "C:\"
+        Me.fwQMedFile.Path = System.Windows.Forms.Application.StartupPath
         Me.fwQMedFile.SynchronizingObject = Me
         '
         'lbl_LastChange
