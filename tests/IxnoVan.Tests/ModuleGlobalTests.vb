@@ -5,6 +5,7 @@ Imports IxnoVan
 ''' Rules of ModuleGlobal: overlap, maximum per hour, CrLf conversion, print lines. The module is
 ''' Friend, so it is called through reflection; the appointments are handed in as lists.
 ''' </summary>
+<Collection("Datenbank")>
 Public Class ModuleGlobalTests
 
     Private Shared ReadOnly Modul As Type = GetType(ClassTermin).Assembly.GetType("IxnoVan.ModuleGlobal", True)

@@ -46,6 +46,7 @@ Public Class WebServiceFixture
 End Class
 
 ''' <summary>The web appointment jobs of Form_WebApp, through the client calls the form makes.</summary>
+<Collection("Datenbank")>
 Public Class WebAppTests
     Implements IClassFixture(Of WebServiceFixture)
 
