@@ -7,19 +7,6 @@ Imports Xunit
 <Collection("Datenbank")>
 Public Class ClassUserTests
 
-    Private Const Server As String = "127.0.0.1;CommandInterceptors=MariaDBCompat.ShowCollation,MariaDBCompat"
-
-    Private Shared Function Umgebung(ByVal name As String, ByVal vorgabe As String) As String
-        Dim wert As String = Environment.GetEnvironmentVariable(name)
-        Return If(String.IsNullOrEmpty(wert), vorgabe, wert)
-    End Function
-
-    ' ModuleGlobal, ModuleINI und ModuleDatenbank sind Friend, daher über Reflection.
-    Private Shared Function Rufe(ByVal modul As String, ByVal methode As String, ByVal ParamArray args() As Object) As Object
-        Dim t As Type = GetType(IxnoVan.ClassUser).Assembly.GetType("IxnoVan." & modul, True)
-        Return t.GetMethod(methode).Invoke(Nothing, args)
-    End Function
-
     Private Shared Function Sql(ByVal con As MySqlConnection, ByVal text As String, ByVal ParamArray werte() As Object) As Integer
         Using cmd As New MySqlCommand(text, con)
             For i As Integer = 0 To werte.Length - 1
@@ -32,22 +19,12 @@ Public Class ClassUserTests
 
     <Fact>
     Public Sub GruppenrechtGiltNurWennEsDemUserNichtVerweigertIst()
-        Dim dbUser As String = Umgebung("IXNOVAN_TEST_DB_USER", "ixnovan")
-        Dim dbPass As String = Umgebung("IXNOVAN_TEST_DB_PASS", "ixnovan")
-
-        ' Kalender.ini wie der DB-Assistent sie schreibt, dann der Datenbankstart des Programms.
-        Dim ini As String = CStr(Rufe("ModuleGlobal", "getAppPath")) & "Kalender.ini"
-        Dim werte(,) As String = {{"Datenbank/Typ", "MYSQL"}, {"Datenbank/MYSQL/Datasource", Server},
-                                  {"Datenbank/MYSQL/Port", "3306"}, {"Datenbank/MYSQL/Database", "ixnovan_test"},
-                                  {"Datenbank/MYSQL/User", dbUser}, {"Datenbank/MYSQL/Password", dbPass}}
-        For i As Integer = 0 To werte.GetLength(0) - 1
-            Rufe("ModuleINI", "setDBSetting", ini, werte(i, 0), werte(i, 1))
-        Next
-        Assert.True(CBool(Rufe("ModuleDatenbank", "DBStart", False, "")))
+        ' Kalender.ini is the fixture's, as the DB wizard writes it; then the program's database start.
+        Assert.True(CBool(DatenbankFixture.Rufe("ModuleDatenbank", "DBStart", False, "")))
 
         Dim kennung As String = Guid.NewGuid().ToString("N").Substring(0, 8)
-        Using con As New MySqlConnection("server=" & Server & ";port=3306;database=ixnovan_test;user id=" & dbUser & ";password=" & dbPass)
-            con.Open()
+        Using con As MySqlConnection = DatenbankFixture.Verbindung()
+            con.ChangeDatabase("ixnovan_test")
             Dim userId As Integer = Sql(con, "INSERT INTO tbl_user_user_name (UserName, Pass, Vorname, Nachname) VALUES (@p0, 'geheim', 'Test', 'Test')", "u" & kennung)
             Dim gruppeId As Integer = Sql(con, "INSERT INTO tbl_user_gruppen (Name) VALUES (@p0)", "g" & kennung)
             Dim erlaubt As Integer = Sql(con, "INSERT INTO tbl_user_rechte (Bez, BezCode) VALUES (@p0, 9001)", "Erlaubt " & kennung)

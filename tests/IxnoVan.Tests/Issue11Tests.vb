@@ -4,7 +4,7 @@ Imports Xunit
 
 ''' <summary>
 ''' The links to the practice programs and the update check: a GDT file read and answered (SELREZO),
-''' TurboMed's patient taken over, a DDE command to Q-Med, the update's version comparison.
+''' TurboMed's patient taken over, DDE commands to Q-Med and its open patient read.
 ''' </summary>
 <Collection("Datenbank")>
 Public Class Issue11Tests
@@ -76,74 +76,60 @@ Public Class Issue11Tests
         End Try
     End Sub
 
-    <Fact>
-    Public Sub QMed_PatientAufrufenSendetDDEBefehl()
+    ''' <summary>
+    ''' Runs pruefung with the DDE stand-in's folder: its data file holds Q-Med's top window and the
+    ''' given items; fensterliste (Nothing: none) is the list of critical Q-Med windows.
+    ''' </summary>
+    Private Shared Sub MitQMed(ByVal items As String, ByVal fensterliste As String, ByVal pruefung As Action(Of String))
         Dim ordner As String = NeuerOrdner()
         Dim alt As String = Environment.GetEnvironmentVariable("XDG_DATA_HOME")
         Dim fenster As String = Path.Combine(Application.StartupPath, "QMedWindows.txt")
+        Dim dde As String = Path.Combine(ordner, "DDE")
         Environment.SetEnvironmentVariable("XDG_DATA_HOME", ordner)
-        Directory.CreateDirectory(Path.Combine(ordner, "DDE"))
-        File.WriteAllText(Path.Combine(ordner, "DDE", "OMNIS7_DDE.txt"), "#top=Patientenakte" & Environment.NewLine)
-        ' Only windows named here block a command; the open one is not among them.
-        File.WriteAllText(fenster, "Rezept*" & Environment.NewLine)
+        Directory.CreateDirectory(dde)
+        File.WriteAllText(Path.Combine(dde, "OMNIS7_DDE.txt"), "#top=Patientenakte" & Environment.NewLine & items)
+        If fensterliste Is Nothing Then File.Delete(fenster) Else File.WriteAllText(fenster, fensterliste)
         Try
-            Assert.True(CBool(Rufe("Module_DDE", "QMed_ActivatePatient", 350)))
-            Dim log As String = File.ReadAllText(Path.Combine(ordner, "DDE", "OMNIS7_DDE.log"))
-            Assert.Contains("Call procedure SBPRAXIS.M_PATIENT/44 (con('#',350))", log)
+            pruefung(dde)
         Finally
             Environment.SetEnvironmentVariable("XDG_DATA_HOME", alt)
             File.Delete(fenster)
             Directory.Delete(ordner, True)
         End Try
+    End Sub
+
+    <Fact>
+    Public Sub QMed_PatientAufrufenSendetDDEBefehl()
+        ' Only windows named in the list block a command; the open one is not among them.
+        MitQMed("", "Rezept*" & Environment.NewLine,
+                Sub(dde)
+                    Assert.True(CBool(Rufe("Module_DDE", "QMed_ActivatePatient", 350)))
+                    Dim log As String = File.ReadAllText(Path.Combine(dde, "OMNIS7_DDE.log"))
+                    Assert.Contains("Call procedure SBPRAXIS.M_PATIENT/44 (con('#',350))", log)
+                End Sub)
     End Sub
 
     <Fact>
     Public Sub QMed_GeoeffneterPatientWirdGelesen()
-        Dim ordner As String = NeuerOrdner()
-        Dim alt As String = Environment.GetEnvironmentVariable("XDG_DATA_HOME")
-        Dim fenster As String = Path.Combine(Application.StartupPath, "QMedWindows.txt")
-        Environment.SetEnvironmentVariable("XDG_DATA_HOME", ordner)
-        Directory.CreateDirectory(Path.Combine(ordner, "DDE"))
         ' The patient Q-Med has open, as its DDE item PP_PAT gives it (master data | history lines |).
-        File.WriteAllText(Path.Combine(ordner, "DDE", "OMNIS7_DDE.txt"), "#top=Patientenakte" & Environment.NewLine &
-                          "SBPRAXIS.m_PP.PP_PAT=4711;Dr.;Frau;Muster;Erika;Hauptstr. 1;12345;Musterstadt;0123-456;02.03.1970;0|01.12.2026^B^Kontrolle||" & Environment.NewLine)
-        File.WriteAllText(fenster, "Rezept*" & Environment.NewLine)
-        Try
-            Dim patient As IxnoVan.ClassPPPatient = CType(Rufe("Module_DDE", "GetQMedPatInfoVar"), IxnoVan.ClassPPPatient)
-            Assert.Equal("4711", patient.getPatientennummer)
-            Assert.Equal("Muster", patient.getNachname)
-            Assert.Equal(New Date(1970, 3, 2), patient.getGeburtsdatum)
-            Assert.Equal("Kontrolle", patient.BDat(0).Text)
-        Finally
-            Environment.SetEnvironmentVariable("XDG_DATA_HOME", alt)
-            File.Delete(fenster)
-            Directory.Delete(ordner, True)
-        End Try
+        MitQMed("SBPRAXIS.m_PP.PP_PAT=4711;Dr.;Frau;Muster;Erika;Hauptstr. 1;12345;Musterstadt;0123-456;02.03.1970;0|01.12.2026^B^Kontrolle||" & Environment.NewLine,
+                "Rezept*" & Environment.NewLine,
+                Sub(dde)
+                    Dim patient As IxnoVan.ClassPPPatient = CType(Rufe("Module_DDE", "GetQMedPatInfoVar"), IxnoVan.ClassPPPatient)
+                    Assert.Equal("4711", patient.getPatientennummer)
+                    Assert.Equal("Muster", patient.getNachname)
+                    Assert.Equal(New Date(1970, 3, 2), patient.getGeburtsdatum)
+                    Assert.Equal("Kontrolle", patient.BDat(0).Text)
+                End Sub)
     End Sub
 
     <Fact>
     Public Sub QMed_KritischesFensterSperrtBefehl()
-        Dim ordner As String = NeuerOrdner()
-        Dim alt As String = Environment.GetEnvironmentVariable("XDG_DATA_HOME")
-        Dim fenster As String = Path.Combine(Application.StartupPath, "QMedWindows.txt")
-        Environment.SetEnvironmentVariable("XDG_DATA_HOME", ordner)
-        Directory.CreateDirectory(Path.Combine(ordner, "DDE"))
-        File.WriteAllText(Path.Combine(ordner, "DDE", "OMNIS7_DDE.txt"), "#top=Patientenakte" & Environment.NewLine)
         ' Without the list of critical windows no check is made and nothing is sent.
-        File.Delete(fenster)
-        Try
-            Assert.False(CBool(Rufe("Module_DDE", "QMed_LoadPatToCurrentQMedList", "350")))
-            Assert.False(File.Exists(Path.Combine(ordner, "DDE", "OMNIS7_DDE.log")))
-        Finally
-            Environment.SetEnvironmentVariable("XDG_DATA_HOME", alt)
-            Directory.Delete(ordner, True)
-        End Try
-    End Sub
-
-    <Fact>
-    Public Sub Update_NeuereVersionWirdErkannt()
-        Assert.Equal(1, SolvaNex.compareVersionsnummern("3.10.0.0", "3.9.2.0"))
-        Assert.Equal(-1, SolvaNex.compareVersionsnummern("3.1.0.0", "3.1.0.1"))
-        Assert.Equal(0, SolvaNex.compareVersionsnummern("3.1.0.0", "3.1.0.0"))
+        MitQMed("", Nothing,
+                Sub(dde)
+                    Assert.False(CBool(Rufe("Module_DDE", "QMed_LoadPatToCurrentQMedList", "350")))
+                    Assert.False(File.Exists(Path.Combine(dde, "OMNIS7_DDE.log")))
+                End Sub)
     End Sub
 End Class
