@@ -10,6 +10,8 @@ Partial Public Class FormKalenderV2
     Private Sub FormKalenderV2_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
 
         FormLoad()
+        ' FormLoad closes the form after /DBADMIN, /BACKUP or a failed settings check; the start stops there.
+        If IsDisposed Then Exit Sub
 
         AddLog("FormShown")
 

@@ -202,6 +202,18 @@ Public Class Form_MySQLAdmin
 
 
     ''' <summary>
+    ''' All services of this computer; none where the platform lists no services (Mono on Linux
+    ''' throws NotImplementedException), so MYSQLPPK counts as not found.
+    ''' </summary>
+    Private Shared Function Dienste() As ServiceProcess.ServiceController()
+        Try
+            Return ServiceProcess.ServiceController.GetServices
+        Catch ex As NotImplementedException
+            Return New ServiceProcess.ServiceController() {}
+        End Try
+    End Function
+
+    ''' <summary>
     ''' True only if a service named MYSQLPPK exists and its status is Running.
     ''' </summary>
     Private Function IsServiceRunning() As Boolean
@@ -211,7 +223,7 @@ Public Class Form_MySQLAdmin
         Dim ServiceIsRunning As Boolean = False
         Dim MyServices As ServiceProcess.ServiceController()
 
-        MyServices = ServiceProcess.ServiceController.GetServices
+        MyServices = Dienste()
         For i = 0 To MyServices.Length - 1 Step 1
             k = MyServices(i)
             If k.ServiceName.ToUpper = "MYSQLPPK" Then
@@ -242,7 +254,7 @@ Public Class Form_MySQLAdmin
         Dim isFound As Boolean = False
         Dim MyServices As ServiceProcess.ServiceController()
 
-        MyServices = ServiceProcess.ServiceController.GetServices
+        MyServices = Dienste()
         For i = 0 To MyServices.Length - 1 Step 1
             k = MyServices(i)
             If k.ServiceName.ToUpper = "MYSQLPPK" Then
