@@ -437,8 +437,9 @@ Public Partial Class Class_FormStyle_RoundCorner
             ' Resizing never goes below 200 x 100.
             If xTmp < 200 Then xTmp = 200
             If yTmp < 100 Then yTmp = 100
-            ThisForm.Width = xTmp
-            ThisForm.Height = yTmp
+            ' The size is set on the form's own thread, which lays out the anchored header and grip
+            ' before SetForm reads them (Mono ignores a size set from this worker thread).
+            ThisForm.Invoke(Sub() ThisForm.Size = New Size(xTmp, yTmp))
             SetForm()
             FormUpdateRunning = False
         End If
