@@ -143,6 +143,10 @@ Module WebServiceStub
                 Return ""
             Case "AppLicenceGetByLicenceCode"
                 Return Nothing
+            Case "LicenceActivate"
+                Return False
+            Case "LicenceGetOptions"
+                Return ""
 
             Case "GetFTPUpdateServer"
                 ' Sent encoded with the keys Class_Update decodes it with.
