@@ -67,6 +67,19 @@ Public Class Issue11AdminTests
     End Sub
 
     <Fact>
+    Public Sub MySQL_DienstOhneDienstlisteNichtGefunden()
+        Einstellungen()
+        Using admin As New IxnoVan.Form_MySQLAdmin
+            admin.InitForm()
+            Aufruf(admin, "Timer_checkService_Tick", admin, EventArgs.Empty)
+            Assert.Equal("< nicht gefunden >", CType(Feld(admin, "lbl_Status"), Windows.Forms.Label).Text)
+            ' The server folder is there (stubs/MySQL Server), so installing the service is offered.
+            Assert.True(CType(Feld(admin, "btn_InstallService"), Windows.Forms.Control).Enabled)
+            Assert.False(CType(Feld(admin, "btn_StartService"), Windows.Forms.Control).Enabled)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub AutoBackup_NurMitOrdnerUndDatei()
         Dim settings As IxnoVan.Class_Settings = Einstellungen()
         Dim ordner As String = Path.Combine(Path.GetTempPath(), "ixnovan_bk_" & Guid.NewGuid().ToString("N"))
