@@ -169,6 +169,8 @@ Public Class frm_LicenceGenerator2008
         If Me.LicenceAttempt > 3 Then
             Me.Enabled = False
             Thread.Sleep(10000)
+            ' Mono does not close a disabled form, so the window is enabled again just before it closes.
+            Me.Enabled = True
             Me.Close()
         End If
     End Sub
