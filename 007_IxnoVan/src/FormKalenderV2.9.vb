@@ -65,12 +65,7 @@ Partial Public Class FormKalenderV2
 		' The help file name is relative, so it resolves against the current working directory,
 		' not StartupPath.
 		MyProcess.StartInfo.FileName = "Kalenderhilfe 2.0.chm"
-		Try
-			MyProcess.Start()
-		Catch ex As System.ComponentModel.Win32Exception
-			' The program or file is missing (no Windows program here): say so instead of ending the calendar.
-			MessageBox.Show(ex.Message & ": " & MyProcess.StartInfo.FileName)
-		End Try
+		MyProcess.Start()
 	End Sub
 	Private Sub Lizenz_ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Lizenz_ToolStripMenuItem.Click
 		Dim lizenzForm As New Form_Lizenzierung
@@ -90,12 +85,7 @@ Partial Public Class FormKalenderV2
 		Dim MyProcess As New Process
 		MyProcess.StartInfo.FileName = "Notepad.exe"
 		MyProcess.StartInfo.Arguments = Application.StartupPath & "\FeatureList.txt"
-		Try
-			MyProcess.Start()
-		Catch ex As System.ComponentModel.Win32Exception
-			' The program or file is missing (no Windows program here): say so instead of ending the calendar.
-			MessageBox.Show(ex.Message & ": " & MyProcess.StartInfo.FileName)
-		End Try
+		MyProcess.Start()
 	End Sub
 
 	Private Sub KalenderiniToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles KalenderiniToolStripMenuItem.Click
@@ -104,24 +94,14 @@ Partial Public Class FormKalenderV2
 			Dim myProcess As New Process
 			myProcess.StartInfo.FileName = "Notepad.exe"
 			myProcess.StartInfo.Arguments = Application.StartupPath & "\Kalender.ini"
-			Try
-				myProcess.Start()
-			Catch ex As System.ComponentModel.Win32Exception
-				' The program or file is missing (no Windows program here): say so instead of ending the calendar.
-				MessageBox.Show(ex.Message & ": " & myProcess.StartInfo.FileName)
-			End Try
+			myProcess.Start()
 		End If
 	End Sub
 
 	Private Sub QuickSupportStartenToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles QuickSupportStartenToolStripMenuItem.Click
 		Dim MyProcess As New Process
 		MyProcess.StartInfo.FileName = Application.StartupPath & "\TeamviewerQS.exe"
-		Try
-			MyProcess.Start()
-		Catch ex As System.ComponentModel.Win32Exception
-			' The program or file is missing (no Windows program here): say so instead of ending the calendar.
-			MessageBox.Show(ex.Message & ": " & MyProcess.StartInfo.FileName)
-		End Try
+		MyProcess.Start()
 	End Sub
 
 	Private Sub OnlineUpdateToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OnlineUpdateToolStripMenuItem.Click
