@@ -22,7 +22,8 @@ Public Class ClassPPPatient
     Private myPatientenNummer As String
     Private myTel As String
     Private PatIdAIS As Integer
-    Public OnlineID As Integer
+    ' -1 until the online sync has uploaded the patient as a web user (Form_WebApp.OnlineSync).
+    Public OnlineID As Integer = -1
     Public Online As Boolean
     Public OnlineTransfer As Boolean
     Public Email As String

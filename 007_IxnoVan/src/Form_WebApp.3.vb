@@ -173,7 +173,7 @@ Partial Public Class Form_WebApp
         ' Holt sich die Größe der Datei
         Dim FileSize As Int32 = CInt(mStream.Length)
         ' Erstellt ein Byte Array um das File aufzunehmen
-        Dim BArray(FileSize) As Byte
+        Dim BArray(FileSize - 1) As Byte
 
         mStream.Read(BArray, 0, FileSize)
 
@@ -191,7 +191,7 @@ Partial Public Class Form_WebApp
         ' Holt sich die Größe der Datei
         Dim FileSize As Int32 = CInt(mStream.Length)
         ' Erstellt ein Byte Array um das File aufzunehmen
-        Dim BArray(FileSize) As Byte
+        Dim BArray(FileSize - 1) As Byte
 
         mStream.Read(BArray, 0, FileSize)
 
@@ -209,7 +209,7 @@ Partial Public Class Form_WebApp
         ' Holt sich die Größe der Datei
         Dim FileSize As Int32 = CInt(mStream.Length)
         ' Erstellt ein Byte Array um das File aufzunehmen
-        Dim BArray(FileSize) As Byte
+        Dim BArray(FileSize - 1) As Byte
 
         mStream.Read(BArray, 0, FileSize)
 

@@ -215,11 +215,11 @@ Module ModuleGlobal
     End Function
 
     ''' <summary>
-    ''' Inverse of ConvertText2CrLf: every CrLf becomes &lt;br&gt;.
+    ''' Inverse of ConvertText2CrLf: every CrLf (a Lf from a Mono text box) becomes &lt;br&gt;.
     ''' </summary>
     Public Function ConvertCrLf2Text(ByVal Text As String) As String
         If Text Is Nothing Then Return ""
-        Return Text.Replace(vbCrLf, "<br>")
+        Return Text.Replace(vbCrLf, "<br>").Replace(vbLf, "<br>")
     End Function
 #End Region
 

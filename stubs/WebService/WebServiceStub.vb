@@ -226,7 +226,8 @@ Module WebServiceStub
                 Return Entfernen(Daten.Termine, Function(x) x.id = T.id)
             Case "AppointmentDeleteCompleteDay"
                 Dim KalID As Integer = Zahl(P, "MandantID"), RessID As Integer = Zahl(P, "RessourceID")
-                Dim Tag As Date = Date.Parse(Wert(P, "DatumUhr")).Date
+                ' The program sends the day as CStr(Date) of a German calendar.
+                Dim Tag As Date = Date.Parse(Wert(P, "DatumUhr"), Globalization.CultureInfo.GetCultureInfo("de-DE")).Date
                 Entfernen(Daten.Termine, Function(x) x.WebKalID = KalID AndAlso x.RessourceID = RessID AndAlso x.DateBegin.Date = Tag)
                 Return True
             Case "Appointment_GetAll_ByRess"
