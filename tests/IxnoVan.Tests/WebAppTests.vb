@@ -143,4 +143,116 @@ Public Class WebAppTests
         Assert.Equal(Rtf, Text.Encoding.ASCII.GetString(Dienst.Client.Get_WebTermin_Preisliste()))
     End Sub
 
+    ' The program's own code makes its clients with the address from the settings; here it is the stand-in's.
+    Private Function Formular() As IxnoVan.Form_WebApp
+        Dim Einstellungen As Global.System.Configuration.ApplicationSettingsBase = CType(GetType(WebServiceApp).Assembly.GetType("IxnoVan.My.MySettings", True).GetProperty("Default").GetValue(Nothing), Global.System.Configuration.ApplicationSettingsBase)
+        Einstellungen("IxnoVan_de_ixnovan_online_WebServiceApp") = Dienst.Url
+        Assert.True(CBool(DatenbankFixture.Rufe("ModuleDatenbank", "DBStart", False, "")))
+        GetType(IxnoVan.ClassTermin).Assembly.GetType("IxnoVan.ModuleGlobal", True).GetField("lic").SetValue(Nothing, New SolvaNex.Class_Licence(""))
+        Return New IxnoVan.Form_WebApp
+    End Function
+
+    Private Shared Function Rufe(ByVal F As Object, ByVal Methode As String, ByVal ParamArray Args() As Object) As Object
+        Return F.GetType.GetMethod(Methode, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F, Args)
+    End Function
+
+    Private Function NeueRessource(ByVal W As Class_WebKal) As Integer
+        Return Dienst.Client.RessourceAdd(New Class_Ressource With {.Name = "Dr. Sync", .WebKalID = W.ID, .KalRessID = 1})
+    End Function
+
+    ' btn_StartOnlineSync / OnlineSync: a slot booked on the web comes into the calendar and is taken off the web.
+    <Fact>
+    Public Sub OnlineSync_WebBuchungKommtInDenKalender()
+        Dim WB As WebServiceApp = Dienst.Client
+        Dim F As IxnoVan.Form_WebApp = Formular()
+        Dim W As Class_WebKal = NeuerKalender("LIC-S")
+        Dim RessID As Integer = NeueRessource(W)
+        Dim Slot As New Class_Termin With {.WebKalID = W.ID, .RessourceID = RessID, .DateBegin = Date.Today.AddDays(2).AddHours(10), .Len = 15, .Reserviert = #1/1/2900#}
+        Slot.id = WB.AppointmentAdd(Slot)
+        ' What the booking page stores for a booked slot.
+        Slot.StatusWeb = 1
+        Slot.PatIDweb = "77"
+        Slot.Text = "Web: Muster Max : Vorsorge"
+        Assert.True(WB.AppointmentUpdate(Slot))
+
+        Rufe(F, "OnlineSync", CObj(New Object() {W.ID, RessID}))
+
+        Assert.Empty(WB.Appointment_GetAll_ByRess(W.ID, RessID))
+        Using con As MySql.Data.MySqlClient.MySqlConnection = DatenbankFixture.Verbindung()
+            con.ChangeDatabase("ixnovan_test")
+            Dim cmd As New MySql.Data.MySqlClient.MySqlCommand("SELECT inhalt, datumVon, PatWebID FROM Tbl_Termine WHERE WebID = @id", con)
+            cmd.Parameters.AddWithValue("@id", Slot.id)
+            Using r As MySql.Data.MySqlClient.MySqlDataReader = cmd.ExecuteReader()
+                Assert.True(r.Read())
+                Assert.Equal("Web: Muster Max : Vorsorge", r.GetString(0))
+                Assert.Equal(Slot.DateBegin, r.GetDateTime(1))
+                Assert.Equal("77", r.GetString(2))
+            End Using
+        End Using
+    End Sub
+
+    ' btn_User_Autorisieren, then OnlineSync: the authorised patient becomes a web user linked by its patient number.
+    <Fact>
+    Public Sub Autorisieren_PatientWirdWebUser()
+        Dim F As IxnoVan.Form_WebApp = Formular()
+        Dim W As Class_WebKal = NeuerKalender("LIC-Z")
+        Dim Pat As New IxnoVan.ClassPPPatient
+        Pat.setPatientennummer("4712")
+        Pat.setNachname("Online")
+        Pat.setVorname("Otto")
+        Pat.setGeburtsdatum(#6/5/1980#)
+        Pat.setStrasse("Webweg 5")
+        Pat.setPlz("10115")
+        Pat.setOrt("Berlin")
+        Pat.setTel("030")
+        Pat.Online = True
+        Pat.Email = "otto@example.org"
+        Assert.True(CBool(DatenbankFixture.Rufe("ModuleDatenbank", "DBPat_Save", Pat)))
+
+        Rufe(F, "OnlineSync", CObj(New Object() {W.ID, NeueRessource(W)}))
+
+        Dim Gespeichert As IxnoVan.ClassPPPatient = CType(DatenbankFixture.Rufe("ModuleDatenbank", "DBPat_LoadbyAIS", "4712"), IxnoVan.ClassPPPatient)
+        Dim U As Class_User = Dienst.Client.User_Get(Gespeichert.OnlineID, W.ID)
+        Assert.Equal(4712, U.AIS_ID)
+        Assert.Equal("otto@example.org", U.Username)
+    End Sub
+
+    ' TimerOnlineSync -> StartOnlineSync: every resource of the calendar is synced in the background, the lines go to Logs.
+    <Fact>
+    Public Sub AutomatischerSync_SchreibtLog()
+        Dim F As IxnoVan.Form_WebApp = Formular()
+        Dim W As Class_WebKal = NeuerKalender("LIC-L")
+        NeueRessource(W)
+        GetType(IxnoVan.Form_WebApp).GetField("WebKal", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(F, W)
+
+        F.StartOnlineSync()
+        Dim Ende As Date = Date.Now.AddSeconds(30)
+        Do While F.SyncRunning AndAlso Date.Now < Ende
+            Threading.Thread.Sleep(100)
+        Loop
+
+        Assert.False(F.SyncRunning)
+        Assert.EndsWith("Starte Sync für Dr. Sync", CStr(F.Logs(1)))
+        Assert.EndsWith("Sync. beendet...", CStr(F.Logs(F.Logs.Count)))
+    End Sub
+
+    ' btn_Dok_Add: the document arrives with the bytes of the file, no more.
+    <Fact>
+    Public Sub Dokument_KommtUnveraendertAn()
+        Dim F As IxnoVan.Form_WebApp = Formular()
+        Dim W As Class_WebKal = NeuerKalender("LIC-D")
+        Dim RessID As Integer = NeueRessource(W)
+        Dim Datei As String = Path.GetTempFileName()
+        File.WriteAllBytes(Datei, New Byte() {1, 2, 3})
+        Rufe(F, "SaveDocFileToServer", Datei, "Plan.pdf", W.ID, RessID)
+        File.Delete(Datei)
+        Assert.Equal(New Byte() {1, 2, 3}, File.ReadAllBytes(Path.Combine(Dienst.Daten, "Dateien", W.ID.ToString, RessID.ToString, "Dok", "Plan.pdf")))
+    End Sub
+
+    ' SaveTexte: a line break from a text box (Lf under Mono) is sent as <br>.
+    <Fact>
+    Public Sub Texte_ZeilenumbruchWirdBr()
+        Assert.Equal("Hallo<br>Welt<br>Ende", CStr(DatenbankFixture.Rufe("ModuleGlobal", "ConvertCrLf2Text", "Hallo" & vbLf & "Welt" & vbCrLf & "Ende")))
+    End Sub
+
 End Class
