@@ -145,12 +145,16 @@ Public Class WebAppTests
 
     ' The program's own code makes its clients with the address from the settings; here it is the stand-in's.
     Private Function Formular() As IxnoVan.Form_WebApp
-        Dim Einstellungen As Global.System.Configuration.ApplicationSettingsBase = CType(GetType(WebServiceApp).Assembly.GetType("IxnoVan.My.MySettings", True).GetProperty("Default").GetValue(Nothing), Global.System.Configuration.ApplicationSettingsBase)
-        Einstellungen("IxnoVan_de_ixnovan_online_WebServiceApp") = Dienst.Url
+        Adresse()
         Assert.True(CBool(DatenbankFixture.Rufe("ModuleDatenbank", "DBStart", False, "")))
         GetType(IxnoVan.ClassTermin).Assembly.GetType("IxnoVan.ModuleGlobal", True).GetField("lic").SetValue(Nothing, New SolvaNex.Class_Licence(""))
         Return New IxnoVan.Form_WebApp
     End Function
+
+    Private Sub Adresse()
+        Dim Einstellungen As Global.System.Configuration.ApplicationSettingsBase = CType(GetType(WebServiceApp).Assembly.GetType("IxnoVan.My.MySettings", True).GetProperty("Default").GetValue(Nothing), Global.System.Configuration.ApplicationSettingsBase)
+        Einstellungen("IxnoVan_de_ixnovan_online_WebServiceApp") = Dienst.Url
+    End Sub
 
     Private Shared Function Rufe(ByVal F As Object, ByVal Methode As String, ByVal ParamArray Args() As Object) As Object
         Return F.GetType.GetMethod(Methode, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F, Args)
@@ -253,6 +257,31 @@ Public Class WebAppTests
     <Fact>
     Public Sub Texte_ZeilenumbruchWirdBr()
         Assert.Equal("Hallo<br>Welt<br>Ende", CStr(DatenbankFixture.Rufe("ModuleGlobal", "ConvertCrLf2Text", "Hallo" & vbLf & "Welt" & vbCrLf & "Ende")))
+    End Sub
+
+    ' Form_Webappointment (behind FormKalenderV2's hidden Button2): btn_publish puts the ticked weekday's slots online.
+    <Fact>
+    Public Sub AltesFormular_VeroeffentlichtSlots()
+        Adresse()
+        Dim W As Class_WebKal = NeuerKalender("LIC-O")
+        Dim RessID As Integer = NeueRessource(W)
+        Dim F As New IxnoVan.Form_Webappointment
+        Dim Feld = Function(Name As String) CType(F.GetType.GetProperty(Name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(F), Windows.Forms.Control)
+        Dim Tag As Date = Date.Today.AddDays(7)
+        Dim K As String = {"So", "Mo", "Di", "Mi", "Do", "Fr", "Sa"}(CInt(Tag.DayOfWeek))
+        Feld("txt_Mand").Text = W.ID.ToString
+        Feld("txt_Ress").Text = RessID.ToString
+        CType(Feld("dtp_von"), Windows.Forms.DateTimePicker).Value = Tag
+        CType(Feld("dtp_bis"), Windows.Forms.DateTimePicker).Value = Tag
+        CType(Feld("cbx_" & K), Windows.Forms.CheckBox).Checked = True
+        Feld("combo_" & K & "_von").Text = "10:00"
+        Feld("combo_" & K & "_bis").Text = "11:00"
+        Feld("combo_" & K & "_Len").Text = "20"
+
+        Rufe(F, "thr_Publish")
+
+        Dim Beginne As Date() = Array.ConvertAll(Dienst.Client.Appointment_GetAll_ByRess(W.ID, RessID), Function(t) t.DateBegin)
+        Assert.Equal({Tag.AddHours(10), Tag.AddHours(10).AddMinutes(20), Tag.AddHours(10).AddMinutes(40)}, Beginne)
     End Sub
 
 End Class
