@@ -138,6 +138,25 @@ Partial Public Class FormKalenderV2
     End Sub
 
     ''' <summary>
+    ''' contrTerminGrid's Terminliste: one resource and day (PrintMode 0) through PrintDocument1,
+    ''' by the handler of the same name in the grid menu; Drucken by the print dialog above.
+    ''' </summary>
+    Friend Sub TerminlisteDrucken(ByVal Ress As ClassRessource, ByVal Datum As Date, ByVal Menue As String)
+        PrintMode = 0
+        ClickedRess = Ress
+        PrintDatVon = Datum
+        PrintDatBis = Datum
+        Select Case Menue
+            Case "VorschauToolStripMenuItem"
+                VorschauToolStripMenuItem_Click(Nothing, Nothing)
+            Case "SeiteEinrichtenToolStripMenuItem"
+                SeiteEinrichtenToolStripMenuItem_Click(Nothing, Nothing)
+            Case Else
+                DruckenToolStripMenuItem1_Click(Nothing, Nothing)
+        End Select
+    End Sub
+
+    ''' <summary>
     ''' Called once per printed page. Each call resumes at globalerZeilenCounter and advances it row
     ''' by row, so the counter must be 0 when a job starts and nothing else may change it while the
     ''' job runs. The appointment list is read from the database again on every page.

@@ -228,6 +228,7 @@ Partial Public Class FormKalenderV2
         AddHandler mi_Terminzettel_QMED_12M.ItemActivated, AddressOf _miTerminzettel_12Monate
         AddHandler mi_Terminzettel_QMED_24M.ItemActivated, AddressOf _miTerminzettel_24Monate
         AddHandler mi_AnsichtDrucken.ItemActivated, AddressOf _miAnsichtDrucken
+        AddHandler mi_AnsichtAlsBitmap.ItemActivated, AddressOf _miAnsichtAlsBitmap
 
     End Sub
     ''' <summary>
@@ -251,6 +252,9 @@ Partial Public Class FormKalenderV2
     End Sub
     Private Sub _miAnsichtDrucken()
         ToolStripMenuItem_DruckAktuelleAnzeige.PerformClick()
+    End Sub
+    Private Sub _miAnsichtAlsBitmap()
+        ToolStripMenuItem_AnzeigeAlsBMPSpeichern.PerformClick()
     End Sub
     Private Sub _miTerminsuche()
         TerminsucheToolStripMenuItem1.PerformClick()

@@ -419,7 +419,7 @@ Partial Public Class FormKalenderV2
 
 	End Sub
 
-	Private Sub EinstellungenToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EinstellungenToolStripMenuItem1.Click
+	Friend Sub EinstellungenToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EinstellungenToolStripMenuItem1.Click
 		MySettingsTabPage = 2
 		LoadSettingsForm(sender, e)
 	End Sub

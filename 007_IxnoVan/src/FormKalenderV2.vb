@@ -256,7 +256,7 @@ Partial Public Class FormKalenderV2
     Private PrintDatVon As Date
     Private PrintDatBis As Date
 
-    Private myFont As Font
+    Private myFont As New Font("Arial", 10)
 
     ''' <summary>
     ''' Microsoft.VisualBasic.Collection counts from 1, so the first entry is Item(1) and Item(0)

@@ -895,7 +895,13 @@ Partial Public Class contrTerminGrid
     End Sub
 
     Private Sub EinstellungenToolStripMenuItem1_Click(sender As System.Object, e As System.EventArgs) Handles EinstellungenToolStripMenuItem1.Click
+        FormKalenderV2.EinstellungenToolStripMenuItem1_Click(sender, e)
+        DrawKalender()
+    End Sub
 
+    ' Terminliste: die Termine der geklickten Ressource am geklickten Tag, gedruckt wie im Kalender.
+    Private Sub DruckenToolStripMenuItem2_Click(sender As System.Object, e As System.EventArgs) Handles DruckenToolStripMenuItem2.Click, VorschauToolStripMenuItem.Click, SeiteEinrichtenToolStripMenuItem.Click
+        FormKalenderV2.TerminlisteDrucken(ClickedRess, ClickedDate.Date, CType(sender, ToolStripItem).Name)
     End Sub
 
     Private Sub TageToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles TageToolStripMenuItem.Click

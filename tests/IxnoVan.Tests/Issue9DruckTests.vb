@@ -1,0 +1,159 @@
+Imports System.Drawing
+Imports System.Drawing.Printing
+Imports System.Reflection
+Imports MySql.Data.MySqlClient
+Imports Xunit
+
+''' <summary>
+''' Search and printing through the program's own code against the test database: the query
+''' FormTerminsuche runs, the lines the day/resource lists print, the appointment slip.
+''' </summary>
+<Collection("Datenbank")>
+Public Class Issue9DruckTests
+
+    Private Shared Function Rufe(ByVal modul As String, ByVal methode As String, ByVal ParamArray args() As Object) As Object
+        Return DatenbankFixture.Rufe(modul, methode, args)
+    End Function
+
+    Public Sub New()
+        Assert.True(CBool(Rufe("ModuleDatenbank", "DBStart", False, "")))
+        Rufe("ModuleRessourcen", "initRessourcen")
+    End Sub
+
+    ' An appointment on resource 1 (the seeded "Nicht zugeordnete Termine"), as FormTermin stores it.
+    Private Shared Function Termin(ByVal inhalt As String, ByVal von As Date, ByVal minuten As Integer, ByVal patNr As String) As Integer
+        Using con As MySqlConnection = DatenbankFixture.Verbindung()
+            con.ChangeDatabase("ixnovan_test")
+            Using cmd As New MySqlCommand("INSERT INTO Tbl_Termine (datumVon, datumBis, inhalt, farbe, erledigt, erinnern, erinnernZeit, wiederErinnernZeit, serie, pat_nr_ais, pat_name_text, PrivatPat, PriRessourcen, Ressourcen) " &
+                                          "VALUES (@von, @bis, @inhalt, -1, 0, 0, 0, 0, 0, @pat, @name, 0, '1', '1'); SELECT LAST_INSERT_ID()", con)
+                cmd.Parameters.AddWithValue("@von", von)
+                cmd.Parameters.AddWithValue("@bis", von.AddMinutes(minuten))
+                cmd.Parameters.AddWithValue("@inhalt", inhalt)
+                cmd.Parameters.AddWithValue("@pat", patNr)
+                cmd.Parameters.AddWithValue("@name", "Muster, Max")
+                Dim id As Integer = CInt(cmd.ExecuteScalar())
+                For Each tabelle As String In {"Tbl_TermineRessourcen", "Tbl_TerminePrimaryRessourcen"}
+                    Using rel As New MySqlCommand("INSERT INTO " & tabelle & " (termin_id, ressource_id) VALUES (@id, 1)", con)
+                        rel.Parameters.AddWithValue("@id", id)
+                        rel.ExecuteNonQuery()
+                    End Using
+                Next
+                Return id
+            End Using
+        End Using
+    End Function
+
+    <Fact>
+    Public Sub Terminsuche_FindetInhaltImZeitraumBisEinschliesslichEndtag()
+        Dim wort As String = "Such" & Guid.NewGuid().ToString("N").Substring(0, 6)
+        Dim tag As New Date(2031, 3, 10)
+        Dim drin As Integer = Termin("Kontrolle " & wort, tag.AddHours(14), 30, "-1")
+        Termin("Kontrolle " & wort, tag.AddDays(1).AddHours(9), 30, "-1")
+        Termin("Anderes", tag.AddHours(9), 30, "-1")
+
+        ' btn_suche: von/bis are whole days; an appointment in the afternoon of the end day counts.
+        Dim treffer As ArrayList = CType(Rufe("ModuleDatenbank", "DBGetTermineZuInhaltUndDatumsintervall", wort, tag, tag, True), ArrayList)
+        Assert.Single(treffer)
+        Dim t As IxnoVan.ClassTermin = CType(treffer(0), IxnoVan.ClassTermin)
+        Assert.Equal(drin, t.getID)
+        Assert.Equal(1, t.itemRessource(0))
+    End Sub
+
+    <Fact>
+    Public Sub Terminliste_DruckzeilenEinesTagesUndKopf()
+        Dim tag As New Date(2031, 4, 7)
+        Termin("Zahnreinigung Schulz", tag.AddHours(11), 30, "-1")
+        Termin("Kontrolle Mueller", tag.AddHours(9), 45, "-1")
+        Dim ress As IxnoVan.ClassRessource = CType(Rufe("ModuleRessourcen", "getRessourceZuID", 1), IxnoVan.ClassRessource)
+
+        ' As pd_PrintPage gathers one resource and day (PrintMode 0) and sorts by start.
+        Dim liste As New ArrayList
+        For Each t As IxnoVan.ClassTermin In CType(Rufe("ModuleDatenbank", "DBGetTermineZuRessourceUndDatum", ress, tag, Nothing), IxnoVan.ClassTerminCollection)
+            liste.Add(t)
+        Next
+        liste.Sort(New IxnoVan.ClassTerminComparer)
+
+        Dim ini As String = CStr(Rufe("ModuleGlobal", "getAppPath")) & "Kalender.ini"
+        Rufe("ModuleINI", "setSetting", ini, "Druckdaten", "Trennlinien", "True")
+        Rufe("ModuleINI", "setSetting", ini, "Druckdaten", "Uhrzeit", "True")
+        Dim zeilen As ArrayList = CType(Rufe("ModuleGlobal", "convertToPrintlines", liste), ArrayList)
+        Rufe("ModuleINI", "setSetting", ini, "Druckdaten", "Trennlinien", "False")
+        Rufe("ModuleINI", "setSetting", ini, "Druckdaten", "Uhrzeit", "False")
+
+        Dim erste As String() = CType(zeilen(0), String())
+        Assert.Equal({"07.04.2031 09:00", "09:45", "Muster, Max Kontrolle Mueller", ress.getName}, erste)
+        ' With Trennlinien a rule row stands between two appointments.
+        Assert.Equal("-", CType(zeilen(1), String())(0))
+        Assert.Equal("Muster, Max Zahnreinigung Schulz", CType(zeilen(2), String())(2))
+        Assert.Contains(Format(Date.Now, "dd.MM.yyyy"), CStr(Rufe("ModuleGlobal", "getPrintHeader")))
+        ' No appointment: nothing to print, the list print only shows its message.
+        Assert.Null(Rufe("ModuleGlobal", "convertToPrintlines", New ArrayList))
+    End Sub
+
+    Private Shared Function DunklePunkte(ByVal vorschau As PreviewPrintController) As Integer
+        Dim seiten() As PreviewPageInfo = vorschau.GetPreviewPageInfo()
+        Assert.Single(seiten)
+        Dim bild As Bitmap = CType(seiten(0).Image, Bitmap)
+        Dim dunkel As Integer = 0
+        For x As Integer = 0 To bild.Width - 1 Step 2
+            For y As Integer = 0 To bild.Height - 1 Step 2
+                If bild.GetPixel(x, y).GetBrightness() < 0.5 Then dunkel += 1
+            Next
+        Next
+        Return dunkel
+    End Function
+
+    <Fact>
+    Public Sub Terminliste_KalenderDrucktTagUndRessource()
+        Dim tag As New Date(2031, 6, 2)
+        Termin("Kontrolle Becker", tag.AddHours(10), 30, "-1")
+
+        ' The grid menus' list print (Terminliste > Drucken/Vorschau, also from contrTerminGrid):
+        ' PrintMode 0 prints the clicked resource on PrintDatVon..PrintDatBis through PrintDocument1.
+        ' The form reads its art from the program folder.
+        Dim haken As String = CStr(Rufe("ModuleGlobal", "getAppPath")) & "haken.jpg"
+        IO.File.Copy(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "haken.jpg"), haken, True)
+        Using kalender As New IxnoVan.FormKalenderV2
+            Dim art As BindingFlags = BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public
+            Dim typ As Type = GetType(IxnoVan.FormKalenderV2)
+            kalender.ClickedRess = CType(Rufe("ModuleRessourcen", "getRessourceZuID", 1), IxnoVan.ClassRessource)
+            kalender.ClickedGrid = New IxnoVan.Class_Termin_Grid
+            typ.GetField("PrintMode", art).SetValue(kalender, 0)
+            typ.GetField("PrintDatVon", art).SetValue(kalender, tag)
+            typ.GetField("PrintDatBis", art).SetValue(kalender, tag)
+            Dim liste As PrintDocument = CType(typ.GetProperty("PrintDocument1", art).GetValue(kalender), PrintDocument)
+            Dim vorschau As New PreviewPrintController
+            liste.PrintController = vorschau
+            liste.Print()
+            Assert.True(DunklePunkte(vorschau) > 100, "Terminliste ohne Text")
+        End Using
+        IO.File.Delete(haken)
+    End Sub
+
+    <Fact>
+    Public Sub Terminzettel_DrucktDieTermineDesPatienten()
+        Dim tag As New Date(2031, 5, 12)
+        Dim ids As ArrayList = CType(GetType(IxnoVan.ClassTermin).Assembly.GetType("IxnoVan.ModuleGlobal", True).GetField("alleAktuellenTermineEinesPatienten").GetValue(Nothing), ArrayList)
+        ids.Clear()
+        ids.Add(Termin("Kontrolle", tag.AddHours(8), 30, "4711"))
+        ids.Add(Termin("Nachsorge", tag.AddDays(7).AddHours(8), 30, "4711"))
+
+        ' Datei > Drucken > Terminzettel: FormTerminsuche with the patient's current appointments.
+        Using suche As New IxnoVan.FormTerminsuche
+            Dim art As BindingFlags = BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public
+            GetType(IxnoVan.FormTerminsuche).GetMethod("initTermineWithPatDates", art).Invoke(suche, Nothing)
+            Dim zettel As PrintDocument = CType(GetType(IxnoVan.FormTerminsuche).GetProperty("pd_Terminzettel", art).GetValue(suche), PrintDocument)
+            Dim vorschau As New PreviewPrintController
+            zettel.PrintController = vorschau
+            zettel.Print()
+
+            Assert.True(DunklePunkte(vorschau) > 100, "Terminzettel ohne Text")
+            ' The slip's resource column names the appointment's resource.
+            Dim t As IxnoVan.ClassTermin = CType(Rufe("ModuleDatenbank", "DBGetTerminZuID", ids(0), Nothing, False), IxnoVan.ClassTermin)
+            Dim ressourcen As String = CStr(GetType(IxnoVan.FormTerminsuche).GetMethod("GetPrintRessourcenZuTermin", art).Invoke(suche, {t}))
+            Assert.Contains(CType(Rufe("ModuleRessourcen", "getRessourceZuID", 1), IxnoVan.ClassRessource).getName, ressourcen)
+        End Using
+        ids.Clear()
+    End Sub
+
+End Class
