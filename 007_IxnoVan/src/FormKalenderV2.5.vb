@@ -10,6 +10,7 @@ Partial Public Class FormKalenderV2
     Private Sub FormKalenderV2_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
 
         FormLoad()
+        StartLog()
 
         AddLog("FormShown")
 
@@ -460,6 +461,7 @@ Partial Public Class FormKalenderV2
                 ' The database is stopped only after all layout values have been copied into
                 ' MySettings.
                 DBStop()
+                StopLog()
 
             End If
         End With

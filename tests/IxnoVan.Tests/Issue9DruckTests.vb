@@ -60,6 +60,32 @@ Public Class Issue9DruckTests
     End Sub
 
     <Fact>
+    Public Sub Terminsuche_MitUhrzeitNurTermineImZeitfenster()
+        Dim wort As String = "Zeit" & Guid.NewGuid().ToString("N").Substring(0, 6)
+        Dim tag As New Date(2031, 3, 12)
+        Termin(wort & " frueh", tag.AddHours(7).AddMinutes(45), 30, "-1")
+        Dim drin As Integer = Termin(wort & " drin", tag.AddHours(9), 30, "-1")
+
+        ' "consider time?" 08:00 till 10:00: the search keeps only what lies inside that window.
+        Using suche As New IxnoVan.FormTerminsuche
+            Dim art As BindingFlags = BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public
+            Dim typ As Type = GetType(IxnoVan.FormTerminsuche)
+            typ.GetMethod("initPnlResCheckBoxen", art).Invoke(suche, Nothing)
+            typ.GetMethod("initZeiten", art).Invoke(suche, {CDate("00:00"), CDate("23:59"), 5})
+            typ.GetMethod("updateCheckedResList", art).Invoke(suche, Nothing)
+            CType(typ.GetProperty("cbx_mitUhrzeit", art).GetValue(suche), Windows.Forms.CheckBox).Checked = True
+            CType(typ.GetProperty("cmb_beginn", art).GetValue(suche), Windows.Forms.ComboBox).SelectedItem = "08:00"
+            CType(typ.GetProperty("cmb_ende", art).GetValue(suche), Windows.Forms.ComboBox).SelectedItem = "10:00"
+
+            Dim treffer As ArrayList = CType(Rufe("ModuleDatenbank", "DBGetTermineZuInhaltUndDatumsintervall", wort, tag, tag, True), ArrayList)
+            Assert.Equal(2, treffer.Count)
+            Dim gefiltert As ArrayList = CType(typ.GetMethod("filterTermine", art).Invoke(suche, {treffer}), ArrayList)
+            Assert.Single(gefiltert)
+            Assert.Equal(drin, CType(gefiltert(0), IxnoVan.ClassTermin).getID)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub Terminliste_DruckzeilenEinesTagesUndKopf()
         Dim tag As New Date(2031, 4, 7)
         Termin("Zahnreinigung Schulz", tag.AddHours(11), 30, "-1")
@@ -107,6 +133,7 @@ Public Class Issue9DruckTests
     Public Sub Terminliste_KalenderDrucktTagUndRessource()
         Dim tag As New Date(2031, 6, 2)
         Termin("Kontrolle Becker", tag.AddHours(10), 30, "-1")
+        Termin("Zahnreinigung Schulz", tag.AddHours(11), 30, "-1")
 
         ' The grid menus' list print (Terminliste > Drucken/Vorschau, also from contrTerminGrid):
         ' PrintMode 0 prints the clicked resource on PrintDatVon..PrintDatBis through PrintDocument1.
