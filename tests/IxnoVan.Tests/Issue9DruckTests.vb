@@ -10,6 +10,10 @@ Imports Xunit
 ''' </summary>
 <Collection("Datenbank")>
 Public Class Issue9DruckTests
+    Implements IDisposable
+
+    ' The appointments a test made; they are removed afterwards, other tests expect an empty Tbl_Termine.
+    Private ReadOnly Angelegt As New List(Of Integer)
 
     Private Shared Function Rufe(ByVal modul As String, ByVal methode As String, ByVal ParamArray args() As Object) As Object
         Return DatenbankFixture.Rufe(modul, methode, args)
@@ -20,8 +24,22 @@ Public Class Issue9DruckTests
         Rufe("ModuleRessourcen", "initRessourcen")
     End Sub
 
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Using con As MySqlConnection = DatenbankFixture.Verbindung()
+            con.ChangeDatabase("ixnovan_test")
+            For Each id As Integer In Angelegt
+                For Each tabelle As String In {"Tbl_TermineRessourcen", "Tbl_TerminePrimaryRessourcen", "Tbl_Termine"}
+                    Using cmd As New MySqlCommand("DELETE FROM " & tabelle & " WHERE termin_id = @id", con)
+                        cmd.Parameters.AddWithValue("@id", id)
+                        cmd.ExecuteNonQuery()
+                    End Using
+                Next
+            Next
+        End Using
+    End Sub
+
     ' An appointment on resource 1 (the seeded "Nicht zugeordnete Termine"), as FormTermin stores it.
-    Private Shared Function Termin(ByVal inhalt As String, ByVal von As Date, ByVal minuten As Integer, ByVal patNr As String) As Integer
+    Private Function Termin(ByVal inhalt As String, ByVal von As Date, ByVal minuten As Integer, ByVal patNr As String) As Integer
         Using con As MySqlConnection = DatenbankFixture.Verbindung()
             con.ChangeDatabase("ixnovan_test")
             Using cmd As New MySqlCommand("INSERT INTO Tbl_Termine (datumVon, datumBis, inhalt, farbe, erledigt, erinnern, erinnernZeit, wiederErinnernZeit, serie, pat_nr_ais, pat_name_text, PrivatPat, PriRessourcen, Ressourcen) " &
@@ -32,6 +50,7 @@ Public Class Issue9DruckTests
                 cmd.Parameters.AddWithValue("@pat", patNr)
                 cmd.Parameters.AddWithValue("@name", "Muster, Max")
                 Dim id As Integer = CInt(cmd.ExecuteScalar())
+                Angelegt.Add(id)
                 For Each tabelle As String In {"Tbl_TermineRessourcen", "Tbl_TerminePrimaryRessourcen"}
                     Using rel As New MySqlCommand("INSERT INTO " & tabelle & " (termin_id, ressource_id) VALUES (@id, 1)", con)
                         rel.Parameters.AddWithValue("@id", id)
