@@ -12,6 +12,7 @@ Partial Public Class FormKalenderV2
         FormLoad()
         ' FormLoad closes the form after /DBADMIN, /BACKUP or a failed settings check; the start stops there.
         If IsDisposed Then Exit Sub
+        StartLog()
 
         AddLog("FormShown")
 
@@ -462,6 +463,7 @@ Partial Public Class FormKalenderV2
                 ' The database is stopped only after all layout values have been copied into
                 ' MySettings.
                 DBStop()
+                StopLog()
 
             End If
         End With
