@@ -262,7 +262,7 @@ Partial Public Class FormKalenderV2
     ''' Microsoft.VisualBasic.Collection counts from 1, so the first entry is Item(1) and Item(0)
     ''' throws. Inside this class the bare name Stack means this field.
     ''' </summary>
-    Public Stack As Collection
+    Public Stack As New Collection
     Public ThreadUhrzeit As Threading.Thread
     Public Uhr_AddOn_Running As Boolean
 
