@@ -192,6 +192,8 @@ Partial Module ModuleDatenbank
                                 SerientermineDaten.LastChange = reader.GetDateTime(reader.GetOrdinal("LastChange"))
                             Catch ex As Exception
                             End Try
+                            SerientermineDaten.txtPriRess = reader.GetString(reader.GetOrdinal("PriRessourcen"))
+                            SerientermineDaten.txtRess = reader.GetString(reader.GetOrdinal("Ressourcen"))
                         Catch ex As Exception
                         End Try
                         termine.Add(SerientermineDaten)
@@ -286,6 +288,8 @@ Partial Module ModuleDatenbank
                             SerientermineDaten.LastChange = reader.GetDateTime(reader.GetOrdinal("LastChange"))
                         Catch ex As Exception
                         End Try
+                        SerientermineDaten.txtPriRess = reader.GetString(reader.GetOrdinal("PriRessourcen"))
+                        SerientermineDaten.txtRess = reader.GetString(reader.GetOrdinal("Ressourcen"))
 
                     Catch ex As Exception
                     End Try
@@ -329,9 +333,9 @@ Partial Module ModuleDatenbank
                         terminDaten = termine(i)
                         Try
 
-                            ' The loops above never assign txtPriRess or txtRess for series rows.
-                            ' A Nothing string also equals "" in this comparison. Such entries
-                            ' therefore take the queried resource as their only primary resource.
+                            ' A row whose PriRessourcen could not be read keeps Nothing, which
+                            ' also equals "" in this comparison. Such entries therefore take the
+                            ' queried resource as their only primary resource.
                             If terminDaten.txtPriRess = "" Then
                                 terminDaten.txtPriRess = resID
                             End If
