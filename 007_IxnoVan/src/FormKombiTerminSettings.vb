@@ -26,4 +26,25 @@ Public Class FormKombiTerminSettings
     MyRessourceCollection = RessList
   End Sub
   
+  Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
+    ' Adds one combined appointment to the calculated list: it starts num_Stunden hours and
+    ' num_Minuten minutes after dt_Start, carries the Bezeichnung and offers the checked resources.
+    ' The offset, length and Zusatztext go to Kombi.ini, which FormTermin's combined-appointment
+    ' group reads (GetKombiSettings).
+    Dim item As New uc_KombiTerminItem
+    item.AfterMinute = CInt(num_Stunden.Value * 60 + num_Minuten.Value)
+    item.dtPick_StartDatum.Value = dt_Start.Value.AddMinutes(item.AfterMinute)
+    item.txt_KombiTerminText.Text = TextBox2.Text
+    For Each checkedItem As ListViewItem In ListView_Ressourcen.CheckedItems
+      item.combo_KombiTerminRess.Items.Add(checkedItem.Text)
+    Next
+    If item.combo_KombiTerminRess.Items.Count > 0 Then item.combo_KombiTerminRess.SelectedIndex = 0
+    flow_KombiTermine.Controls.Add(item)
+
+    Dim KombiIni As String = System.Windows.Forms.Application.StartupPath & "\Kombi.ini"
+    ModINI.IniWriteString("Main", "Std", num_Stunden.Value.ToString, KombiIni)
+    ModINI.IniWriteString("Main", "Min", num_Minuten.Value.ToString, KombiIni)
+    ModINI.IniWriteString("Main", "Len", item.num_Minute.Value.ToString, KombiIni)
+    ModINI.IniWriteString("Main", "Text", TextBox1.Text, KombiIni)
+  End Sub
 End Class
