@@ -1,0 +1,361 @@
+Imports System.IO
+Imports System.Reflection
+Imports System.Windows.Forms
+Imports MySql.Data.MySqlClient
+Imports Xunit
+Imports IxnoVan
+
+''' <summary>
+''' Appointments through the program's own code against the test database (DatenbankFixture): saving
+''' and the redraw after it, the grid menu's copy, paste and done/open, series, combined
+''' appointments, the input list, reminders; then the rules they rest on (overlap, demo limit,
+''' series end). Appointments a test adds are removed again afterwards.
+''' </summary>
+<Collection("Datenbank")>
+Public Class Issue9TerminTests
+    Implements IDisposable
+
+    Private Shared ReadOnly Programm As Assembly = GetType(ClassTermin).Assembly
+    Private Const Alle As BindingFlags = BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.Instance Or BindingFlags.Static
+    Private ReadOnly LetzteID As Integer
+    Private ReadOnly Kopiert As New List(Of String)
+
+    Public Sub New()
+        Assert.True(CBool(DatenbankFixture.Rufe("ModuleDatenbank", "DBStart", False, "")))
+        Setze("lic", New SolvaNex.Class_Licence(""))
+        Setze("MySettings", New Class_Settings)
+        Rufe("ModuleRessourcen", "initRessourcen")
+        LetzteID = Zahl("SELECT IFNULL(max(termin_id), 0) FROM Tbl_Termine")
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        For Each datei As String In Kopiert
+            If File.Exists(datei) Then File.Delete(datei) Else Directory.Delete(datei)
+        Next
+        For Each tabelle As String In {"Tbl_TermineRessourcen", "Tbl_TerminePrimaryRessourcen", "Tbl_Termine"}
+            Zahl("DELETE FROM " & tabelle & " WHERE termin_id > @p0; SELECT 0", LetzteID)
+        Next
+    End Sub
+
+    ''' <summary>Art the forms load from the program folder, copied there for the test and removed afterwards.</summary>
+    Private Sub Bereitstellen(ByVal ParamArray dateien() As String)
+        Dim basis As String = AppDomain.CurrentDomain.BaseDirectory
+        For Each datei As String In dateien
+            Dim quelle As String = Path.Combine(basis, datei)
+            For Each q As String In If(Directory.Exists(quelle), Directory.GetFiles(quelle), {quelle})
+                Dim ziel As String = CStr(Rufe("ModuleGlobal", "getAppPath")) & q.Substring(basis.Length)
+                If File.Exists(ziel) Then Continue For
+                If Not Directory.Exists(Path.GetDirectoryName(ziel)) Then
+                    Directory.CreateDirectory(Path.GetDirectoryName(ziel))
+                    Kopiert.Add(Path.GetDirectoryName(ziel))
+                End If
+                File.Copy(q, ziel)
+                Kopiert.Insert(0, ziel)
+            Next
+        Next
+    End Sub
+
+    ''' <summary>The calendar window; it draws the done mark (haken.jpg) from the program folder.</summary>
+    Private Function NeuerKalender() As FormKalenderV2
+        Bereitstellen("haken.jpg")
+        Return New FormKalenderV2
+    End Function
+
+    Private Shared Sub Setze(ByVal feld As String, ByVal wert As Object)
+        Programm.GetType("IxnoVan.ModuleGlobal", True).GetField(feld).SetValue(Nothing, wert)
+    End Sub
+
+    ''' <summary>A method of a module (Friend) or of an object, also a private one.</summary>
+    Private Shared Function Rufe(ByVal ziel As Object, ByVal methode As String, ByVal ParamArray args() As Object) As Object
+        Dim t As Type = If(TypeOf ziel Is String, Programm.GetType("IxnoVan." & CStr(ziel), True), ziel.GetType)
+        Dim passend As MethodInfo = Nothing
+        For Each m As MethodInfo In t.GetMethods(Alle)
+            If m.Name <> methode OrElse m.GetParameters.Length <> args.Length Then Continue For
+            ' Among overloads the one taking the first argument's own type wins.
+            If passend Is Nothing OrElse (args.Length > 0 AndAlso args(0) IsNot Nothing AndAlso m.GetParameters(0).ParameterType Is args(0).GetType) Then passend = m
+        Next
+        If passend Is Nothing Then Throw New MissingMethodException(t.Name, methode)
+        Return passend.Invoke(If(TypeOf ziel Is String, Nothing, ziel), args)
+    End Function
+
+    ''' <summary>A control or field of a form (the designer's controls are Friend).</summary>
+    Private Shared Function Teil(ByVal form As Object, ByVal name As String) As Object
+        Dim p As PropertyInfo = form.GetType.GetProperty(name, Alle)
+        If p IsNot Nothing Then Return p.GetValue(form, Nothing)
+        Return form.GetType.GetField(name, Alle).GetValue(form)
+    End Function
+
+    Private Shared Sub Klick(ByVal form As Object, ByVal handler As String)
+        Rufe(form, handler, Nothing, EventArgs.Empty)
+    End Sub
+
+    Private Shared Function Zahl(ByVal sql As String, ByVal ParamArray werte() As Object) As Integer
+        Using con As MySqlConnection = DatenbankFixture.Verbindung()
+            con.ChangeDatabase("ixnovan_test")
+            Using cmd As New MySqlCommand(sql, con)
+                For i As Integer = 0 To werte.Length - 1
+                    cmd.Parameters.AddWithValue("@p" & i, werte(i))
+                Next
+                Return CInt(cmd.ExecuteScalar())
+            End Using
+        End Using
+    End Function
+
+    Private Shared Function Termin(ByVal von As Date, ByVal minuten As Integer, ByVal text As String) As ClassTermin
+        Dim t As New ClassTermin
+        t.setDatumVon(von)
+        t.setDatumBis(von.AddMinutes(minuten))
+        t.setText(text)
+        t.addPrimaryRessource(1)
+        t.addRessource(1)
+        Return t
+    End Function
+
+    Private Shared Function Speichern(ByVal t As ClassTermin) As Boolean
+        Return CBool(Rufe("ModuleDatenbank", "DBSetTermin", t, False))
+    End Function
+
+    ''' <summary>What the grid of resource 1 on that day draws (thr_RefreshGridsByIndex reads it so).</summary>
+    Private Shared Function ImGrid(ByVal tag As Date) As ClassTerminCollection
+        Dim grid As New Class_Termin_Grid
+        grid.RessourceID = 1
+        grid.Datum = tag.Date
+        Return CType(Rufe("ModuleGlobal", "GetTerminezuRessourceUndDatum", grid), ClassTerminCollection)
+    End Function
+
+    Private Shared Function Mit(ByVal termine As ClassTerminCollection, ByVal text As String) As ClassTermin
+        For Each t As ClassTermin In termine
+            If t.getText = text Then Return t
+        Next
+        Return Nothing
+    End Function
+
+    ''' <summary>Weekly on Monday and Tuesday from 14 December 2026, 13:30 to 14:00, four dates.</summary>
+    Private Shared Function Serie() As ClassSerienTermin
+        Dim s As New ClassSerienTermin
+        s.setDatumVon(New Date(2026, 12, 14, 13, 30, 0))
+        s.setDatumBis(New Date(9998, 12, 31, 14, 0, 0))
+        s.setText("T9 Serie")
+        s.setMuster(ClassSerienTermin.musterwerte.woechentlich)
+        s.setSchrittweite(1)
+        s.setzeMontag()
+        s.setzeDienstag()
+        s.setEnde(ClassSerienTermin.endewerte.anzahl)
+        s.setAnzahl(4)
+        s.addPrimaryRessource(1)
+        s.addRessource(1)
+        Return s
+    End Function
+
+    <Fact>
+    Public Sub NeuerTermin_WirdGespeichertUndSofortNeuGezeichnet()
+        Dim tag As Date = Date.Today.AddDays(40)
+        Assert.True(Speichern(Termin(tag.AddHours(9), 30, "T9 Neu")))
+        Assert.Equal(1, Zahl("SELECT count(*) FROM Tbl_Termine t JOIN Tbl_TermineRessourcen r ON r.termin_id = t.termin_id " &
+                             "JOIN Tbl_TerminePrimaryRessourcen p ON p.termin_id = t.termin_id WHERE t.inhalt = 'T9 Neu' AND r.ressource_id = 1 AND p.ressource_id = 1"))
+        Assert.NotNull(Mit(ImGrid(tag), "T9 Neu"))
+
+        ' After OK the calendar queues its current page for the redraw.
+        Using kalender As FormKalenderV2 = NeuerKalender()
+            Rufe(kalender, "Stack_setNextIndex", 2)
+            Assert.Equal(2, CInt(Rufe(kalender, "Stack_getNextIndex")))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Gridmenue_KopierenEinfuegenUndErledigt()
+        Dim tag As Date = Date.Today.AddDays(41)
+        Dim original As ClassTermin = Termin(tag.AddHours(10), 45, "T9 Kopie")
+        Assert.True(Speichern(original))
+
+        Using kalender As FormKalenderV2 = NeuerKalender()
+            kalender.ClickedTermin = original
+            Klick(kalender, "TerminKopierenToolStripMenuItem_Click")
+            ' Copying also lists it in the start menu, from where it can be pasted again.
+            Dim eintrag As Object = Teil(kalender, "StartMenue").GetType.GetProperty("DocumentItems").GetValue(Teil(kalender, "StartMenue"), Nothing)
+            Assert.Equal(1, CInt(eintrag.GetType.GetProperty("Count").GetValue(eintrag, Nothing)))
+
+            kalender.GetType.GetField("ClickedDate", Alle).SetValue(kalender, tag.AddHours(14))
+            kalender.ClickedRess = CType(Rufe("ModuleDatenbank", "DBGetRessourceZuID", 1), ClassRessource)
+            Klick(kalender, "TerminEinfügenToolStripMenuItem_Click")
+            Dim eingefuegt As ClassTermin = Nothing
+            For Each t As ClassTermin In ImGrid(tag)
+                If t.getText = "T9 Kopie" AndAlso t.getID <> original.getID Then eingefuegt = t
+            Next
+            Assert.Equal(tag.AddHours(14), eingefuegt.getDatumVon)
+            Assert.Equal(tag.AddHours(14.75), eingefuegt.getDatumBis)
+
+            kalender.ClickedTermin = original
+            Klick(kalender, "UmschaltenErledigtOffenToolStripMenuItem_Click")
+            Assert.Equal(1, Zahl("SELECT erledigt FROM Tbl_Termine WHERE termin_id = @p0", original.getID))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Serie_WirdMitIhrenRessourcenGeladenUndAnIhrenTagenGezeigt()
+        Assert.True(CBool(Rufe("ModuleDatenbank", "DBSetTermin", Serie(), False)))
+
+        Dim dienstag As Date = New Date(2026, 12, 22)
+        Dim geladen As ClassSerienTermin = CType(Mit(ImGrid(dienstag), "T9 Serie"), ClassSerienTermin)
+        ' The grid draws a series in the colour of its resource, so it needs its resources.
+        Assert.Equal(1, geladen.countRessourcen)
+        Assert.True(geladen.isPrimary)
+        Assert.True(geladen.achherrje(dienstag))
+        Assert.False(geladen.achherrje(dienstag.AddDays(1)))
+    End Sub
+
+    <Fact>
+    Public Sub Serienende_NachAnzahlUndNachDatum()
+        Dim woechentlich As ClassSerienTermin = Serie()
+        For Each tag As Integer In {14, 15, 21, 22}
+            Assert.True(woechentlich.achherrje(New Date(2026, 12, tag)), "Dezember " & tag)
+        Next
+        Assert.False(woechentlich.achherrje(New Date(2026, 12, 16)))
+        Assert.False(woechentlich.achherrje(New Date(2026, 12, 28)))
+
+        Dim taeglich As New ClassSerienTermin
+        taeglich.setDatumVon(New Date(2026, 12, 16, 15, 0, 0))
+        taeglich.setDatumBis(New Date(2026, 12, 18, 15, 30, 0))
+        taeglich.setMuster(ClassSerienTermin.musterwerte.taeglich)
+        taeglich.setSchrittweite(1)
+        taeglich.setEnde(ClassSerienTermin.endewerte.datum)
+        Assert.False(taeglich.achherrje(New Date(2026, 12, 15)))
+        Assert.True(taeglich.achherrje(New Date(2026, 12, 18)))
+        Assert.False(taeglich.achherrje(New Date(2026, 12, 19)))
+    End Sub
+
+    <Fact>
+    Public Sub Kombitermin_AddRechnetDenStartUndMerktDieWerte()
+        Dim benutzer As New ClassUser
+        Assert.True(benutzer.Anmelden("admin", "admin"))
+        Setze("MyUser", benutzer)
+        Dim ini As String = Application.StartupPath & "\Kombi.ini"
+        Using form As New FormKombiTerminSettings
+            form.Show()
+            CType(Teil(form, "num_Stunden"), NumericUpDown).Value = 1
+            CType(Teil(form, "num_Minuten"), NumericUpDown).Value = 30
+            CType(Teil(form, "dt_Start"), DateTimePicker).Value = New Date(2026, 12, 14, 9, 0, 0)
+            CType(Teil(form, "TextBox1"), TextBox).Text = "Nachkontrolle"
+            CType(Teil(form, "TextBox2"), TextBox).Text = "Labor"
+            CType(Teil(form, "ListView_Ressourcen"), ListView).Items(0).Checked = True
+            CType(Teil(form, "Button1"), Button).PerformClick()
+
+            Dim liste As FlowLayoutPanel = CType(Teil(form, "flow_KombiTermine"), FlowLayoutPanel)
+            Dim item As uc_KombiTerminItem = CType(liste.Controls(0), uc_KombiTerminItem)
+            Assert.Equal(90, item.AfterMinute)
+            Assert.Equal(New Date(2026, 12, 14, 10, 30, 0), CType(Teil(item, "dtPick_StartDatum"), DateTimePicker).Value)
+            Assert.Equal("Labor", CType(Teil(item, "txt_KombiTerminText"), TextBox).Text)
+            Assert.Equal("Nicht zugeordnete Termine", CType(Teil(item, "combo_KombiTerminRess"), ComboBox).Text)
+        End Using
+        ' FormTermin's combined-appointment group starts with these values.
+        Assert.Equal("1", Rufe("ModINI", "IniReadString", "Main", "Std", ini))
+        Assert.Equal("30", Rufe("ModINI", "IniReadString", "Main", "Min", ini))
+        Assert.Equal("Nachkontrolle", Rufe("ModINI", "IniReadString", "Main", "Text", ini))
+        File.Delete(Path.Combine(Application.StartupPath, "Kombi.ini"))
+    End Sub
+
+    <Fact>
+    Public Sub Eingabeliste_AusFormListenWirdInDerTermineingabeAngeboten()
+        Setze("lokaleEingabeliste", True)
+        Dim datei As String = CStr(Rufe("ModuleGlobal", "getAppPath")) & "Eingabeliste.ini"
+        Using form As New FormListen
+            form.Show()
+            CType(Teil(form, "txt_Text"), TextBox).Text = "Kontrolle"
+            CType(Teil(form, "num_Dauer"), NumericUpDown).Value = 20
+            CType(Teil(form, "btn_Neu"), Button).PerformClick()
+            CType(Teil(form, "btn_ok"), Button).PerformClick()
+        End Using
+
+        ' FormTermin fills its list (cmb_eintrag) so.
+        Dim angebot As New ComboBox
+        Rufe("ModuleEingabeliste", "initEingabeliste", angebot)
+        File.Delete(datei)
+        Dim eintrag As ClassEingabelisteItem = CType(angebot.Items(0), ClassEingabelisteItem)
+        Assert.Equal(1, angebot.Items.Count)
+        Assert.Equal("Kontrolle", eintrag.Text)
+        Assert.Equal("20", eintrag.Dauer)
+        Assert.Equal(-1, eintrag.Farbe)
+    End Sub
+
+    <Fact>
+    Public Sub Erinnerung_NurImErinnerungsfensterUndWiedererinnernWirdGespeichert()
+        Dim jetzt As Date = Date.Now
+        jetzt = New Date(jetzt.Year, jetzt.Month, jetzt.Day, jetzt.Hour, jetzt.Minute, 0) ' the database keeps whole seconds
+        If jetzt.AddMinutes(35).Date <> jetzt.Date Then Return ' the reminder list holds today's appointments only
+        Dim bald As ClassTermin = Termin(jetzt.AddMinutes(10), 15, "T9 Erinnern bald")
+        Dim spaeter As ClassTermin = Termin(jetzt.AddMinutes(30), 15, "T9 Erinnern später")
+        For Each t As ClassTermin In {bald, spaeter}
+            t.setReminder(True)
+            t.setErinnernZeit(15)
+            Assert.True(Speichern(t))
+        Next
+        Dim liste As FieldInfo = Programm.GetType("IxnoVan.Module_CompleteAppList", True).GetField("colAlleTermine_pub")
+        Dim termine As New ClassTerminCollection
+        termine.Add(bald)
+        termine.Add(spaeter)
+        liste.SetValue(Nothing, termine)
+        ' The borderless reminder window draws its frame from Styles.
+        Bereitstellen("Styles")
+        Try
+            Using kalender As FormKalenderV2 = NeuerKalender()
+                Klick(kalender, "TimerErinnern_Tick")
+            End Using
+            Assert.True(CBool(Rufe("ModuleGlobal", "isOpen", bald.getID)))
+            Assert.False(CBool(Rufe("ModuleGlobal", "isOpen", spaeter.getID)))
+
+            Dim fenster As FormErinnern = Application.OpenForms.OfType(Of FormErinnern)().Single()
+            CType(Teil(fenster, "cbx_wiederErinnern"), CheckBox).Checked = True
+            CType(Teil(fenster, "cmb_erinnern"), ComboBox).SelectedIndex = 1
+            CType(Teil(fenster, "btn_ok"), Button).PerformClick()
+            Assert.Equal(10, Zahl("SELECT wiederErinnernZeit FROM Tbl_Termine WHERE termin_id = @p0", bald.getID))
+            Assert.False(CBool(Rufe("ModuleGlobal", "isOpen", bald.getID)))
+        Finally
+            liste.SetValue(Nothing, New ClassTerminCollection)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub Ueberschneidung_MitDenGespeichertenTerminenDerRessource()
+        Dim tag As Date = Date.Today.AddDays(42)
+        Assert.True(Speichern(Termin(tag.AddHours(10), 60, "T9 Block")))
+        Dim taeglich As New ClassSerienTermin
+        taeglich.setDatumVon(tag.AddDays(-1).AddHours(12))
+        taeglich.setDatumBis(tag.AddDays(5).AddHours(13))
+        taeglich.setText("T9 Mittag")
+        taeglich.setMuster(ClassSerienTermin.musterwerte.taeglich)
+        taeglich.setSchrittweite(1)
+        taeglich.setEnde(ClassSerienTermin.endewerte.datum)
+        taeglich.addPrimaryRessource(1)
+        taeglich.addRessource(1)
+        Assert.True(CBool(Rufe("ModuleDatenbank", "DBSetTermin", taeglich, False)))
+
+        ' FormTermin's OK asks this for every checked resource.
+        Assert.True(CBool(Rufe("ModuleGlobal", "isAppointmentOverlapping", Termin(tag.AddHours(10.5), 30, "neu"), 1)))
+        Assert.False(CBool(Rufe("ModuleGlobal", "isAppointmentOverlapping", Termin(tag.AddHours(11), 30, "neu"), 1)))
+        ' Stored series are not compared.
+        Assert.False(CBool(Rufe("ModuleGlobal", "isAppointmentOverlapping", Termin(tag.AddHours(12.25), 15, "neu"), 1)))
+    End Sub
+
+    <Fact>
+    Public Sub Demoversion_TermineBisZurGrenze()
+        ' Without a licence the program is a demo; its limit is LIC_DemoAppsMax appointments.
+        Dim lizenz As SolvaNex.Class_Licence = CType(Programm.GetType("IxnoVan.ModuleGlobal", True).GetField("lic").GetValue(Nothing), SolvaNex.Class_Licence)
+        Assert.True(lizenz.isDemo)
+        Dim grenze As Integer = CInt(Programm.GetType("IxnoVan.ModuleGlobal", True).GetField("LIC_DemoAppsMax").GetValue(Nothing))
+        Assert.Equal(300, grenze)
+
+        ' Fill up to one below the limit; the last allowed appointment is still saved.
+        Dim fehlend As Integer = grenze - 1 - Zahl("SELECT count(*) FROM Tbl_Termine")
+        Dim werte As New List(Of String)
+        For i As Integer = 1 To fehlend
+            werte.Add("('2030-01-01 08:00:00', '2030-01-01 08:15:00', 'T9 Demo', -1, 0, 0, 0, 0, 0, -1, '', 0)")
+        Next
+        If werte.Count > 0 Then
+            Zahl("INSERT INTO Tbl_Termine (datumVon, datumBis, inhalt, farbe, erledigt, erinnern, erinnernZeit, wiederErinnernZeit, serie, pat_nr_ais, pat_name_text, PrivatPat) VALUES " &
+                 String.Join(", ", werte) & "; SELECT 0")
+        End If
+        Assert.True(Speichern(Termin(New Date(2030, 1, 2, 9, 0, 0), 15, "T9 Letzter")))
+        Assert.Equal(grenze, CInt(Rufe("ModuleDatenbank", "DBGetAnzahlTermine", New Object() {Nothing})))
+    End Sub
+
+End Class
