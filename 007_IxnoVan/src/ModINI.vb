@@ -14,9 +14,11 @@ Module ModINI
     ByVal nSize As Int32, ByVal lpFileName As String) As Int32
 
     'Speichert einen String in der INI datei in Section "Sektion" in "Titel"
+    ' Section, key and value go in as plain ANSI strings (LPStr): Mono cannot copy a Nothing back from
+    ' VB's default by-reference string marshalling, which the delete functions below pass.
     Private Declare Function WritePrivateProfileString Lib "kernel32" Alias _
-    "WritePrivateProfileStringA" (ByVal lpApplicationName As String, _
-    ByVal lpKeyName As String, ByVal lpString As String, _
+    "WritePrivateProfileStringA" (<System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.LPStr)> ByVal lpApplicationName As String, _
+    <System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.LPStr)> ByVal lpKeyName As String, <System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.LPStr)> ByVal lpString As String, _
     ByVal lpFileName As String) As Long
 
     Public Function IniWriteString(ByVal Sektion As String, ByVal Titel As String, ByVal Inhalt As String, ByVal Datei As String) As Long
