@@ -182,19 +182,23 @@ Partial Public Class FormKalenderV2
 
             MessageBox.Show("Der Standardfilter kann nicht gelöscht werden")
         Else
+            ' The name is kept and "Standard" selected first: Mono empties the text and selects nothing
+            ' when the selected entry is removed, which would load the view named "".
+            Dim AnsName As String = ToolStrip_combo_Ansicht.Text
+            ToolStrip_combo_Ansicht.SelectedIndex = 0
             ' The loop runs backwards so RemoveAt does not shift items not yet visited. Every
             ' entry with the same text is removed.
             For t As Int32 = ToolStrip_combo_Ansicht.Items.Count - 1 To 0 Step -1
-                If ToolStrip_combo_Ansicht.Items(t) = ToolStrip_combo_Ansicht.Text Then
+                If ToolStrip_combo_Ansicht.Items(t) = AnsName Then
                     ToolStrip_combo_Ansicht.Items.RemoveAt(t)
                 End If
             Next t
 
 
-            IniDeleteSektion(ToolStrip_combo_Ansicht.Text, Application.StartupPath & "\ViewSettings.ini")
+            IniDeleteSektion(AnsName, Application.StartupPath & "\ViewSettings.ini")
             ' Only the grid section for the current day count is deleted, e.g.
             ' "SettingsDays:7:Woche".
-            IniDeleteSektion("SettingsDays:" & AnzahlTageAnzeigen.ToString & ":" & ToolStrip_combo_Ansicht.Text, Application.StartupPath & "\GridSettings.ini")
+            IniDeleteSektion("SettingsDays:" & AnzahlTageAnzeigen.ToString & ":" & AnsName, Application.StartupPath & "\GridSettings.ini")
             INISaveViewList()
             ToolStrip_combo_Ansicht.SelectedIndex = 0
         End If
