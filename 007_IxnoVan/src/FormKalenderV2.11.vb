@@ -83,6 +83,7 @@ Partial Public Class FormKalenderV2
                     End If
                 Next
             Case Else
+                bmp_Start_Datum = Date.Now ' on a Monday the week starts today
                 If Date.Now.DayOfWeek <> DayOfWeek.Monday Then
                     For j As Integer = 0 To 6
                         If Date.Now.AddDays(j * -1).DayOfWeek = DayOfWeek.Monday Then
