@@ -231,7 +231,7 @@ Partial Public Class FormKalenderV2
                 Call StartScrollToNextBMP(False)
             End If
 
-            WorkerRefreshByIndex.Abort()
+            If WorkerRefreshByIndex IsNot Nothing Then WorkerRefreshByIndex.Abort()
             Aktualisieren()
 
             Threading.Thread.Sleep(100)
@@ -279,7 +279,7 @@ Partial Public Class FormKalenderV2
         ' This refresh also runs when the offset was already 0; any exception from it is
         ' discarded.
         Try
-            WorkerRefreshByIndex.Abort()
+            If WorkerRefreshByIndex IsNot Nothing Then WorkerRefreshByIndex.Abort()
             Aktualisieren()
         Catch ex As Exception
         End Try
