@@ -1,0 +1,249 @@
+Imports System.IO
+Imports System.Reflection
+Imports Xunit
+Imports IxnoVan
+
+''' <summary>
+''' Issue 9, the calendar's views: named views kept in ViewSettings.ini through ModINI (kernel32
+''' stand-in), the resources a user may show, the week view of one resource, the next free slot and
+''' the quick search, against the test database.
+''' </summary>
+<Collection("Datenbank")>
+Public Class Issue9ViewTests
+    Implements IDisposable
+
+    Private Shared ReadOnly Programm As Assembly = GetType(ClassTermin).Assembly
+    Private ReadOnly Texte As New List(Of String)
+
+    ' The appointments made here are removed again: StartTests counts an empty Tbl_Termine.
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Using con As MySql.Data.MySqlClient.MySqlConnection = DatenbankFixture.Verbindung()
+            con.ChangeDatabase("ixnovan_test")
+            For Each text As String In Texte
+                Dim cmd As New MySql.Data.MySqlClient.MySqlCommand("DELETE FROM Tbl_Termine WHERE inhalt = @p", con)
+                cmd.Parameters.AddWithValue("@p", text)
+                cmd.ExecuteNonQuery()
+            Next
+        End Using
+    End Sub
+
+    ' The modules are Friend; overloads are told apart by their number of arguments.
+    Private Shared Function Rufe(ByVal modul As String, ByVal methode As String, ByVal ParamArray args() As Object) As Object
+        For Each m As MethodInfo In Programm.GetType("IxnoVan." & modul, True).GetMethods()
+            If m.Name = methode AndAlso m.GetParameters.Length = args.Length Then Return m.Invoke(Nothing, args)
+        Next
+        Throw New MissingMethodException(modul, methode)
+    End Function
+
+    Private Shared Function NeueRessource(ByVal name As String, ByVal intervall As Integer) As ClassRessource
+        Dim r As New ClassRessource
+        r.setName(name)
+        r.setKat_ID(1)
+        r.setLevel(1)
+        r.setReihenfolge(1)
+        r.setIntervall(intervall)
+        Rufe("ModuleDatenbank", "DBInsertRessource", r)
+        Return r
+    End Function
+
+    Private Sub NeuerTermin(ByVal text As String, ByVal von As Date, ByVal minuten As Integer, ByVal resID As Integer)
+        ' Without a licence the program runs in demo mode, as here (at most LIC_DemoAppsMax appointments).
+        Programm.GetType("IxnoVan.ModuleGlobal", True).GetField("lic").SetValue(Nothing, New SolvaNex.Class_Licence(""))
+        Texte.Add(text)
+        Dim t As New ClassTermin
+        t.setDatumVon(von)
+        t.setDatumBis(von.AddMinutes(minuten))
+        t.setText(text)
+        t.addPrimaryRessource(resID)
+        t.addRessource(resID)
+        Programm.GetType("IxnoVan.ModuleDatenbank", True).GetMethod("DBSetTermin", New Type() {GetType(ClassTermin), GetType(Boolean)}).Invoke(Nothing, New Object() {t, False})
+    End Sub
+
+    Private Shared Function NaechsterFreier(ByVal resID As Integer, ByVal von As Date, ByVal bis As Date, ByVal intervall As Integer) As Date
+        Rufe("Mod_HintergrundOptik", "Update_Liste_HintergrundOptik")
+        Return CDate(Rufe("ModuleTermine", "searchDate", resID, von, bis, "08:00", "16:00", intervall, False))
+    End Function
+
+    ' The calendar form with the program's art in the program folder (getAppPath), as the program has it.
+    Private Shared Function Kalender(ByVal ordner As List(Of String)) As FormKalenderV2
+        Dim appPath As String = CStr(DatenbankFixture.Rufe("ModuleGlobal", "getAppPath"))
+        For Each name As String In {"haken.jpg", "PPlogo.jpg", "Styles"}
+            Dim quelle As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, name)
+            Dim ziel As String = Path.Combine(appPath, name)
+            If File.Exists(quelle) AndAlso Not File.Exists(ziel) Then
+                File.Copy(quelle, ziel) : ordner.Add(ziel)
+            ElseIf Directory.Exists(quelle) AndAlso Not Directory.Exists(ziel) Then
+                Directory.CreateDirectory(ziel) : ordner.Add(ziel)
+                For Each datei As String In Directory.GetFiles(quelle)
+                    File.Copy(datei, Path.Combine(ziel, Path.GetFileName(datei)))
+                Next
+            End If
+        Next
+        Return New FormKalenderV2
+    End Function
+
+    Private Shared Sub Aufraeumen(ByVal ordner As List(Of String))
+        For Each pfad As String In ordner
+            If File.Exists(pfad) Then File.Delete(pfad) Else Directory.Delete(pfad, True)
+        Next
+    End Sub
+
+    Private Shared Function Rufe(ByVal form As FormKalenderV2, ByVal methode As String) As Object
+        Return GetType(FormKalenderV2).GetMethod(methode, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).Invoke(form, Nothing)
+    End Function
+
+    ' Views day, week, month (K7/K8 buttons -> BMP_Vorbereiten): the first day shown.
+    <Fact>
+    Public Sub Views_StartOnTodayTheMondayOrTheFirstOfTheMonth()
+        Dim ordner As New List(Of String)
+        Try
+            Using kal As FormKalenderV2 = Kalender(ordner)
+                Dim montag As Date = Date.Today.AddDays(-((CInt(Date.Today.DayOfWeek) + 6) Mod 7))
+                kal.AnzahlTageAnzeigen = 31
+                Rufe(kal, "BMP_Vorbereiten")
+                Assert.Equal(New Date(Date.Today.Year, Date.Today.Month, 1), kal.bmp_Start_Datum.Date)
+                ' Week and 14 days start on this week's Monday, also when today is one.
+                kal.AnzahlTageAnzeigen = 7
+                Rufe(kal, "BMP_Vorbereiten")
+                Assert.Equal(montag, kal.bmp_Start_Datum.Date)
+                kal.AnzahlTageAnzeigen = 1
+                Rufe(kal, "BMP_Vorbereiten")
+                Assert.Equal(Date.Today, kal.bmp_Start_Datum.Date)
+            End Using
+        Finally
+            Aufraeumen(ordner)
+        End Try
+    End Sub
+
+    ' Forward / back (K8 BMP_Count_Akt_s +-1 -> BMP_NeueArrayPos): the page one step on, shown in
+    ' the side calendar.
+    <Fact>
+    Public Sub Navigation_StepShowsThePageOneStepOn()
+        Dim ordner As New List(Of String)
+        Try
+            Using kal As FormKalenderV2 = Kalender(ordner)
+                kal.AnzahlTageAnzeigen = 7
+                kal.bmp_Start_Datum = New Date(2026, 12, 14)
+                kal.BMP_PicCount = 5
+                GetType(FormKalenderV2).GetField("BMP_Count_Akt_s", BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).SetValue(kal, 1)
+                Rufe(kal, "BMP_NeueArrayPos")
+                Dim seite As System.Windows.Forms.SelectionRange = CType(GetType(FormKalenderV2).GetProperty("MonthCalendar1", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(kal), System.Windows.Forms.MonthCalendar).SelectionRange
+                Assert.Equal(New Date(2026, 12, 21), seite.Start)
+                Assert.Equal(New Date(2026, 12, 27), seite.End)
+            End Using
+        Finally
+            Aufraeumen(ordner)
+        End Try
+    End Sub
+
+    ' Save, select and delete of a named view (K16 ToolStrip_Filter): the list of names in [_Main_]
+    ' ListItems, a view's section deleted with IniDeleteSektion (a Nothing key), a key with
+    ' IniDeleteString (a Nothing value).
+    <Fact>
+    Public Sub NamedView_SavedReadBackAndDeleted()
+        Dim datei As String = Path.Combine(Path.GetTempPath(), "ViewSettings_" & Guid.NewGuid().ToString("N") & ".ini")
+        Try
+            Rufe("ModINI", "IniWriteString", "_Main_", "ListItems", "Standard,Woche2", datei)
+            Rufe("ModINI", "IniWriteString", "Woche2", "AnzahlTageAnzeigen", "7", datei)
+            Assert.Equal("Standard,Woche2", Rufe("ModINI", "IniReadString", "_Main_", "ListItems", datei))
+            Assert.Equal("7", Rufe("ModINI", "IniReadString", "Woche2", "AnzahlTageAnzeigen", datei))
+
+            Assert.NotEqual(0L, CLng(Rufe("ModINI", "IniDeleteSektion", "Woche2", datei)))
+            Assert.Equal("", Rufe("ModINI", "IniReadString", "Woche2", "AnzahlTageAnzeigen", datei))
+            Assert.Equal("Standard,Woche2", Rufe("ModINI", "IniReadString", "_Main_", "ListItems", datei))
+
+            Assert.NotEqual(0L, CLng(Rufe("ModINI", "IniDeleteString", "_Main_", "ListItems", datei)))
+            Assert.Equal("", Rufe("ModINI", "IniReadString", "_Main_", "ListItems", datei))
+        Finally
+            File.Delete(datei)
+        End Try
+    End Sub
+
+    ' Resources ticked and applied (K14): the list offers the resources the user is granted.
+    <Fact>
+    Public Sub Resources_UserSeesTheGrantedOnesOnly()
+        Assert.True(CBool(Rufe("ModuleDatenbank", "DBStart", False, "")))
+        Dim frei As ClassRessource = NeueRessource("Dr. Frei " & Guid.NewGuid().ToString("N").Substring(0, 6), 15)
+        Dim gesperrt As ClassRessource = NeueRessource("Dr. Zu " & Guid.NewGuid().ToString("N").Substring(0, 6), 15)
+        Dim benutzer As New ClassUser
+        Assert.True(benutzer.Anmelden("admin", "admin"))
+        Dim adminID As Integer = CInt(CType(Rufe("ModuleDatenbank", "DBUser_GetUserByNameAndPass", "admin", "admin"), String())(4))
+        Dim erlaubt As New ClassRessourceCollection
+        erlaubt.Add(frei)
+        Assert.True(CBool(Rufe("ModuleDatenbank", "DBUser_SetRessourcen_Update", adminID, erlaubt)))
+
+        Assert.True(benutzer.IstBerechtigtRess(frei.getID))
+        Assert.False(benutzer.IstBerechtigtRess(gesperrt.getID))
+    End Sub
+
+    ' Week view of one resource from the grid's menu (K9 ShowWeekForm): it starts on the Monday of
+    ' the clicked day's week; a Sunday belongs to the week before.
+    <Fact>
+    Public Sub WeekViewOfOneResource_StartsOnTheMondayOfTheClickedWeek()
+        Using wochen As New FormWochenanzeige
+            wochen.MyStartDatum = New Date(2026, 12, 16, 10, 0, 0)
+            Assert.Equal(New Date(2026, 12, 14, 10, 0, 0), wochen.MyStartDatum)
+            wochen.MyStartDatum = New Date(2026, 12, 20)
+            Assert.Equal(New Date(2026, 12, 14), wochen.MyStartDatum)
+            wochen.MyStartDatum = New Date(2026, 12, 21)
+            Assert.Equal(New Date(2026, 12, 21), wochen.MyStartDatum)
+        End Using
+    End Sub
+
+    ' Next free slot (K9 "Suche nach freiem Termin ab akt. Datum" -> searchFreeDate -> searchDate).
+    <Fact>
+    Public Sub NextFreeSlot_FollowsTheBookedOnes()
+        Assert.True(CBool(Rufe("ModuleDatenbank", "DBStart", False, "")))
+        Dim r As ClassRessource = NeueRessource("Dr. Slot " & Guid.NewGuid().ToString("N").Substring(0, 6), 15)
+        Dim tag As New Date(2031, 3, 4)
+        NeuerTermin("belegt 1", tag.AddHours(8), 30, r.getID)
+        NeuerTermin("belegt 2", tag.AddHours(8.5), 15, r.getID)
+
+        Assert.Equal(tag.AddHours(8.75), NaechsterFreier(r.getID, tag, tag.AddDays(1), 15))
+    End Sub
+
+    ' A day booked up to the end time moves the search to the next morning.
+    <Fact>
+    Public Sub NextFreeSlot_FullDayGoesToTheNextMorning()
+        Assert.True(CBool(Rufe("ModuleDatenbank", "DBStart", False, "")))
+        Dim r As ClassRessource = NeueRessource("Dr. Voll " & Guid.NewGuid().ToString("N").Substring(0, 6), 30)
+        Dim tag As New Date(2031, 3, 11)
+        NeuerTermin("ganzer Tag", tag.AddHours(8), 8 * 60, r.getID)
+
+        Assert.Equal(tag.AddDays(1).AddHours(8), NaechsterFreier(r.getID, tag, tag.AddDays(1), 30))
+    End Sub
+
+    ' A slot longer than a day's search hours (08:00-16:00) fits nowhere: DateTime.MinValue.
+    <Fact>
+    Public Sub NextFreeSlot_NoneInTheWindow()
+        Assert.True(CBool(Rufe("ModuleDatenbank", "DBStart", False, "")))
+        Dim r As ClassRessource = NeueRessource("Dr. Kein " & Guid.NewGuid().ToString("N").Substring(0, 6), 30)
+        Dim tag As New Date(2031, 3, 18)
+
+        Assert.Equal(Date.MinValue, NaechsterFreier(r.getID, tag, tag.AddDays(7), 9 * 60))
+    End Sub
+
+    ' Quick search F3 (Form_QuickSearch.StartSuche): the text is searched without regard to case in
+    ' the complete appointment list, hits sorted by start; "Nur Termine ab heute" drops earlier ones.
+    <Fact>
+    Public Sub QuickSearch_FindsByTextSortedAndFromToday()
+        Assert.True(CBool(Rufe("ModuleDatenbank", "DBStart", False, "")))
+        Dim r As ClassRessource = NeueRessource("Dr. Such " & Guid.NewGuid().ToString("N").Substring(0, 6), 15)
+        Dim name As String = "Suchmann" & Guid.NewGuid().ToString("N").Substring(0, 6)
+        NeuerTermin(name & " Impfung", Date.Today.AddDays(2).AddHours(9), 15, r.getID)
+        NeuerTermin(name & " Kontrolle", Date.Today.AddDays(1).AddHours(9), 15, r.getID)
+        NeuerTermin(name & " alt", Date.Today.AddDays(-3).AddHours(9), 15, r.getID)
+        NeuerTermin("Andere Person", Date.Today.AddDays(1).AddHours(10), 15, r.getID)
+        Rufe("Module_CompleteAppList", "thrRenewAppointments", New Object() {New Object() {Date.Today.AddDays(-10), 20, False}})
+
+        Dim alle As ClassTerminCollection = CType(Rufe("Module_CompleteAppList", "ComplAppList_SearchWithText", name.ToLower, Nothing), ClassTerminCollection)
+        Assert.Equal(3, alle.Count)
+        Assert.Equal(name & " alt", alle.Item(0).getText)
+        Assert.Equal(name & " Kontrolle", alle.Item(1).getText)
+
+        Dim abHeute As ClassTerminCollection = CType(Rufe("Module_CompleteAppList", "ComplAppList_SearchWithText", name, DateTime.Now), ClassTerminCollection)
+        Assert.Equal(2, abHeute.Count)
+        Assert.Equal(name & " Kontrolle", abHeute.Item(0).getText)
+    End Sub
+
+End Class
