@@ -109,7 +109,7 @@ Friend Module Module_CompleteAppList
                     ' iCountTermine counts resources, not appointments. Example: 3 of 12 resources
                     ' done gives 3 * 100 / 12 = 25. A resource with no appointments does not move
                     ' the bar.
-                    PrefetchForm.ProgressbarValue = iCountTermine * 100 / RessListe.Count
+                    PrefetchForm.Invoke(Sub() PrefetchForm.ProgressbarValue = iCountTermine * 100 / RessListe.Count)
                 End If
 
 
@@ -133,7 +133,8 @@ Friend Module Module_CompleteAppList
         End SyncLock
 
         If ShowForm Then
-            PrefetchForm.Close()
+            ' The status form belongs to the UI thread: under Mono, closing it from this thread hangs the UI.
+            PrefetchForm.Invoke(Sub() PrefetchForm.Close())
             PrefetchForm.Dispose()
         End If
 
