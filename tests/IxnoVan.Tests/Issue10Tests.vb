@@ -16,23 +16,11 @@ Public Class Issue10Tests
         Assert.True(CBool(Rufe("ModuleDatenbank", "DBStart", False, "")))
     End Sub
 
-    Private Shared Function Zahl(ByVal sql As String, ByVal ParamArray werte() As Object) As Integer
-        Using con As MySqlConnection = DatenbankFixture.Verbindung()
-            con.ChangeDatabase("ixnovan_test")
-            Using cmd As New MySqlCommand(sql, con)
-                For i As Integer = 0 To werte.Length - 1
-                    cmd.Parameters.AddWithValue("@p" & i, werte(i))
-                Next
-                Return CInt(cmd.ExecuteScalar())
-            End Using
-        End Using
-    End Function
-
     <Fact>
     Public Sub Recall_WirdGespeichertUndAlsErledigtMarkiert()
         Dim bez As String = "Recall " & Guid.NewGuid().ToString("N").Substring(0, 8)
         ' The card shows the recall's patient from Tbl_Patient (as the patient import fills it).
-        Zahl("INSERT INTO Tbl_Patient (pat_nr_ais, pat_anrede, pat_titel, pat_name, pat_vorname, pat_gebdat, pat_str, pat_plz, pat_ort, pat_tel) " &
+        DatenbankFixture.Zahl("INSERT INTO Tbl_Patient (pat_nr_ais, pat_anrede, pat_titel, pat_name, pat_vorname, pat_gebdat, pat_str, pat_plz, pat_ort, pat_tel) " &
              "VALUES ('4711', 'Herr', '', 'Muster', 'Max', '1970-01-02', 'Hauptstr. 1', '12345', 'Berlin', '030-1234'); SELECT 0")
         Dim recall As New IxnoVan.ClassRecall
         recall.PatID = 4711
@@ -42,7 +30,7 @@ Public Class Issue10Tests
                                                             .DatRecall = Date.Today.AddDays(1), .DatErledigt = New Date(1900, 1, 1)}
         Assert.True(CBool(Rufe("ModuleDatenbank", "DBRecall_SetRecall", recall, -1)))
 
-        Dim id As Integer = Zahl("SELECT r_id FROM Tbl_Recall WHERE r_Bez = @p0", bez)
+        Dim id As Integer = DatenbankFixture.Zahl("SELECT r_id FROM Tbl_Recall WHERE r_Bez = @p0", bez)
         Dim geladen As IxnoVan.ClassRecall = CType(Rufe("ModuleDatenbank", "DBRecall_GetRecall", id), IxnoVan.ClassRecall())(0)
         Assert.Equal(Date.Today.AddDays(1), geladen.items(0).DatRecall.Date)
 
@@ -53,7 +41,7 @@ Public Class Issue10Tests
             karte.CalculateFormItems()
             karte.SetErledigt()
         End Using
-        Assert.Equal(1, Zahl("SELECT count(*) FROM Tbl_RecallItem WHERE ri_RecallID = @p0 AND DATE(ri_DatErledigt) = CURDATE()", id))
+        Assert.Equal(1, DatenbankFixture.Zahl("SELECT count(*) FROM Tbl_RecallItem WHERE ri_RecallID = @p0 AND DATE(ri_DatErledigt) = CURDATE()", id))
     End Sub
 
     <Fact>
@@ -89,8 +77,8 @@ Public Class Issue10Tests
     Public Sub Benutzerrecht_ErteiltUndVerweigertGiltBeimNaechstenAnmelden()
         Dim name As String = "u" & Guid.NewGuid().ToString("N").Substring(0, 8)
         Assert.True(CBool(Rufe("ModuleDatenbank", "DBUser_UserName_Insert", name, "geheim", "Anna", "Schmidt")))
-        Dim userId As Integer = Zahl("SELECT User_ID FROM tbl_user_user_name WHERE UserName = @p0", name)
-        Dim recht As Integer = Zahl("SELECT Rechte_ID FROM tbl_user_rechte WHERE Bez = 'Notizzettel bearbeiten'")
+        Dim userId As Integer = DatenbankFixture.Zahl("SELECT User_ID FROM tbl_user_user_name WHERE UserName = @p0", name)
+        Dim recht As Integer = DatenbankFixture.Zahl("SELECT Rechte_ID FROM tbl_user_rechte WHERE Bez = 'Notizzettel bearbeiten'")
 
         ' As FormUserRechte saves its two lists.
         Dim erlaubt As New Collection From {recht}

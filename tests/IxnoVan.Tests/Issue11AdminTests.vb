@@ -26,13 +26,6 @@ Public Class Issue11AdminTests
         form.GetType().GetMethod(name, Alle).Invoke(form, args)
     End Sub
 
-    Private Shared Function Zahl(ByVal sql As String) As Integer
-        Using con As MySqlConnection = DatenbankFixture.Verbindung()
-            con.ChangeDatabase("ixnovan_test")
-            Return CInt(New MySqlCommand(sql, con).ExecuteScalar())
-        End Using
-    End Function
-
     ''' <summary>The program's settings with the DB folder holding "MySQL Server" (here stubs/).</summary>
     Private Shared Function Einstellungen() As IxnoVan.Class_Settings
         Dim feldInfo As FieldInfo = GetType(IxnoVan.ClassUser).Assembly.GetType("IxnoVan.ModuleGlobal").GetField("MySettings")
@@ -57,12 +50,12 @@ Public Class Issue11AdminTests
             Assert.Contains("CREATE TABLE `tbl_settings`", File.ReadAllText(datei))
 
             ' Restore puts the dumped state back: a row written after the backup is gone.
-            Zahl("INSERT INTO tbl_Settings (set_Name, set_value, set_station) VALUES ('NachBackup', 'x', ''); SELECT 0")
+            DatenbankFixture.Zahl("INSERT INTO tbl_Settings (set_Name, set_value, set_station) VALUES ('NachBackup', 'x', ''); SELECT 0")
             CType(Feld(admin, "txt_RestoreFile"), Windows.Forms.TextBox).Text = datei
             Aufruf(admin, "thr_Import")
         End Using
-        Assert.Equal(0, Zahl("SELECT count(*) FROM tbl_Settings WHERE set_Name = 'NachBackup'"))
-        Assert.Equal(1, Zahl("SELECT count(*) FROM tbl_user_user_name WHERE UserName = 'admin'"))
+        Assert.Equal(0, DatenbankFixture.Zahl("SELECT count(*) FROM tbl_Settings WHERE set_Name = 'NachBackup'"))
+        Assert.Equal(1, DatenbankFixture.Zahl("SELECT count(*) FROM tbl_user_user_name WHERE UserName = 'admin'"))
         File.Delete(datei)
     End Sub
 
@@ -129,7 +122,7 @@ Public Class Issue11AdminTests
     <Fact>
     Public Sub ArchivListe_ZeigtArchiveMitDatei()
         Assert.True(CBool(Rufe("ModuleDatenbank", "DBStart", False, "")))
-        Zahl("INSERT INTO Tbl_Archivierung (datumVon, datumBis, dateiname, archivierungsdatum) " &
+        DatenbankFixture.Zahl("INSERT INTO Tbl_Archivierung (datumVon, datumBis, dateiname, archivierungsdatum) " &
              "VALUES ('2020-01-01', '2020-12-31', 'DBARCHIV001.mdb', '2021-01-05'); SELECT 0")
         Using dlg As New IxnoVan.Form_SelectArchivDB
             Aufruf(dlg, "Form_SelectArchivDB_Load", dlg, EventArgs.Empty)
@@ -162,36 +155,23 @@ Public Class Issue11AdminTests
     End Sub
     <Fact>
     Public Sub RundeEcken_GriffZiehtBreiteUndHoeheMit()
-        ' The dialog's art lies in the program folder (here the test host's).
-        Dim styles As String = Path.Combine(Windows.Forms.Application.StartupPath, "Styles")
-        Dim kopiert As Boolean = Not Directory.Exists(styles)
-        If kopiert Then
-            Directory.CreateDirectory(styles)
-            For Each datei As String In Directory.GetFiles(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Styles"))
-                File.Copy(datei, Path.Combine(styles, Path.GetFileName(datei)))
-            Next
-        End If
-        Try
-            Using dialog As New Windows.Forms.Form With {.StartPosition = Windows.Forms.FormStartPosition.Manual,
-                                                         .Location = New Drawing.Point(50, 50), .Size = New Drawing.Size(400, 300)}
-                Dim stil As New IxnoVan.Class_FormStyle_RoundCorner(dialog, "Test", True, True, False, False)
-                dialog.Show()
+        Using dialog As New Windows.Forms.Form With {.StartPosition = Windows.Forms.FormStartPosition.Manual,
+                                                     .Location = New Drawing.Point(50, 50), .Size = New Drawing.Size(400, 300)}
+            Dim stil As New IxnoVan.Class_FormStyle_RoundCorner(dialog, "Test", True, True, False, False)
+            dialog.Show()
+            Windows.Forms.Application.DoEvents()
+            ' The grip was pressed at its top left corner; the cursor now stands 480/330 px from the
+            ' dialog's origin. The grip's worker sets the size, as on each mouse move.
+            stil.GetType().GetField("MousePos", Alle).SetValue(stil, New Drawing.Point(0, 0))
+            Windows.Forms.Cursor.Position = New Drawing.Point(dialog.Left + 480, dialog.Top + 330)
+            Dim worker As New Threading.Thread(Sub() Aufruf(stil, "thr_Panel_ChangeSize_MouseMove"))
+            worker.Start()
+            Do Until worker.Join(10)
                 Windows.Forms.Application.DoEvents()
-                ' The grip was pressed at its top left corner; the cursor now stands 480/330 px from the
-                ' dialog's origin. The grip's worker sets the size, as on each mouse move.
-                stil.GetType().GetField("MousePos", Alle).SetValue(stil, New Drawing.Point(0, 0))
-                Windows.Forms.Cursor.Position = New Drawing.Point(dialog.Left + 480, dialog.Top + 330)
-                Dim worker As New Threading.Thread(Sub() Aufruf(stil, "thr_Panel_ChangeSize_MouseMove"))
-                worker.Start()
-                Do Until worker.Join(10)
-                    Windows.Forms.Application.DoEvents()
-                Loop
-                Windows.Forms.Application.DoEvents()
-                Assert.Equal(New Drawing.Size(500, 350), dialog.Size)
-                Assert.Equal(500, CType(dialog.Controls("Panel_Head"), Windows.Forms.Panel).Width)
-            End Using
-        Finally
-            If kopiert Then Directory.Delete(styles, True)
-        End Try
+            Loop
+            Windows.Forms.Application.DoEvents()
+            Assert.Equal(New Drawing.Size(500, 350), dialog.Size)
+            Assert.Equal(500, CType(dialog.Controls("Panel_Head"), Windows.Forms.Panel).Width)
+        End Using
     End Sub
 End Class

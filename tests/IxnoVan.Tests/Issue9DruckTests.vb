@@ -156,9 +156,6 @@ Public Class Issue9DruckTests
 
         ' The grid menus' list print (Terminliste > Drucken/Vorschau, also from contrTerminGrid):
         ' PrintMode 0 prints the clicked resource on PrintDatVon..PrintDatBis through PrintDocument1.
-        ' The form reads its art from the program folder.
-        Dim haken As String = CStr(Rufe("ModuleGlobal", "getAppPath")) & "haken.jpg"
-        IO.File.Copy(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "haken.jpg"), haken, True)
         Using kalender As New IxnoVan.FormKalenderV2
             Dim art As BindingFlags = BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public
             Dim typ As Type = GetType(IxnoVan.FormKalenderV2)
@@ -173,7 +170,6 @@ Public Class Issue9DruckTests
             liste.Print()
             Assert.True(DunklePunkte(vorschau) > 100, "Terminliste ohne Text")
         End Using
-        IO.File.Delete(haken)
     End Sub
 
     <Fact>

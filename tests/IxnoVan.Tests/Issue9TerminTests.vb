@@ -18,48 +18,20 @@ Public Class Issue9TerminTests
     Private Shared ReadOnly Programm As Assembly = GetType(ClassTermin).Assembly
     Private Const Alle As BindingFlags = BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.Instance Or BindingFlags.Static
     Private ReadOnly LetzteID As Integer
-    Private ReadOnly Kopiert As New List(Of String)
 
     Public Sub New()
         Assert.True(CBool(DatenbankFixture.Rufe("ModuleDatenbank", "DBStart", False, "")))
         Setze("lic", New SolvaNex.Class_Licence(""))
         Setze("MySettings", New Class_Settings)
         Rufe("ModuleRessourcen", "initRessourcen")
-        LetzteID = Zahl("SELECT IFNULL(max(termin_id), 0) FROM Tbl_Termine")
+        LetzteID = DatenbankFixture.Zahl("SELECT IFNULL(max(termin_id), 0) FROM Tbl_Termine")
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        For Each datei As String In Kopiert
-            If File.Exists(datei) Then File.Delete(datei) Else Directory.Delete(datei)
-        Next
         For Each tabelle As String In {"Tbl_TermineRessourcen", "Tbl_TerminePrimaryRessourcen", "Tbl_Termine"}
-            Zahl("DELETE FROM " & tabelle & " WHERE termin_id > @p0; SELECT 0", LetzteID)
+            DatenbankFixture.Zahl("DELETE FROM " & tabelle & " WHERE termin_id > @p0; SELECT 0", LetzteID)
         Next
     End Sub
-
-    ''' <summary>Art the forms load from the program folder, copied there for the test and removed afterwards.</summary>
-    Private Sub Bereitstellen(ByVal ParamArray dateien() As String)
-        Dim basis As String = AppDomain.CurrentDomain.BaseDirectory
-        For Each datei As String In dateien
-            Dim quelle As String = Path.Combine(basis, datei)
-            For Each q As String In If(Directory.Exists(quelle), Directory.GetFiles(quelle), {quelle})
-                Dim ziel As String = CStr(Rufe("ModuleGlobal", "getAppPath")) & q.Substring(basis.Length)
-                If File.Exists(ziel) Then Continue For
-                If Not Directory.Exists(Path.GetDirectoryName(ziel)) Then
-                    Directory.CreateDirectory(Path.GetDirectoryName(ziel))
-                    Kopiert.Add(Path.GetDirectoryName(ziel))
-                End If
-                File.Copy(q, ziel)
-                Kopiert.Insert(0, ziel)
-            Next
-        Next
-    End Sub
-
-    ''' <summary>The calendar window; it draws the done mark (haken.jpg) from the program folder.</summary>
-    Private Function NeuerKalender() As FormKalenderV2
-        Bereitstellen("haken.jpg")
-        Return New FormKalenderV2
-    End Function
 
     Private Shared Sub Setze(ByVal feld As String, ByVal wert As Object)
         Programm.GetType("IxnoVan.ModuleGlobal", True).GetField(feld).SetValue(Nothing, wert)
@@ -88,18 +60,6 @@ Public Class Issue9TerminTests
     Private Shared Sub Klick(ByVal form As Object, ByVal handler As String)
         Rufe(form, handler, Nothing, EventArgs.Empty)
     End Sub
-
-    Private Shared Function Zahl(ByVal sql As String, ByVal ParamArray werte() As Object) As Integer
-        Using con As MySqlConnection = DatenbankFixture.Verbindung()
-            con.ChangeDatabase("ixnovan_test")
-            Using cmd As New MySqlCommand(sql, con)
-                For i As Integer = 0 To werte.Length - 1
-                    cmd.Parameters.AddWithValue("@p" & i, werte(i))
-                Next
-                Return CInt(cmd.ExecuteScalar())
-            End Using
-        End Using
-    End Function
 
     Private Shared Function Termin(ByVal von As Date, ByVal minuten As Integer, ByVal text As String) As ClassTermin
         Dim t As New ClassTermin
@@ -151,12 +111,12 @@ Public Class Issue9TerminTests
     Public Sub NeuerTermin_WirdGespeichertUndSofortNeuGezeichnet()
         Dim tag As Date = Date.Today.AddDays(40)
         Assert.True(Speichern(Termin(tag.AddHours(9), 30, "T9 Neu")))
-        Assert.Equal(1, Zahl("SELECT count(*) FROM Tbl_Termine t JOIN Tbl_TermineRessourcen r ON r.termin_id = t.termin_id " &
+        Assert.Equal(1, DatenbankFixture.Zahl("SELECT count(*) FROM Tbl_Termine t JOIN Tbl_TermineRessourcen r ON r.termin_id = t.termin_id " &
                              "JOIN Tbl_TerminePrimaryRessourcen p ON p.termin_id = t.termin_id WHERE t.inhalt = 'T9 Neu' AND r.ressource_id = 1 AND p.ressource_id = 1"))
         Assert.NotNull(Mit(ImGrid(tag), "T9 Neu"))
 
         ' After OK the calendar queues its current page for the redraw.
-        Using kalender As FormKalenderV2 = NeuerKalender()
+        Using kalender As FormKalenderV2 = New FormKalenderV2
             Rufe(kalender, "Stack_setNextIndex", 2)
             Assert.Equal(2, CInt(Rufe(kalender, "Stack_getNextIndex")))
         End Using
@@ -168,7 +128,7 @@ Public Class Issue9TerminTests
         Dim original As ClassTermin = Termin(tag.AddHours(10), 45, "T9 Kopie")
         Assert.True(Speichern(original))
 
-        Using kalender As FormKalenderV2 = NeuerKalender()
+        Using kalender As FormKalenderV2 = New FormKalenderV2
             kalender.ClickedTermin = original
             Klick(kalender, "TerminKopierenToolStripMenuItem_Click")
             ' Copying also lists it in the start menu, from where it can be pasted again.
@@ -187,7 +147,7 @@ Public Class Issue9TerminTests
 
             kalender.ClickedTermin = original
             Klick(kalender, "UmschaltenErledigtOffenToolStripMenuItem_Click")
-            Assert.Equal(1, Zahl("SELECT erledigt FROM Tbl_Termine WHERE termin_id = @p0", original.getID))
+            Assert.Equal(1, DatenbankFixture.Zahl("SELECT erledigt FROM Tbl_Termine WHERE termin_id = @p0", original.getID))
         End Using
     End Sub
 
@@ -294,10 +254,8 @@ Public Class Issue9TerminTests
         termine.Add(bald)
         termine.Add(spaeter)
         liste.SetValue(Nothing, termine)
-        ' The borderless reminder window draws its frame from Styles.
-        Bereitstellen("Styles")
         Try
-            Using kalender As FormKalenderV2 = NeuerKalender()
+            Using kalender As FormKalenderV2 = New FormKalenderV2
                 Klick(kalender, "TimerErinnern_Tick")
             End Using
             Assert.True(CBool(Rufe("ModuleGlobal", "isOpen", bald.getID)))
@@ -307,7 +265,7 @@ Public Class Issue9TerminTests
             CType(Teil(fenster, "cbx_wiederErinnern"), CheckBox).Checked = True
             CType(Teil(fenster, "cmb_erinnern"), ComboBox).SelectedIndex = 1
             CType(Teil(fenster, "btn_ok"), Button).PerformClick()
-            Assert.Equal(10, Zahl("SELECT wiederErinnernZeit FROM Tbl_Termine WHERE termin_id = @p0", bald.getID))
+            Assert.Equal(10, DatenbankFixture.Zahl("SELECT wiederErinnernZeit FROM Tbl_Termine WHERE termin_id = @p0", bald.getID))
             Assert.False(CBool(Rufe("ModuleGlobal", "isOpen", bald.getID)))
         Finally
             liste.SetValue(Nothing, New ClassTerminCollection)
@@ -345,13 +303,13 @@ Public Class Issue9TerminTests
         Assert.Equal(300, grenze)
 
         ' Fill up to one below the limit; the last allowed appointment is still saved.
-        Dim fehlend As Integer = grenze - 1 - Zahl("SELECT count(*) FROM Tbl_Termine")
+        Dim fehlend As Integer = grenze - 1 - DatenbankFixture.Zahl("SELECT count(*) FROM Tbl_Termine")
         Dim werte As New List(Of String)
         For i As Integer = 1 To fehlend
             werte.Add("('2030-01-01 08:00:00', '2030-01-01 08:15:00', 'T9 Demo', -1, 0, 0, 0, 0, 0, -1, '', 0)")
         Next
         If werte.Count > 0 Then
-            Zahl("INSERT INTO Tbl_Termine (datumVon, datumBis, inhalt, farbe, erledigt, erinnern, erinnernZeit, wiederErinnernZeit, serie, pat_nr_ais, pat_name_text, PrivatPat) VALUES " &
+            DatenbankFixture.Zahl("INSERT INTO Tbl_Termine (datumVon, datumBis, inhalt, farbe, erledigt, erinnern, erinnernZeit, wiederErinnernZeit, serie, pat_nr_ais, pat_name_text, PrivatPat) VALUES " &
                  String.Join(", ", werte) & "; SELECT 0")
         End If
         Assert.True(Speichern(Termin(New Date(2030, 1, 2, 9, 0, 0), 15, "T9 Letzter")))

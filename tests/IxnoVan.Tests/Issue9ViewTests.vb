@@ -27,12 +27,8 @@ Public Class Issue9ViewTests
         End Using
     End Sub
 
-    ' The modules are Friend; overloads are told apart by their number of arguments.
     Private Shared Function Rufe(ByVal modul As String, ByVal methode As String, ByVal ParamArray args() As Object) As Object
-        For Each m As MethodInfo In Programm.GetType("IxnoVan." & modul, True).GetMethods()
-            If m.Name = methode AndAlso m.GetParameters.Length = args.Length Then Return m.Invoke(Nothing, args)
-        Next
-        Throw New MissingMethodException(modul, methode)
+        Return DatenbankFixture.Rufe(modul, methode, args)
     End Function
 
     Private Shared Function NeueRessource(ByVal name As String, ByVal intervall As Integer) As ClassRessource
@@ -64,30 +60,6 @@ Public Class Issue9ViewTests
         Return CDate(Rufe("ModuleTermine", "searchDate", resID, von, bis, "08:00", "16:00", intervall, False))
     End Function
 
-    ' The calendar form with the program's art in the program folder (getAppPath), as the program has it.
-    Private Shared Function Kalender(ByVal ordner As List(Of String)) As FormKalenderV2
-        Dim appPath As String = CStr(DatenbankFixture.Rufe("ModuleGlobal", "getAppPath"))
-        For Each name As String In {"haken.jpg", "PPlogo.jpg", "Styles"}
-            Dim quelle As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, name)
-            Dim ziel As String = Path.Combine(appPath, name)
-            If File.Exists(quelle) AndAlso Not File.Exists(ziel) Then
-                File.Copy(quelle, ziel) : ordner.Add(ziel)
-            ElseIf Directory.Exists(quelle) AndAlso Not Directory.Exists(ziel) Then
-                Directory.CreateDirectory(ziel) : ordner.Add(ziel)
-                For Each datei As String In Directory.GetFiles(quelle)
-                    File.Copy(datei, Path.Combine(ziel, Path.GetFileName(datei)))
-                Next
-            End If
-        Next
-        Return New FormKalenderV2
-    End Function
-
-    Private Shared Sub Aufraeumen(ByVal ordner As List(Of String))
-        For Each pfad As String In ordner
-            If File.Exists(pfad) Then File.Delete(pfad) Else Directory.Delete(pfad, True)
-        Next
-    End Sub
-
     Private Shared Function Rufe(ByVal form As FormKalenderV2, ByVal methode As String) As Object
         Return GetType(FormKalenderV2).GetMethod(methode, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).Invoke(form, Nothing)
     End Function
@@ -95,45 +67,35 @@ Public Class Issue9ViewTests
     ' Views day, week, month (K7/K8 buttons -> BMP_Vorbereiten): the first day shown.
     <Fact>
     Public Sub Views_StartOnTodayTheMondayOrTheFirstOfTheMonth()
-        Dim ordner As New List(Of String)
-        Try
-            Using kal As FormKalenderV2 = Kalender(ordner)
-                Dim montag As Date = Date.Today.AddDays(-((CInt(Date.Today.DayOfWeek) + 6) Mod 7))
-                kal.AnzahlTageAnzeigen = 31
-                Rufe(kal, "BMP_Vorbereiten")
-                Assert.Equal(New Date(Date.Today.Year, Date.Today.Month, 1), kal.bmp_Start_Datum.Date)
-                ' Week and 14 days start on this week's Monday, also when today is one.
-                kal.AnzahlTageAnzeigen = 7
-                Rufe(kal, "BMP_Vorbereiten")
-                Assert.Equal(montag, kal.bmp_Start_Datum.Date)
-                kal.AnzahlTageAnzeigen = 1
-                Rufe(kal, "BMP_Vorbereiten")
-                Assert.Equal(Date.Today, kal.bmp_Start_Datum.Date)
-            End Using
-        Finally
-            Aufraeumen(ordner)
-        End Try
+        Using kal As New FormKalenderV2
+            Dim montag As Date = Date.Today.AddDays(-((CInt(Date.Today.DayOfWeek) + 6) Mod 7))
+            kal.AnzahlTageAnzeigen = 31
+            Rufe(kal, "BMP_Vorbereiten")
+            Assert.Equal(New Date(Date.Today.Year, Date.Today.Month, 1), kal.bmp_Start_Datum.Date)
+            ' Week and 14 days start on this week's Monday, also when today is one.
+            kal.AnzahlTageAnzeigen = 7
+            Rufe(kal, "BMP_Vorbereiten")
+            Assert.Equal(montag, kal.bmp_Start_Datum.Date)
+            kal.AnzahlTageAnzeigen = 1
+            Rufe(kal, "BMP_Vorbereiten")
+            Assert.Equal(Date.Today, kal.bmp_Start_Datum.Date)
+        End Using
     End Sub
 
     ' Forward / back (K8 BMP_Count_Akt_s +-1 -> BMP_NeueArrayPos): the page one step on, shown in
     ' the side calendar.
     <Fact>
     Public Sub Navigation_StepShowsThePageOneStepOn()
-        Dim ordner As New List(Of String)
-        Try
-            Using kal As FormKalenderV2 = Kalender(ordner)
-                kal.AnzahlTageAnzeigen = 7
-                kal.bmp_Start_Datum = New Date(2026, 12, 14)
-                kal.BMP_PicCount = 5
-                GetType(FormKalenderV2).GetField("BMP_Count_Akt_s", BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).SetValue(kal, 1)
-                Rufe(kal, "BMP_NeueArrayPos")
-                Dim seite As System.Windows.Forms.SelectionRange = CType(GetType(FormKalenderV2).GetProperty("MonthCalendar1", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(kal), System.Windows.Forms.MonthCalendar).SelectionRange
-                Assert.Equal(New Date(2026, 12, 21), seite.Start)
-                Assert.Equal(New Date(2026, 12, 27), seite.End)
-            End Using
-        Finally
-            Aufraeumen(ordner)
-        End Try
+        Using kal As New FormKalenderV2
+            kal.AnzahlTageAnzeigen = 7
+            kal.bmp_Start_Datum = New Date(2026, 12, 14)
+            kal.BMP_PicCount = 5
+            GetType(FormKalenderV2).GetField("BMP_Count_Akt_s", BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).SetValue(kal, 1)
+            Rufe(kal, "BMP_NeueArrayPos")
+            Dim seite As System.Windows.Forms.SelectionRange = CType(GetType(FormKalenderV2).GetProperty("MonthCalendar1", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(kal), System.Windows.Forms.MonthCalendar).SelectionRange
+            Assert.Equal(New Date(2026, 12, 21), seite.Start)
+            Assert.Equal(New Date(2026, 12, 27), seite.End)
+        End Using
     End Sub
 
     ' Save, select and delete of a named view (K16 ToolStrip_Filter): the list of names in [_Main_]

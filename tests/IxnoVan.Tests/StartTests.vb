@@ -15,16 +15,34 @@ Public Class DatenbankFixture
     Public Shared ReadOnly Pass As String = Umgebung("IXNOVAN_TEST_DB_PASS", "ixnovan")
     Public ReadOnly AppPath As String = CStr(Rufe("ModuleGlobal", "getAppPath"))
     Private ReadOnly Dateien() As String = {"Kalender.ini", "TabDefs.xml", "Rechte.list"}
+    ' The program's art that the calendar's forms load from the program folder; what is copied there is removed again.
+    Private ReadOnly Kunst As New List(Of String)
 
     Public Shared Function Umgebung(ByVal name As String, ByVal vorgabe As String) As String
         Dim wert As String = Environment.GetEnvironmentVariable(name)
         Return If(String.IsNullOrEmpty(wert), vorgabe, wert)
     End Function
 
-    ' ModuleGlobal, ModuleINI and ModuleDatenbank are Friend, so they are called through reflection.
+    ' ModuleGlobal, ModuleINI and ModuleDatenbank are Friend, so they are called through reflection;
+    ' overloads are told apart by their number of arguments.
     Public Shared Function Rufe(ByVal modul As String, ByVal methode As String, ByVal ParamArray args() As Object) As Object
-        Dim t As Type = GetType(IxnoVan.ClassUser).Assembly.GetType("IxnoVan." & modul, True)
-        Return t.GetMethod(methode).Invoke(Nothing, args)
+        For Each m As Reflection.MethodInfo In GetType(IxnoVan.ClassUser).Assembly.GetType("IxnoVan." & modul, True).GetMethods()
+            If m.Name = methode AndAlso m.GetParameters.Length = args.Length Then Return m.Invoke(Nothing, args)
+        Next
+        Throw New MissingMethodException(modul, methode)
+    End Function
+
+    ' A number from the test database; @p0, @p1, ... take the values.
+    Public Shared Function Zahl(ByVal sql As String, ByVal ParamArray werte() As Object) As Integer
+        Using con As MySqlConnection = Verbindung()
+            con.ChangeDatabase("ixnovan_test")
+            Using cmd As New MySqlCommand(sql, con)
+                For i As Integer = 0 To werte.Length - 1
+                    cmd.Parameters.AddWithValue("@p" & i, werte(i))
+                Next
+                Return CInt(cmd.ExecuteScalar())
+            End Using
+        End Using
     End Function
 
     Public Shared Function Verbindung() As MySqlConnection
@@ -41,6 +59,19 @@ Public Class DatenbankFixture
         For Each datei As String In {"TabDefs.xml", "Rechte.list"}
             File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, datei), AppPath & datei, True)
         Next
+        For Each name As String In {"haken.jpg", "PPlogo.jpg", "Styles"}
+            Dim quelle As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, name), ziel As String = AppPath & name
+            If File.Exists(ziel) OrElse Directory.Exists(ziel) Then Continue For
+            Kunst.Add(ziel)
+            If File.Exists(quelle) Then
+                File.Copy(quelle, ziel)
+            Else
+                Directory.CreateDirectory(ziel)
+                For Each datei As String In Directory.GetFiles(quelle)
+                    File.Copy(datei, Path.Combine(ziel, Path.GetFileName(datei)))
+                Next
+            End If
+        Next
         Dim werte(,) As String = {{"Datenbank/Typ", "MYSQL"}, {"Datenbank/MYSQL/Datasource", Server},
                                   {"Datenbank/MYSQL/Port", "3306"}, {"Datenbank/MYSQL/Database", "ixnovan_test"},
                                   {"Datenbank/MYSQL/User", User}, {"Datenbank/MYSQL/Password", Pass}}
@@ -55,6 +86,9 @@ Public Class DatenbankFixture
     Public Sub Dispose() Implements IDisposable.Dispose
         For Each datei As String In Dateien
             File.Delete(AppPath & datei)
+        Next
+        For Each pfad As String In Kunst
+            If File.Exists(pfad) Then File.Delete(pfad) Else Directory.Delete(pfad, True)
         Next
     End Sub
 End Class
@@ -71,18 +105,11 @@ End Class
 <Collection("Datenbank")>
 Public Class StartTests
 
-    Private Shared Function Zahl(ByVal sql As String) As Integer
-        Using con As MySqlConnection = DatenbankFixture.Verbindung()
-            con.ChangeDatabase("ixnovan_test")
-            Return CInt(New MySqlCommand(sql, con).ExecuteScalar())
-        End Using
-    End Function
-
     <Fact>
     Public Sub DBCheck_BuildsTheSchemaAndTheFirstUser()
-        Assert.Equal(1, Zahl("SELECT count(*) FROM tbl_user_user_name WHERE UserName = 'admin'"))
-        Assert.Equal(1, Zahl("SELECT count(*) FROM Tbl_Kategorien WHERE kategorie_id = 1"))
-        Assert.Equal(0, Zahl("SELECT count(*) FROM Tbl_Termine"))
+        Assert.Equal(1, DatenbankFixture.Zahl("SELECT count(*) FROM tbl_user_user_name WHERE UserName = 'admin'"))
+        Assert.Equal(1, DatenbankFixture.Zahl("SELECT count(*) FROM Tbl_Kategorien WHERE kategorie_id = 1"))
+        Assert.Equal(0, DatenbankFixture.Zahl("SELECT count(*) FROM Tbl_Termine"))
     End Sub
 
     <Fact>
@@ -90,7 +117,7 @@ Public Class StartTests
         Assert.True(CBool(DatenbankFixture.Rufe("ModuleDatenbank", "DBStart", False, "")))
         DatenbankFixture.Rufe("ModuleDatenbank", "DBUser_CheckSettings")
         Dim rechte As Integer = File.ReadAllLines(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Rechte.list")).Length
-        Assert.Equal(rechte, Zahl("SELECT count(*) FROM tbl_user_rechte"))
+        Assert.Equal(rechte, DatenbankFixture.Zahl("SELECT count(*) FROM tbl_user_rechte"))
 
         Dim benutzer As New IxnoVan.ClassUser
         Assert.False(benutzer.Anmelden("admin", "falsch"))
