@@ -12,7 +12,7 @@ Imports IxnoVan
 ''' series end). Appointments a test adds are removed again afterwards.
 ''' </summary>
 <Collection("Datenbank")>
-Public Class Issue9TerminTests
+Public Class AppointmentTests
     Implements IDisposable
 
     Private Shared ReadOnly Programm As Assembly = GetType(ClassTermin).Assembly

@@ -6,7 +6,7 @@ Imports Xunit
 ''' test database (DatenbankFixture).
 ''' </summary>
 <Collection("Datenbank")>
-Public Class Issue10Tests
+Public Class RecallPinboardRightsTests
 
     Private Shared Function Rufe(ByVal modul As String, ByVal methode As String, ByVal ParamArray args() As Object) As Object
         Return DatenbankFixture.Rufe(modul, methode, args)

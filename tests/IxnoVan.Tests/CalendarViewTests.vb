@@ -4,12 +4,12 @@ Imports Xunit
 Imports IxnoVan
 
 ''' <summary>
-''' Issue 9, the calendar's views: named views kept in ViewSettings.ini through ModINI (kernel32
+''' The calendar's views: named views kept in ViewSettings.ini through ModINI (kernel32
 ''' stand-in), the resources a user may show, the week view of one resource, the next free slot and
 ''' the quick search, against the test database.
 ''' </summary>
 <Collection("Datenbank")>
-Public Class Issue9ViewTests
+Public Class CalendarViewTests
     Implements IDisposable
 
     Private Shared ReadOnly Programm As Assembly = GetType(ClassTermin).Assembly

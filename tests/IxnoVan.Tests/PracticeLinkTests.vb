@@ -10,7 +10,7 @@ Imports Xunit
 ''' GDT in the IXXconcept form) and the Q-Med list push.
 ''' </summary>
 <Collection("Datenbank")>
-Public Class Issue11Tests
+Public Class PracticeLinkTests
 
     Private Shared Function Rufe(ByVal modul As String, ByVal methode As String, ByVal ParamArray args() As Object) As Object
         Return DatenbankFixture.Rufe(modul, methode, args)

@@ -9,7 +9,7 @@ Imports Xunit
 ''' the database switch (Form_SelectDatabase), the archive list and a refused licence activation.
 ''' </summary>
 <Collection("Datenbank")>
-Public Class Issue11AdminTests
+Public Class DatabaseAdminTests
 
     Private Const Alle As BindingFlags = BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public
 

@@ -9,7 +9,7 @@ Imports Xunit
 ''' FormTerminsuche runs, the lines the day/resource lists print, the appointment slip.
 ''' </summary>
 <Collection("Datenbank")>
-Public Class Issue9DruckTests
+Public Class SearchAndPrintTests
     Implements IDisposable
 
     ' The appointments a test made; they are removed afterwards, other tests expect an empty Tbl_Termine.
