@@ -7,14 +7,23 @@
 '                         patient that Q-Med has open, e.g.
 '                           #top=Patientenakte
 '                           SBPRAXIS.m_PP.PP_PAT=4711;Dr.;Herr;Muster;Max;Hauptstr. 1;12345;Ort;0123;01.02.1960;0;|05.03.2024^B^Kontrolle||
+'                           PA_ID=4711
+'                           PA_NAME=Müller
+'                         and so on for the items Q-Med's $evalExpression gives (PA_ID, PA_NAME, PA_VORNAME,
+'                         PA_ANREDE, PA_TITEL, PA_GEB, PA_STR, PA_PLZ, PA_ORT, PA_TEL_1).
 '                         A person edits it; while it is missing, Connect fails as with a server that
 '                         is not running.
 '   <server>_<topic>.log  each executed command is appended as "yyyy-MM-dd HH:mm:ss<TAB>command".
+' An executed "$evalExpression ('<expression>','<file>')" writes the expression to <file> with each
+' [ITEM] replaced by that item's value, in code page 437: 007 reads it so with Kalender.ini's
+' Allgemein/QMedCodePage at 437 (its default 0 takes the system's code page, ASCII under Mono when
+' the locale is not installed).
 ' The asynchronous Begin* calls are not used by 007, so the End* members only report that no such
 ' call is pending.
 
 Imports System.IO
 Imports System.Text
+Imports System.Text.RegularExpressions
 
 Namespace NDde.Client
 
@@ -59,6 +68,10 @@ Namespace NDde.Client
         Public Sub Execute(ByVal command As String, ByVal timeout As Integer)
             PruefeVerbunden()
             File.AppendAllText(Datei(".log"), Date.Now.ToString("yyyy-MM-dd HH:mm:ss") & vbTab & command & Environment.NewLine, Encoding.UTF8)
+            Dim Ausdruck As Match = Regex.Match(command, "\$evalExpression\s*\(\s*'(.*?)'\s*,\s*'(.*?)'\s*\)")
+            If Ausdruck.Success Then
+                File.WriteAllText(Ausdruck.Groups(2).Value, Regex.Replace(Ausdruck.Groups(1).Value, "\[(.*?)\]", Function(m) Request(m.Groups(1).Value, timeout)), Encoding.GetEncoding(437))
+            End If
         End Sub
 
         ''' <summary>The value of the item's line in the server's data file, read anew on each call.</summary>
