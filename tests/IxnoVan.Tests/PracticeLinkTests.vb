@@ -235,6 +235,19 @@ Public Class PracticeLinkTests
     End Sub
 
     <Fact>
+    Public Sub QMed_BearbeiteterTerminHoltDenGeoeffnetenPatienten()
+        ' Saving a Q-Med appointment asks Q-Med through $evalExpression for the open patient's fields.
+        MitQMed(String.Join(Environment.NewLine, "PA_ID=4711", "PA_NAME=Muster", "PA_VORNAME=Erika", "PA_ANREDE=Frau", "PA_TITEL=Dr.",
+                            "PA_GEB=02.03.1970", "PA_STR=Hauptstr. 1", "PA_PLZ=12345", "PA_ORT=Musterstadt", "PA_TEL_1=0123-456"), Nothing,
+                Sub(dde)
+                    Dim patient As IxnoVan.ClassPPPatient = CType(Rufe("Module_DDE", "GetQMedPatient"), IxnoVan.ClassPPPatient)
+                    Assert.Equal("4711", patient.getPatientennummer)
+                    Assert.Equal("Muster", patient.getNachname)
+                    Assert.Equal("0123-456", patient.getTel)
+                End Sub)
+    End Sub
+
+    <Fact>
     Public Sub QMed_KritischesFensterSperrtBefehl()
         ' Without the list of critical windows no check is made and nothing is sent.
         MitQMed("", Nothing,
