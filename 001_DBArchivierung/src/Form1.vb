@@ -171,7 +171,7 @@ Public Class Form1
     Private Sub Button_Reorg_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_Reorg.Click
         Dim processProg As New Process
         ' DBReorganisation.exe must lie in the same folder as this program.
-        processProg.StartInfo.FileName = Application.StartupPath & "\DBReorganisation.exe"
+        processProg.StartInfo.FileName = IO.Path.Combine(Application.StartupPath, "DBReorganisation.exe")
         processProg.Start()
         ' Closing runs Form1_Closed, which stops both connections after the other tool has been
         ' started.
