@@ -127,7 +127,7 @@ Public Class UpdateFromServer
         ' The calendar starts once every row is done, even if some rows failed.
         If cbx_StartKalender.Checked Then
             Dim strProgrammLocation As New Diagnostics.Process
-            strProgrammLocation.StartInfo.FileName = System.Windows.Forms.Application.StartupPath & "\" & "IxnoVan.exe"
+            strProgrammLocation.StartInfo.FileName = IO.Path.Combine(System.Windows.Forms.Application.StartupPath, "IxnoVan.exe")
             strProgrammLocation.Start()
             Me.Close()
         End If
