@@ -212,7 +212,7 @@ Partial Public Class FormKalenderV2
             Case 0      'keine Meldung
             Case 1      'machen
                 Dim myProcess As New Process()
-                myProcess.StartInfo.FileName = Application.StartupPath & "\UpdateFromServer.exe"
+                myProcess.StartInfo.FileName = IO.Path.Combine(Application.StartupPath, "UpdateFromServer.exe")
                 myProcess.Start()
                 Me.Close()
                 Exit Sub

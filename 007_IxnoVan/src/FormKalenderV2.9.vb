@@ -25,7 +25,7 @@ Partial Public Class FormKalenderV2
 		' No is the default button. The form closes right after the tool starts, so this
 		' workstation is also closed, as the message demands.
 		If (MessageBox.Show("WICHTIG: Es muss der Kalender an JEDER Arbeitsstation beendet werden" + vbNewLine + vbNewLine + "Wollen Sie jetzt die Reorganisation starten?", "", MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2) = Windows.Forms.DialogResult.Yes) Then
-			OPP.StartInfo.FileName = Application.StartupPath & "\DBReorganisation.exe"
+			OPP.StartInfo.FileName = IO.Path.Combine(Application.StartupPath, "DBReorganisation.exe")
 			OPP.Start()
 			Me.Close()
 		End If
@@ -34,7 +34,7 @@ Partial Public Class FormKalenderV2
 	Private Sub AlteTermineArchivierenToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles AlteTermineArchivierenToolStripMenuItem.Click
 		Dim OPP As New Process
 		If (MessageBox.Show("WICHTIG: Es muss der Kalender an JEDER Arbeitsstation beendet werden" + vbNewLine + vbNewLine + "Wollen Sie jetzt die Archivierung starten?", "", MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2) = Windows.Forms.DialogResult.Yes) Then
-			OPP.StartInfo.FileName = Application.StartupPath & "\DBArchivierung.exe"
+			OPP.StartInfo.FileName = IO.Path.Combine(Application.StartupPath, "DBArchivierung.exe")
 			OPP.Start()
 			Me.Close()
 		End If
@@ -50,7 +50,7 @@ Partial Public Class FormKalenderV2
 	Private Sub Update_ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Update_ToolStripMenuItem.Click
 		Dim OPP As New Process
 		' The updater starts and the form closes without asking for confirmation.
-		OPP.StartInfo.FileName = Application.StartupPath & "\UpdateFromServer.exe"
+		OPP.StartInfo.FileName = IO.Path.Combine(Application.StartupPath, "UpdateFromServer.exe")
 		OPP.Start()
 		Me.Close()
 	End Sub
