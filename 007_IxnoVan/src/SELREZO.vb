@@ -307,7 +307,7 @@ Public Class SELREZO
             If append Then
                 f = IO.File.Open(fileName, IO.FileMode.Append)
             Else
-                f = IO.File.OpenWrite(fileName)
+                f = IO.File.Create(fileName)
             End If
 
             For i = 0 To a.Count - 1

@@ -164,6 +164,22 @@ Public Class PracticeLinkTests
     End Sub
 
     <Fact>
+    Public Sub GDT_KuerzereAntwortErsetztDieVorige()
+        ' The answer file is not removed in between: the second, shorter answer must hold only its own records.
+        Dim ordner As String = NeuerOrdner()
+        Dim ein As String = Path.Combine(ordner, "PRAX_KAL.GDT"), aus As String = Path.Combine(ordner, "KAL_PRAX.GDT")
+        For Each name As String In {"Mustermann-Langenbrückenhausen", "Berg"}
+            GDTDatei(ein, "80006301", "30004711", "3101" & name, "310301021980", "310612345 Musterstadt", "3107Hauptstrasse 7a", "31102")
+            Rufe("ModuleGDT", "GDT_schreiben", aus, Rufe("ModuleGDT", "GDT_lesen", ein), New Date(2024, 3, 5), "Kontrolle", "99")
+        Next
+        Dim antwort As New IxnoVan.SELREZO()
+        antwort.read(aus)
+        Assert.Equal("Berg", antwort.getValue(3101))
+        Assert.Equal(New FileInfo(aus).Length, CLng(antwort.getValue(8100)))
+        Directory.Delete(ordner, True)
+    End Sub
+
+    <Fact>
     Public Sub TurboMed_PatientWirdUebernommen()
         Dim ordner As String = NeuerOrdner()
         Dim datei As String = Path.Combine(ordner, "Patient.txt")
