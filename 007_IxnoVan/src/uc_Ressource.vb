@@ -427,6 +427,7 @@ Public Class uc_Ressource
         End With
         If isNew Then
             DBInsertRessource(MyRessource)
+            isNew = False
         Else
             DBUpdateRessource(MyRessource)
         End If

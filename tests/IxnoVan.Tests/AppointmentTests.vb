@@ -38,7 +38,7 @@ Public Class AppointmentTests
     End Sub
 
     ''' <summary>A method of a module (Friend) or of an object, also a private one.</summary>
-    Private Shared Function Rufe(ByVal ziel As Object, ByVal methode As String, ByVal ParamArray args() As Object) As Object
+    Friend Shared Function Rufe(ByVal ziel As Object, ByVal methode As String, ByVal ParamArray args() As Object) As Object
         Dim t As Type = If(TypeOf ziel Is String, Programm.GetType("IxnoVan." & CStr(ziel), True), ziel.GetType)
         Dim passend As MethodInfo = Nothing
         For Each m As MethodInfo In t.GetMethods(Alle)
@@ -51,7 +51,7 @@ Public Class AppointmentTests
     End Function
 
     ''' <summary>A control or field of a form (the designer's controls are Friend).</summary>
-    Private Shared Function Teil(ByVal form As Object, ByVal name As String) As Object
+    Friend Shared Function Teil(ByVal form As Object, ByVal name As String) As Object
         Dim p As PropertyInfo = form.GetType.GetProperty(name, Alle)
         If p IsNot Nothing Then Return p.GetValue(form, Nothing)
         Return form.GetType.GetField(name, Alle).GetValue(form)

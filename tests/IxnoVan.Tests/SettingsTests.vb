@@ -1,0 +1,37 @@
+Imports System.Windows.Forms
+Imports Xunit
+Imports IxnoVan
+
+''' <summary>
+''' Settings and master data (the forms Extras > Einstellungen opens) against the test database:
+''' a resource edited in Ressourcen (uc_Ressource).
+''' </summary>
+<Collection("Datenbank")>
+Public Class SettingsTests
+
+    Public Sub New()
+        Assert.True(CBool(DatenbankFixture.Rufe("ModuleDatenbank", "DBStart", False, "")))
+    End Sub
+
+    <Fact>
+    Public Sub Ressource_ZweimalGespeichertBleibtEineZeileMitDemNeuenNamen()
+        Dim eintrag As New uc_Ressource(New ClassRessource)
+        eintrag.SetAsNewRessource(False)
+        Using form As New Form
+            form.Controls.Add(eintrag)
+            form.Show()
+            Dim name As TextBox = CType(AppointmentTests.Teil(eintrag, "txt_RessName"), TextBox)
+            name.Text = "Sonografie"
+            AppointmentTests.Rufe(eintrag, "ll_Save_LinkClicked", Nothing, Nothing)
+            name.Text = "Sonografie 2"
+            AppointmentTests.Rufe(eintrag, "ll_Save_LinkClicked", Nothing, Nothing)
+        End Using
+        Dim id As Integer = eintrag.GetRessource.getID
+        Try
+            Assert.Equal(1, DatenbankFixture.Zahl("SELECT count(*) FROM Tbl_Ressourcen WHERE name LIKE 'Sonografie%'"))
+            Assert.Equal(1, DatenbankFixture.Zahl("SELECT count(*) FROM Tbl_Ressourcen WHERE ressource_id = @p0 AND name = 'Sonografie 2'", id))
+        Finally
+            DatenbankFixture.Zahl("DELETE FROM Tbl_Ressourcen WHERE name LIKE 'Sonografie%'; SELECT 0")
+        End Try
+    End Sub
+End Class
