@@ -163,6 +163,7 @@ Partial Class HintergrundOptik
         'LbxWochentag
         '
         Me.LbxWochentag.ColumnWidth = 30
+        Me.LbxWochentag.IntegralHeight = False
         Me.LbxWochentag.Items.AddRange(New Object() {"So", "Mo", "Di", "Mi", "Do", "Fr", "Sa"})
         Me.LbxWochentag.Location = New System.Drawing.Point(4, 16)
         Me.LbxWochentag.MultiColumn = True

@@ -4,7 +4,8 @@ Imports IxnoVan
 
 ''' <summary>
 ''' Settings and master data (the forms Extras > Einstellungen opens) against the test database:
-''' a resource edited in Ressourcen (uc_Ressource).
+''' a resource edited in Ressourcen (uc_Ressource) and the weekday list of Kalenderzeiten (Liste)
+''' (HintergrundOptik).
 ''' </summary>
 <Collection("Datenbank")>
 Public Class SettingsTests
@@ -33,5 +34,21 @@ Public Class SettingsTests
         Finally
             DatenbankFixture.Zahl("DELETE FROM Tbl_Ressourcen WHERE name LIKE 'Sonografie%'; SELECT 0")
         End Try
+    End Sub
+
+    <Fact>
+    Public Sub Kalenderzeiten_WochentageSindSichtbar()
+        DatenbankFixture.Rufe("ModuleRessourcen", "initRessourcen")
+        Using form As New HintergrundOptik
+            form.Show()
+            Dim liste As ListBox = CType(AppointmentTests.Teil(form, "LbxWochentag"), ListBox)
+            ' Each weekday's middle lies in the list's visible area, where a click picks it.
+            For tag As Integer = 0 To 6
+                Dim r As Drawing.Rectangle = liste.GetItemRectangle(tag)
+                Dim mitte As New Drawing.Point(r.X + r.Width \ 2, r.Y + r.Height \ 2)
+                Assert.True(liste.ClientRectangle.Contains(mitte), CStr(liste.Items(tag)))
+                Assert.Equal(tag, liste.IndexFromPoint(mitte))
+            Next
+        End Using
     End Sub
 End Class
