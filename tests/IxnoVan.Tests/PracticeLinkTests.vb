@@ -251,6 +251,23 @@ Public Class PracticeLinkTests
     End Sub
 
     <Fact>
+    Public Sub QMed_PatientHolenMitDerMitgeliefertenFensterliste()
+        ' "Patient holen" with the patient source Q-Med and the QMedWindows.txt that 007's build ships.
+        Assert.True(CBool(Rufe("ModuleDatenbank", "DBStart", False, "")))
+        MitQMed("SBPRAXIS.m_PP.PP_PAT=4720;;Frau;Neu;Ida;Weg 2;12345;Musterstadt;;03.04.1980;0||" & Environment.NewLine,
+                File.ReadAllText(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "QMedWindows.txt")),
+                Sub(dde)
+                    MitQuelle("Q-Med",
+                        Sub(ordner)
+                            Dim patient As IxnoVan.ClassPPPatient = CType(Rufe("ModulePatientendaten", "getPatientdata", True), IxnoVan.ClassPPPatient)
+                            Assert.Equal("4720", patient.getPatientennummer)
+                            Assert.Equal("Neu", patient.getNachname)
+                        End Sub)
+                End Sub)
+        DatenbankFixture.Zahl("DELETE FROM Tbl_Patient WHERE pat_nr_ais = '4720'; SELECT 0")
+    End Sub
+
+    <Fact>
     Public Sub QMed_KritischesFensterSperrtBefehl()
         ' Without the list of critical windows no check is made and nothing is sent.
         MitQMed("", Nothing,
