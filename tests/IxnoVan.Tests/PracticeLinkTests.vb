@@ -164,6 +164,22 @@ Public Class PracticeLinkTests
     End Sub
 
     <Fact>
+    Public Sub GDT_KuerzereAntwortErsetztDieVorige()
+        ' The answer file is not removed in between: the second, shorter answer must hold only its own records.
+        Dim ordner As String = NeuerOrdner()
+        Dim ein As String = Path.Combine(ordner, "PRAX_KAL.GDT"), aus As String = Path.Combine(ordner, "KAL_PRAX.GDT")
+        For Each name As String In {"Mustermann-Langenbrückenhausen", "Berg"}
+            GDTDatei(ein, "80006301", "30004711", "3101" & name, "310301021980", "310612345 Musterstadt", "3107Hauptstrasse 7a", "31102")
+            Rufe("ModuleGDT", "GDT_schreiben", aus, Rufe("ModuleGDT", "GDT_lesen", ein), New Date(2024, 3, 5), "Kontrolle", "99")
+        Next
+        Dim antwort As New IxnoVan.SELREZO()
+        antwort.read(aus)
+        Assert.Equal("Berg", antwort.getValue(3101))
+        Assert.Equal(New FileInfo(aus).Length, CLng(antwort.getValue(8100)))
+        Directory.Delete(ordner, True)
+    End Sub
+
+    <Fact>
     Public Sub TurboMed_PatientWirdUebernommen()
         Dim ordner As String = NeuerOrdner()
         Dim datei As String = Path.Combine(ordner, "Patient.txt")
@@ -245,6 +261,23 @@ Public Class PracticeLinkTests
                     Assert.Equal("Muster", patient.getNachname)
                     Assert.Equal("0123-456", patient.getTel)
                 End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub QMed_PatientHolenMitDerMitgeliefertenFensterliste()
+        ' "Patient holen" with the patient source Q-Med and the QMedWindows.txt that 007's build ships.
+        Assert.True(CBool(Rufe("ModuleDatenbank", "DBStart", False, "")))
+        MitQMed("SBPRAXIS.m_PP.PP_PAT=4720;;Frau;Neu;Ida;Weg 2;12345;Musterstadt;;03.04.1980;0||" & Environment.NewLine,
+                File.ReadAllText(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "QMedWindows.txt")),
+                Sub(dde)
+                    MitQuelle("Q-Med",
+                        Sub(ordner)
+                            Dim patient As IxnoVan.ClassPPPatient = CType(Rufe("ModulePatientendaten", "getPatientdata", True), IxnoVan.ClassPPPatient)
+                            Assert.Equal("4720", patient.getPatientennummer)
+                            Assert.Equal("Neu", patient.getNachname)
+                        End Sub)
+                End Sub)
+        DatenbankFixture.Zahl("DELETE FROM Tbl_Patient WHERE pat_nr_ais = '4720'; SELECT 0")
     End Sub
 
     <Fact>
