@@ -119,6 +119,7 @@ Public Class Form_DBWizard
         AddLog("Daten eintragen...")
         'Einstellungen
         setDBSetting(getAppPath() & "Kalender.ini", "Datenbank/Typ", "MYSQL")
+        refreshDatenbanktyp()
         setDBSetting(getAppPath() & "Kalender.ini", "Datenbank/MYSQL/Datasource", txt_MySQL_Host.Text)
         setDBSetting(getAppPath() & "Kalender.ini", "Datenbank/MYSQL/Database", txt_MySQL_Katalog.Text)
         setDBSetting(getAppPath() & "Kalender.ini", "Datenbank/MYSQL/Port", txt_MySQL_Port.Text)
@@ -223,6 +224,7 @@ Public Class Form_DBWizard
     Public Sub MYSQLClientEinstellen()
         'Einstellungen
         setDBSetting(getAppPath() & "Kalender.ini", "Datenbank/Typ", "MYSQL")
+        refreshDatenbanktyp()
         setDBSetting(getAppPath() & "Kalender.ini", "Datenbank/MYSQL/Datasource", txt_MySQL_Host.Text)
         setDBSetting(getAppPath() & "Kalender.ini", "Datenbank/MYSQL/Database", txt_MySQL_Katalog.Text)
         setDBSetting(getAppPath() & "Kalender.ini", "Datenbank/MYSQL/Port", txt_MySQL_Port.Text)
@@ -243,6 +245,7 @@ Public Class Form_DBWizard
         System.IO.Directory.CreateDirectory(Pfad)
 
         setDBSetting(getAppPath() & "Kalender.ini", "Datenbank/Typ", "OLEDB")
+        refreshDatenbanktyp()
         setDBSetting(getAppPath() & "Kalender.ini", "Datenbank/OLEDB/Provider", "Microsoft.Jet.OLEDB.4.0")
         setDBSetting(getAppPath() & "Kalender.ini", "Datenbank/OLEDB/Datasource", Pfad)
         setDBSetting(getAppPath() & "Kalender.ini", "Datenbank/OLEDB/Database", "Termine.mdb")
@@ -322,6 +325,7 @@ Public Class Form_DBWizard
         Dim f As Form_SelectDatabase = New Form_SelectDatabase
         ' Weiter is enabled only when the dialog returns OK.
         If f.ShowDialog() = Windows.Forms.DialogResult.OK Then
+            refreshDatenbanktyp()
             btn_erwEinst.Text &= " OK"
             btn_weiter.Enabled = True
         End If

@@ -1,4 +1,5 @@
 Imports System.IO
+Imports System.Windows.Forms
 Imports MySql.Data.MySqlClient
 Imports Xunit
 
@@ -99,8 +100,8 @@ Public Class DatenbankCollection
 End Class
 
 ''' <summary>
-''' The start's database part, as FormKalenderV2_Shown runs it: the schema from TabDefs.xml (fixture),
-''' DBStart, the rights list, the first user's login.
+''' The start's database part, as FormKalenderV2_Shown runs it: the DB wizard, the schema from TabDefs.xml
+''' (fixture), DBStart, the rights list, the first user's login.
 ''' </summary>
 <Collection("Datenbank")>
 Public Class StartTests
@@ -123,6 +124,38 @@ Public Class StartTests
         Assert.False(benutzer.Anmelden("admin", "falsch"))
         Assert.True(benutzer.Anmelden("admin", "admin"))
         Assert.True(benutzer.IstBerechtigt("Termine erstellen"))
+    End Sub
+
+    <Fact>
+    Public Sub DBWizard_ManualPathsTypeHoldsInTheSameStart()
+        Dim ini As String = DatenbankFixture.Rufe("ModuleGlobal", "getAppPath").ToString() & "Kalender.ini"
+        Dim vorher As String = File.ReadAllText(ini)
+        ' As on a first start: the type read so far is the "n.a." the manual path writes.
+        DatenbankFixture.Rufe("ModuleINI", "setDBSetting", ini, "Datenbank/Typ", "n.a.")
+        DatenbankFixture.Rufe("ModuleDatenbank", "refreshDatenbanktyp")
+        ' The manual path opens Form_SelectDatabase modally; there MySQL is chosen and saved.
+        Dim speichern As New Timer With {.Interval = 200}
+        AddHandler speichern.Tick, Sub()
+                                       For Each wahl As IxnoVan.Form_SelectDatabase In Application.OpenForms.OfType(Of IxnoVan.Form_SelectDatabase)().ToList()
+                                           speichern.Stop()
+                                           CType(wahl.Controls.Find("rbtn_MySQL", True)(0), RadioButton).Checked = True
+                                           CType(wahl.Controls.Find("btn_Save", True)(0), Button).PerformClick()
+                                       Next
+                                   End Sub
+        Try
+            Using wizard As New IxnoVan.Form_DBWizard
+                wizard.Show()
+                CType(wizard.Controls.Find("rbtn_manuell", True)(0), RadioButton).Checked = True
+                speichern.Start()
+                CType(wizard.Controls.Find("btn_weiter", True)(0), Button).PerformClick()
+            End Using
+            ' FormKalenderV2's DatenbankStarten goes on with this type.
+            Assert.Equal("MYSQL", DatenbankFixture.Rufe("ModuleDatenbank", "gibDatenbanktyp"))
+        Finally
+            speichern.Dispose()
+            File.WriteAllText(ini, vorher)
+            DatenbankFixture.Rufe("ModuleDatenbank", "refreshDatenbanktyp")
+        End Try
     End Sub
 
 End Class
