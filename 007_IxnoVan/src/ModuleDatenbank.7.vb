@@ -432,9 +432,7 @@ Partial Module ModuleDatenbank
         Try
             command = DBSetSQLCommand(sqlstr, globaleConnection)
             DBSetSQLParameterStr(command, "@pOutlookID", OutlookID)
-            ' The date is sent as text in the current culture's format, so the column must accept
-            ' that form.
-            DBSetSQLParameterStr(command, "@pDelDatum", DelDatum.ToString())
+            DBSetSQLParameterDat(command, "@pDelDatum", DelDatum)
             command.ExecuteNonQuery()
             Return True
         Catch ex As Exception

@@ -41,36 +41,48 @@ Public Class OutlookSyncTests
     End Function
 
     <Fact>
-    Public Sub AppointmentGoesToOutlook_AndItsDeletionThereComesBack()
+    Public Sub AppointmentsGoToOutlook_AndDeletionsOnEitherSideAreTakenOver()
         Environment.SetEnvironmentVariable("XDG_DATA_HOME", Path.Combine(Path.GetTempPath(), "outlook_" & Guid.NewGuid().ToString("N")))
         Assert.True(CBool(DatenbankFixture.Rufe("ModuleDatenbank", "DBStart", False, "")))
         Setze("lic", New SolvaNex.Class_Licence(""))
         Dim text As String = "Outlook-Test " & Guid.NewGuid().ToString("N").Substring(0, 6)
-        Dim termin As New IxnoVan.ClassTermin
-        termin.setDatumVon(Date.Today.AddHours(10))
-        termin.setDatumBis(Date.Today.AddHours(10.5))
-        termin.setText(text)
-        termin.addPrimaryRessource(1)
-        termin.addRessource(1)
-        Programm.GetType("IxnoVan.ModuleDatenbank", True).GetMethod("DBSetTermin", New Type() {GetType(IxnoVan.ClassTermin), GetType(Boolean)}).Invoke(Nothing, New Object() {termin, False})
-        Assert.Equal(1, TermineImKalender(text))
+        Dim termine As New List(Of IxnoVan.ClassTermin)
+        For Each stunde As Integer In {10, 11}
+            Dim termin As New IxnoVan.ClassTermin
+            termin.setDatumVon(Date.Today.AddHours(stunde))
+            termin.setDatumBis(Date.Today.AddHours(stunde + 0.5))
+            termin.setText(text & " " & stunde)
+            termin.addPrimaryRessource(1)
+            termin.addRessource(1)
+            Programm.GetType("IxnoVan.ModuleDatenbank", True).GetMethod("DBSetTermin", New Type() {GetType(IxnoVan.ClassTermin), GetType(Boolean)}).Invoke(Nothing, New Object() {termin, False})
+            Assert.Equal(1, TermineImKalender(text & " " & stunde))
+            termine.Add(termin)
+        Next
 
-        ' The values FormSyncSettings saves: the resource, the default calendar, one week back and ahead.
+        ' The values FormSyncSettings saves: sync on, the resource, the default calendar, one week back and ahead.
+        Setze("SyncAktiv", True)
         Setze("SyncRessource", "Nicht zugeordnete Termine")
         Setze("SyncKalender", "Standardkalender")
         Setze("SyncZeitZ", "1 Woche")
         Setze("SyncZeitV", "1 Woche")
         Setze("SyncQMedPat", False)
+        Try
+            Synchronisieren()
+            Dim inOutlook As List(Of Outlook.AppointmentItem) = OutlookTermine(text & " 10")
+            Assert.Single(inOutlook)
+            Assert.Equal(Date.Today.AddHours(10), inOutlook(0).Start)
+            Assert.Single(OutlookTermine(text & " 11"))
 
-        Synchronisieren()
-        Dim inOutlook As List(Of Outlook.AppointmentItem) = OutlookTermine(text)
-        Assert.Single(inOutlook)
-        Assert.Equal(Date.Today.AddHours(10), inOutlook(0).Start)
-
-        ' Deleted in Outlook, it is deleted in the calendar at the next sync.
-        inOutlook(0).Delete()
-        Synchronisieren()
-        Assert.Equal(0, TermineImKalender(text))
+            ' Deleted in Outlook, it is deleted in the calendar at the next sync; deleted in the calendar
+            ' (as the grid menu's Löschen does), it is deleted in Outlook.
+            inOutlook(0).Delete()
+            DatenbankFixture.Rufe("ModuleDatenbank", "DBDeleteTermin", termine(1))
+            Synchronisieren()
+            Assert.Equal(0, TermineImKalender(text & " 10"))
+            Assert.Empty(OutlookTermine(text & " 11"))
+        Finally
+            Setze("SyncAktiv", False)
+        End Try
     End Sub
 
 End Class
