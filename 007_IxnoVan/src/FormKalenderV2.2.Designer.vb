@@ -233,7 +233,6 @@ Partial Class FormKalenderV2
         Me.SimpleTaskBar_Toolbox.CollapsePicture = CType(resources.GetObject("SimpleTaskBar_Toolbox.CollapsePicture"), System.Drawing.Bitmap)
         Me.SimpleTaskBar_Toolbox.ColorStyle = SimpleTaskBar.eColorStyle.None
         Me.SimpleTaskBar_Toolbox.Controls.Add(Me.btn_NewRecall)
-        Me.SimpleTaskBar_Toolbox.Controls.Add(Me.btn_OutlookSync)
         Me.SimpleTaskBar_Toolbox.Controls.Add(Me.btn_Recalls)
         Me.SimpleTaskBar_Toolbox.Controls.Add(Me.btn_Pinboard)
         Me.SimpleTaskBar_Toolbox.DisplayMode = SimpleTaskBar.eDisplayMode.Expanded
@@ -501,6 +500,7 @@ Partial Class FormKalenderV2
         '
         Me.btn_OutlookSync.ActivePicture = CType(0, Short)
         Me.btn_OutlookSync.AlphaBlending = CType(255, Byte)
+        Me.btn_OutlookSync.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.btn_OutlookSync.AnimationEnabled = False
         Me.btn_OutlookSync.AnimationInterval = CType(100, Short)
         Me.btn_OutlookSync.AnimationMode = Text3D.eAnimationMode.None

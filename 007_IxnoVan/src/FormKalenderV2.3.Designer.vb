@@ -568,6 +568,7 @@ Partial Class FormKalenderV2
         'panel_Cockpit
         '
         Me.panel_Cockpit.BackColor = System.Drawing.Color.White
+        Me.panel_Cockpit.Controls.Add(Me.btn_OutlookSync)
         Me.panel_Cockpit.Controls.Add(Me.lbl_Status)
         Me.panel_Cockpit.Controls.Add(Me.picBox_onlineSyncInProgress_silent)
         Me.panel_Cockpit.Controls.Add(Me.picbox_onlineSyncInProgress)

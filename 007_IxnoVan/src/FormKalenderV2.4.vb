@@ -508,6 +508,7 @@ Partial Public Class FormKalenderV2
             MaskStyle.FahneZeichnen(gCockpitAll, New Point(pb_HG_Cockpit.Width - MaskStyle.Cockpit_HG_unten.Width, ListView_Ressourcen.Location.Y - MaskStyle.Head_Mask_Flaeche.Height - 5),
                                     MaskStyle.Cockpit_HG_mitte.Width - SetFahneredu, MaskStyle.Color_Cockpit_HG, "Ressourcen")
             btn_anwenden.Location = New Point(pb_HG_Cockpit.Width - MaskStyle.Cockpit_HG_unten.Width + SetNavTop, ListView_Ressourcen.Location.Y + ListView_Ressourcen.Height + 5)
+            btn_OutlookSync.Location = New Point(btn_anwenden.Location.X, btn_anwenden.Location.Y + btn_anwenden.Height + 5)
 
             ' Assigned only after both flags are drawn, so the picture box shows the finished
             ' bitmap.

@@ -7,7 +7,7 @@ Imports Outlook = Microsoft.Office.Interop.Outlook
 
 ''' <summary>
 ''' Outlook sync (Mod_Synchronisation.StartSync with FormSyncSettings' values) against the Outlook
-''' stand-in, whose calendar is kept in a file under XDG_DATA_HOME.
+''' stand-in, whose calendar is kept in a file under XDG_DATA_HOME, and the calendar's button that starts it.
 ''' </summary>
 <Collection("Datenbank")>
 Public Class OutlookSyncTests
@@ -83,6 +83,16 @@ Public Class OutlookSyncTests
         Finally
             Setze("SyncAktiv", False)
         End Try
+    End Sub
+
+    ' With Sync aktiv the calendar shows btn_OutlookSync, whose click starts the sync with pb_Sync and
+    ' txt_SyncStatus inside it: it sits in the calendar's visible side panel, not in the hidden tool bar.
+    <Fact>
+    Public Sub SyncButton_SitsInTheCalendarsSidePanel()
+        Using kalender As New IxnoVan.FormKalenderV2
+            Dim teil As Func(Of String, Object) = Function(name) GetType(IxnoVan.FormKalenderV2).GetProperty(name, BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(kalender)
+            Assert.Same(teil("panel_Cockpit"), CType(teil("btn_OutlookSync"), Control).Parent)
+        End Using
     End Sub
 
 End Class
