@@ -230,7 +230,8 @@ Partial Public Class FormKalenderV2
 
     Public PatientJustClicked As Boolean
 
-    Private ComplAppList_DaysToRead As Integer
+    ' The complete list is read from ml_StartDate for as many days as ml_Termine has day slots.
+    Private ComplAppList_DaysToRead As Integer = UBound(ml_Termine)
     Private ComplAppList_DaysBackActual As Integer
     Private ComplAppList_DaysBackCompl As Integer
 

@@ -40,7 +40,8 @@ Public Class Form_QuickSearch
     Private Sub txt_Pattern_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txt_Pattern.KeyDown
         Select Case e.KeyCode
             Case Keys.Enter
-                StartSuche()
+                ' As the search button: the result column gets the list's width first.
+                btn_Search_Click(sender, e)
         End Select
     End Sub
 

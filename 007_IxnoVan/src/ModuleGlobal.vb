@@ -487,11 +487,12 @@ Module ModuleGlobal
 
     ''' <summary>
     ''' Global settings of this installation, read before the database is started: the global
-    ''' appointment list (Kalender.ini, Allgemein/GlobaleTerminListe).
+    ''' appointment list (Kalender.ini, Allgemein/GlobaleTerminListe). A new installation uses it:
+    ''' quick search and reminders read only that list, and FormGridSettings' box for it is disabled.
     ''' </summary>
     Public Sub GlobSett_LoadSettings()
         If Not Boolean.TryParse(getSetting(getAppPath() & INI_DATEI, "Allgemein", "GlobaleTerminListe"), GlobaleTerminListe) Then
-            GlobaleTerminListe = False
+            GlobaleTerminListe = True
             GlobSett_SaveSettings()
         End If
     End Sub

@@ -208,4 +208,31 @@ Public Class CalendarViewTests
         Assert.Equal(name & " Kontrolle", abHeute.Item(0).getText)
     End Sub
 
+    ' From the start on a new installation (FormLoad -> GlobSett_LoadSettings; the list read as
+    ' UserAngemeldet does, here by the calendar's own re-read ToolStripButton2): the complete list,
+    ' which quick search and the reminders read, holds the stored appointments ahead.
+    <Fact>
+    Public Sub QuickSearch_FromTheStartFindsTheStoredAppointments()
+        Assert.True(CBool(Rufe("ModuleDatenbank", "DBStart", False, "")))
+        Dim modul As Type = Programm.GetType("IxnoVan.ModuleGlobal", True)
+        Dim ini As String = CStr(Rufe("ModuleGlobal", "getAppPath")) & "Kalender.ini"
+        Dim r As ClassRessource = NeueRessource("Dr. Start " & Guid.NewGuid().ToString("N").Substring(0, 6), 15)
+        Dim name As String = "Startmann" & Guid.NewGuid().ToString("N").Substring(0, 6)
+        NeuerTermin(name & " Nachkontrolle", Date.Today.AddDays(40).AddHours(10), 30, r.getID)
+        Try
+            Rufe("ModuleINI", "setSetting", ini, "Allgemein", "GlobaleTerminListe", "")
+            Rufe("ModuleGlobal", "GlobSett_LoadSettings")
+            Assert.True(CBool(modul.GetField("GlobaleTerminListe").GetValue(Nothing)))
+            Using kal As New FormKalenderV2
+                GetType(FormKalenderV2).GetMethod("ToolStripButton2_Click", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(kal, {Nothing, EventArgs.Empty})
+                CType(Programm.GetType("IxnoVan.Module_CompleteAppList", True).GetField("wGetTermine").GetValue(Nothing), Threading.Thread).Join(30000)
+            End Using
+            Dim treffer As ClassTerminCollection = CType(Rufe("Module_CompleteAppList", "ComplAppList_SearchWithText", name, Nothing), ClassTerminCollection)
+            Assert.Equal(1, treffer.Count)
+        Finally
+            modul.GetField("GlobaleTerminListe").SetValue(Nothing, False)
+            Rufe("ModuleINI", "setSetting", ini, "Allgemein", "GlobaleTerminListe", "")
+        End Try
+    End Sub
+
 End Class
