@@ -139,7 +139,8 @@ Partial Public Class FormKalenderV2
 
     ''' <summary>
     ''' contrTerminGrid's Terminliste: one resource and day (PrintMode 0) through PrintDocument1,
-    ''' by the handler of the same name in the grid menu; Drucken by the print dialog above.
+    ''' by the handler of the same name in the grid menu (the calendar's own Vorschau below too);
+    ''' Drucken by the print dialog above.
     ''' </summary>
     Friend Sub TerminlisteDrucken(ByVal Ress As ClassRessource, ByVal Datum As Date, ByVal Menue As String)
         PrintMode = 0
@@ -154,6 +155,14 @@ Partial Public Class FormKalenderV2
             Case Else
                 DruckenToolStripMenuItem1_Click(Nothing, Nothing)
         End Select
+    End Sub
+
+    ''' <summary>
+    ''' The calendar's own grid menu: Terminliste > Vorschau shows the day and resource of the grid
+    ''' clicked last (ContMen_RM_Grid_Opening), as Drucken > Geklickter Tag und Ressource prints it.
+    ''' </summary>
+    Private Sub TerminlisteVorschau_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles VorschauToolStripMenuItem.Click
+        TerminlisteDrucken(ClickedRess, ClickedGrid.Datum, VorschauToolStripMenuItem.Name)
     End Sub
 
     ''' <summary>

@@ -584,7 +584,7 @@ Partial Public Class FormKalenderV2
 		NewPrintSetting.Dispose()
 	End Sub
 
-	Private Sub VorschauToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles VorschauToolStripMenuItem.Click
+	Private Sub VorschauToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
 		Dim MyPreviewDialog As New PrintPreviewDialog
 		' Only the preview checks that a valid printer is configured. The print menus go straight
 		' to the PrintDialog.

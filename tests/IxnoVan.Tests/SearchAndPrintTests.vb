@@ -1,6 +1,7 @@
 Imports System.Drawing
 Imports System.Drawing.Printing
 Imports System.Reflection
+Imports System.Windows.Forms
 Imports MySql.Data.MySqlClient
 Imports Xunit
 
@@ -169,6 +170,37 @@ Public Class SearchAndPrintTests
             liste.PrintController = vorschau
             liste.Print()
             Assert.True(DunklePunkte(vorschau) > 100, "Terminliste ohne Text")
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Terminliste_VorschauDesKalendersZeigtDenGeklicktenTag()
+        Dim tag As New Date(2031, 6, 9)
+        Termin("Kontrolle Becker", tag.AddHours(10), 30, "-1")
+        Termin("Zahnreinigung Schulz", tag.AddHours(11), 30, "-1")
+
+        ' The calendar's grid menu: its Opening keeps the clicked grid and resource; Terminliste >
+        ' Vorschau then shows the preview, which (with any message box) is closed once it is up.
+        Using kalender As New IxnoVan.FormKalenderV2, schliessen As New Timer With {.Interval = 200}
+            AddHandler schliessen.Tick, Sub()
+                                            For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
+                                                If f IsNot kalender Then f.Close()
+                                            Next
+                                        End Sub
+            schliessen.Start()
+            Dim art As BindingFlags = BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public
+            Dim typ As Type = GetType(IxnoVan.FormKalenderV2)
+            kalender.ClickedRess = CType(Rufe("ModuleRessourcen", "getRessourceZuID", 1), IxnoVan.ClassRessource)
+            kalender.ClickedGrid = New IxnoVan.Class_Termin_Grid With {.Datum = tag}
+            CType(typ.GetProperty("VorschauToolStripMenuItem", art).GetValue(kalender), ToolStripMenuItem).PerformClick()
+
+            ' The list as the preview was given it, from its first row again as every print starts.
+            typ.GetField("globalerZeilenCounter", art).SetValue(kalender, 0)
+            Dim liste As PrintDocument = CType(typ.GetProperty("PrintDocument1", art).GetValue(kalender), PrintDocument)
+            Dim vorschau As New PreviewPrintController
+            liste.PrintController = vorschau
+            liste.Print()
+            Assert.True(DunklePunkte(vorschau) > 100, "Vorschau ohne Termine")
         End Using
     End Sub
 
