@@ -177,12 +177,13 @@ Partial Public Class FormKalenderV2
     End Sub
 
     Private Sub LizenzMenuesDeaktivieren()
-        ' lic must already be set by LizenzPruefen. In the demo, all four print entries are
-        ' hidden.
+        ' lic must already be set by LizenzPruefen. In the demo, the print entries are hidden,
+        ' the grid menu's Terminliste > Drucken too.
         ToolStripDropDown_Drucken.Visible = Not lic.isDemo
         DruckenToolStripMenuItem.Visible = Not lic.isDemo
         mi_Drucken.Visible = Not lic.isDemo
         mi_Drucken.Enabled = Not lic.isDemo
+        DruckenToolStripMenuItem2.Visible = Not lic.isDemo
     End Sub
 
 

@@ -65,6 +65,8 @@ Partial Public Class contrTerminGrid
     ''' control loads.
     ''' </summary>
     Private Sub contrTerminGrid_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+        ' Terminliste > Drucken follows the calendar's demo rule (FormKalenderV2.LizenzMenuesDeaktivieren).
+        DruckenToolStripMenuItem2.Visible = Not lic.isDemo
         If Not IsSeparator Then
             DrawKalenderThread()
         Else

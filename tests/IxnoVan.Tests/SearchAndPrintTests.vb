@@ -204,6 +204,26 @@ Public Class SearchAndPrintTests
         End Using
     End Sub
 
+    ' Without a licence (demo) the calendar hides its print entries (LizenzMenuesDeaktivieren), the
+    ' grid menu's Terminliste > Drucken too, and so do the week view's day grids (contrTerminGrid).
+    <Fact>
+    Public Sub Terminliste_DruckenIstImDemoVerborgen()
+        GetType(IxnoVan.ClassTermin).Assembly.GetType("IxnoVan.ModuleGlobal", True).GetField("lic").SetValue(Nothing, New SolvaNex.Class_Licence(""))
+        Dim art As BindingFlags = BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public
+        Using kalender As New IxnoVan.FormKalenderV2
+            GetType(IxnoVan.FormKalenderV2).GetMethod("LizenzMenuesDeaktivieren", art).Invoke(kalender, Nothing)
+            Assert.False(CType(GetType(IxnoVan.FormKalenderV2).GetProperty("DruckenToolStripMenuItem2", art).GetValue(kalender), ToolStripMenuItem).Available)
+        End Using
+        Rufe("Mod_HintergrundOptik", "Update_Liste_HintergrundOptik") ' as the calendar's start loads it for the grids
+        Using wochen As New IxnoVan.FormWochenanzeige
+            wochen.MyRessource = CType(Rufe("ModuleRessourcen", "getRessourceZuID", 1), IxnoVan.ClassRessource)
+            wochen.MyTageAnzeigen = 1
+            wochen.Show()
+            Dim tag As IxnoVan.contrTerminGrid = wochen.Controls.Find("flow_Kalender", True)(0).Controls.OfType(Of IxnoVan.contrTerminGrid)().First()
+            Assert.False(CType(GetType(IxnoVan.contrTerminGrid).GetProperty("DruckenToolStripMenuItem2", art).GetValue(tag), ToolStripMenuItem).Available)
+        End Using
+    End Sub
+
     <Fact>
     Public Sub Terminzettel_DrucktDieTermineDesPatienten()
         Dim tag As New Date(2031, 5, 12)
