@@ -600,10 +600,14 @@ Partial Public Class FormKalenderV2
 		MyPreviewDialog.Document = PrintDocument1
 
 		globalerZeilenCounter = 0
+		' Mono's preview leaves its own print controller, spent after one run, on the document;
+		' the document's own one is put back, so the next preview or print works.
+		Dim Drucksteuerung As PrintController = PrintDocument1.PrintController
 		If MyPreviewDialog.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
 		Else
 
 		End If
+		PrintDocument1.PrintController = Drucksteuerung
 
 	End Sub
 

@@ -180,11 +180,13 @@ Public Class SearchAndPrintTests
         Termin("Zahnreinigung Schulz", tag.AddHours(11), 30, "-1")
 
         ' The calendar's grid menu: its Opening keeps the clicked grid and resource; Terminliste >
-        ' Vorschau then shows the preview, which (with any message box) is closed once it is up.
+        ' Vorschau then shows the preview, which (with any message box) is closed once it is up. A
+        ' second preview comes up without an error too.
+        Dim fenster As New List(Of String)
         Using kalender As New IxnoVan.FormKalenderV2, schliessen As New Timer With {.Interval = 200}
             AddHandler schliessen.Tick, Sub()
                                             For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
-                                                If f IsNot kalender Then f.Close()
+                                                If f IsNot kalender Then fenster.Add(f.Text) : f.Close()
                                             Next
                                         End Sub
             schliessen.Start()
@@ -192,7 +194,10 @@ Public Class SearchAndPrintTests
             Dim typ As Type = GetType(IxnoVan.FormKalenderV2)
             kalender.ClickedRess = CType(Rufe("ModuleRessourcen", "getRessourceZuID", 1), IxnoVan.ClassRessource)
             kalender.ClickedGrid = New IxnoVan.Class_Termin_Grid With {.Datum = tag}
-            CType(typ.GetProperty("VorschauToolStripMenuItem", art).GetValue(kalender), ToolStripMenuItem).PerformClick()
+            Dim vorschauMenue As ToolStripMenuItem = CType(typ.GetProperty("VorschauToolStripMenuItem", art).GetValue(kalender), ToolStripMenuItem)
+            vorschauMenue.PerformClick()
+            vorschauMenue.PerformClick()
+            Assert.DoesNotContain("Error", fenster)
 
             ' The list as the preview was given it, from its first row again as every print starts.
             typ.GetField("globalerZeilenCounter", art).SetValue(kalender, 0)
