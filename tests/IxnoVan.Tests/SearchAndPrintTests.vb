@@ -1,6 +1,7 @@
 Imports System.Drawing
 Imports System.Drawing.Printing
 Imports System.Reflection
+Imports System.Windows.Forms
 Imports MySql.Data.MySqlClient
 Imports Xunit
 
@@ -169,6 +170,62 @@ Public Class SearchAndPrintTests
             liste.PrintController = vorschau
             liste.Print()
             Assert.True(DunklePunkte(vorschau) > 100, "Terminliste ohne Text")
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Terminliste_VorschauDesKalendersZeigtDenGeklicktenTag()
+        Dim tag As New Date(2031, 6, 9)
+        Termin("Kontrolle Becker", tag.AddHours(10), 30, "-1")
+        Termin("Zahnreinigung Schulz", tag.AddHours(11), 30, "-1")
+
+        ' The calendar's grid menu: its Opening keeps the clicked grid and resource; Terminliste >
+        ' Vorschau then shows the preview, which (with any message box) is closed once it is up. A
+        ' second preview comes up without an error too.
+        Dim fenster As New List(Of String)
+        Using kalender As New IxnoVan.FormKalenderV2, schliessen As New Timer With {.Interval = 200}
+            AddHandler schliessen.Tick, Sub()
+                                            For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
+                                                If f IsNot kalender Then fenster.Add(f.Text) : f.Close()
+                                            Next
+                                        End Sub
+            schliessen.Start()
+            Dim art As BindingFlags = BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public
+            Dim typ As Type = GetType(IxnoVan.FormKalenderV2)
+            kalender.ClickedRess = CType(Rufe("ModuleRessourcen", "getRessourceZuID", 1), IxnoVan.ClassRessource)
+            kalender.ClickedGrid = New IxnoVan.Class_Termin_Grid With {.Datum = tag}
+            Dim vorschauMenue As ToolStripMenuItem = CType(typ.GetProperty("VorschauToolStripMenuItem", art).GetValue(kalender), ToolStripMenuItem)
+            vorschauMenue.PerformClick()
+            vorschauMenue.PerformClick()
+            Assert.DoesNotContain("Error", fenster)
+
+            ' The list as the preview was given it, from its first row again as every print starts.
+            typ.GetField("globalerZeilenCounter", art).SetValue(kalender, 0)
+            Dim liste As PrintDocument = CType(typ.GetProperty("PrintDocument1", art).GetValue(kalender), PrintDocument)
+            Dim vorschau As New PreviewPrintController
+            liste.PrintController = vorschau
+            liste.Print()
+            Assert.True(DunklePunkte(vorschau) > 100, "Vorschau ohne Termine")
+        End Using
+    End Sub
+
+    ' Without a licence (demo) the calendar hides its print entries (LizenzMenuesDeaktivieren), the
+    ' grid menu's Terminliste > Drucken too, and so do the week view's day grids (contrTerminGrid).
+    <Fact>
+    Public Sub Terminliste_DruckenIstImDemoVerborgen()
+        GetType(IxnoVan.ClassTermin).Assembly.GetType("IxnoVan.ModuleGlobal", True).GetField("lic").SetValue(Nothing, New SolvaNex.Class_Licence(""))
+        Dim art As BindingFlags = BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public
+        Using kalender As New IxnoVan.FormKalenderV2
+            GetType(IxnoVan.FormKalenderV2).GetMethod("LizenzMenuesDeaktivieren", art).Invoke(kalender, Nothing)
+            Assert.False(CType(GetType(IxnoVan.FormKalenderV2).GetProperty("DruckenToolStripMenuItem2", art).GetValue(kalender), ToolStripMenuItem).Available)
+        End Using
+        Rufe("Mod_HintergrundOptik", "Update_Liste_HintergrundOptik") ' as the calendar's start loads it for the grids
+        Using wochen As New IxnoVan.FormWochenanzeige
+            wochen.MyRessource = CType(Rufe("ModuleRessourcen", "getRessourceZuID", 1), IxnoVan.ClassRessource)
+            wochen.MyTageAnzeigen = 1
+            wochen.Show()
+            Dim tag As IxnoVan.contrTerminGrid = wochen.Controls.Find("flow_Kalender", True)(0).Controls.OfType(Of IxnoVan.contrTerminGrid)().First()
+            Assert.False(CType(GetType(IxnoVan.contrTerminGrid).GetProperty("DruckenToolStripMenuItem2", art).GetValue(tag), ToolStripMenuItem).Available)
         End Using
     End Sub
 
