@@ -774,7 +774,7 @@ Partial Class FormKalenderV2
         'MonthCalendar1
         '
         Me.MonthCalendar1.BackColor = System.Drawing.Color.Gainsboro
-        Me.MonthCalendar1.Font = New System.Drawing.Font("Tahoma", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.MonthCalendar1.Font = New System.Drawing.Font("Tahoma", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.MonthCalendar1.ForeColor = System.Drawing.Color.FromArgb(CType(CType(110, Byte), Integer), CType(CType(110, Byte), Integer), CType(CType(110, Byte), Integer))
         Me.MonthCalendar1.Location = New System.Drawing.Point(32, 75)
         Me.MonthCalendar1.MaxSelectionCount = 33

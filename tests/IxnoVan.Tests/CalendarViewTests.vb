@@ -98,6 +98,16 @@ Public Class CalendarViewTests
         End Using
     End Sub
 
+    ' Side calendar (K14 MonthCalendar1_DateSelected): Mono gives a row of days the height of the
+    ' calendar's font (Font.Height) and draws no day number whose line is taller than that.
+    <Fact>
+    Public Sub SideCalendar_DayNumbersFitTheirRows()
+        Using kal As New FormKalenderV2, bild As New System.Drawing.Bitmap(1, 1), g As System.Drawing.Graphics = System.Drawing.Graphics.FromImage(bild)
+            Dim schrift As System.Drawing.Font = CType(GetType(FormKalenderV2).GetProperty("MonthCalendar1", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(kal), System.Windows.Forms.MonthCalendar).Font
+            Assert.True(g.MeasureString("30", schrift).Height <= schrift.Height, schrift.ToString)
+        End Using
+    End Sub
+
     ' Save, select and delete of a named view (K16 ToolStrip_Filter): the list of names in [_Main_]
     ' ListItems, a view's section deleted with IniDeleteSektion (a Nothing key), a key with
     ' IniDeleteString (a Nothing value).
