@@ -365,6 +365,7 @@ Partial Class FormHintergrund
         '
         'dt_gueltigBis
         '
+        Me.dt_gueltigBis.CalendarFont = New System.Drawing.Font("Microsoft Sans Serif", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.dt_gueltigBis.Format = System.Windows.Forms.DateTimePickerFormat.Short
         Me.dt_gueltigBis.Location = New System.Drawing.Point(124, 44)
         Me.dt_gueltigBis.Name = "dt_gueltigBis"
@@ -383,6 +384,7 @@ Partial Class FormHintergrund
         '
         'dt_gueltigVon
         '
+        Me.dt_gueltigVon.CalendarFont = New System.Drawing.Font("Microsoft Sans Serif", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.dt_gueltigVon.Format = System.Windows.Forms.DateTimePickerFormat.Short
         Me.dt_gueltigVon.Location = New System.Drawing.Point(8, 16)
         Me.dt_gueltigVon.Name = "dt_gueltigVon"

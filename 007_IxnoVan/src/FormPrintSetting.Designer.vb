@@ -32,6 +32,7 @@ Partial Class FormPrintSetting
         '
         'dtpVon
         '
+        Me.dtpVon.CalendarFont = New System.Drawing.Font("Microsoft Sans Serif", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.dtpVon.Location = New System.Drawing.Point(12, 55)
         Me.dtpVon.Name = "dtpVon"
         Me.dtpVon.Size = New System.Drawing.Size(200, 20)
@@ -39,6 +40,7 @@ Partial Class FormPrintSetting
         '
         'dtpBis
         '
+        Me.dtpBis.CalendarFont = New System.Drawing.Font("Microsoft Sans Serif", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.dtpBis.Location = New System.Drawing.Point(265, 55)
         Me.dtpBis.Name = "dtpBis"
         Me.dtpBis.Size = New System.Drawing.Size(200, 20)

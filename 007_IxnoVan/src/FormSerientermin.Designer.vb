@@ -612,6 +612,7 @@ Partial Class FormSerientermin
         '
         'dt_datumBis
         '
+        Me.dt_datumBis.CalendarFont = New System.Drawing.Font("Microsoft Sans Serif", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.dt_datumBis.Format = System.Windows.Forms.DateTimePickerFormat.[Short]
         Me.dt_datumBis.Location = New System.Drawing.Point(280, 64)
         Me.dt_datumBis.Name = "dt_datumBis"
@@ -649,6 +650,7 @@ Partial Class FormSerientermin
         '
         'dt_datumVon
         '
+        Me.dt_datumVon.CalendarFont = New System.Drawing.Font("Microsoft Sans Serif", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.dt_datumVon.Format = System.Windows.Forms.DateTimePickerFormat.[Short]
         Me.dt_datumVon.Location = New System.Drawing.Point(64, 16)
         Me.dt_datumVon.Name = "dt_datumVon"

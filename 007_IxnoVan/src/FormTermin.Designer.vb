@@ -384,9 +384,9 @@ Partial Class FormTermin
         '
         'dt_datumVon
         '
-        Me.dt_datumVon.CalendarFont = New System.Drawing.Font("Verdana", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.dt_datumVon.CalendarMonthBackground = System.Drawing.Color.FromArgb(CType(CType(102, Byte), Integer), CType(CType(192, Byte), Integer), CType(CType(183, Byte), Integer))
         Me.dt_datumVon.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.dt_datumVon.CalendarFont = New System.Drawing.Font("Verdana", 10.5!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.dt_datumVon.Format = System.Windows.Forms.DateTimePickerFormat.[Short]
         Me.dt_datumVon.Location = New System.Drawing.Point(3, 2)
         Me.dt_datumVon.Name = "dt_datumVon"
@@ -396,6 +396,7 @@ Partial Class FormTermin
         'dt_datumBis
         '
         Me.dt_datumBis.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.dt_datumBis.CalendarFont = New System.Drawing.Font("Microsoft Sans Serif", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.dt_datumBis.Format = System.Windows.Forms.DateTimePickerFormat.[Short]
         Me.dt_datumBis.Location = New System.Drawing.Point(3, 26)
         Me.dt_datumBis.Name = "dt_datumBis"
@@ -475,6 +476,7 @@ Partial Class FormTermin
         '
         'dtPick_StartDatum
         '
+        Me.dtPick_StartDatum.CalendarFont = New System.Drawing.Font("Microsoft Sans Serif", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.dtPick_StartDatum.CustomFormat = "dd'.'MM'.'yyyy hh':'mm tt"
         Me.dtPick_StartDatum.Format = System.Windows.Forms.DateTimePickerFormat.Custom
         Me.dtPick_StartDatum.Location = New System.Drawing.Point(9, 47)

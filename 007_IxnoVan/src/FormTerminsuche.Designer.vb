@@ -64,6 +64,7 @@ Partial Class FormTerminsuche
         '
         'dt_datumBis
         '
+        Me.dt_datumBis.CalendarFont = New System.Drawing.Font("Microsoft Sans Serif", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.dt_datumBis.Format = System.Windows.Forms.DateTimePickerFormat.[Short]
         Me.dt_datumBis.Location = New System.Drawing.Point(220, 120)
         Me.dt_datumBis.Name = "dt_datumBis"
@@ -72,6 +73,7 @@ Partial Class FormTerminsuche
         '
         'dt_datumVon
         '
+        Me.dt_datumVon.CalendarFont = New System.Drawing.Font("Microsoft Sans Serif", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.dt_datumVon.Format = System.Windows.Forms.DateTimePickerFormat.[Short]
         Me.dt_datumVon.Location = New System.Drawing.Point(92, 120)
         Me.dt_datumVon.Name = "dt_datumVon"

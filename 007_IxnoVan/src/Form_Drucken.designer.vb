@@ -226,6 +226,7 @@ Partial Class Form_Drucken
         '
         'DateTimePicker1
         '
+        Me.DateTimePicker1.CalendarFont = New System.Drawing.Font("Microsoft Sans Serif", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.DateTimePicker1.Format = System.Windows.Forms.DateTimePickerFormat.[Short]
         Me.DateTimePicker1.Location = New System.Drawing.Point(77, 10)
         Me.DateTimePicker1.Name = "DateTimePicker1"

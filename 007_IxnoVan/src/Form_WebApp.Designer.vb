@@ -626,6 +626,7 @@ Partial Class Form_WebApp
         '
         'dtp_bis
         '
+        Me.dtp_bis.CalendarFont = New System.Drawing.Font("Microsoft Sans Serif", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.dtp_bis.Format = System.Windows.Forms.DateTimePickerFormat.[Short]
         Me.dtp_bis.Location = New System.Drawing.Point(418, 15)
         Me.dtp_bis.Name = "dtp_bis"
@@ -634,6 +635,7 @@ Partial Class Form_WebApp
         '
         'dtp_von
         '
+        Me.dtp_von.CalendarFont = New System.Drawing.Font("Microsoft Sans Serif", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.dtp_von.Format = System.Windows.Forms.DateTimePickerFormat.[Short]
         Me.dtp_von.Location = New System.Drawing.Point(271, 15)
         Me.dtp_von.Name = "dtp_von"

@@ -196,6 +196,7 @@ Partial Class HintergrundOptik
         '
         'dtGueltigBis
         '
+        Me.dtGueltigBis.CalendarFont = New System.Drawing.Font("Microsoft Sans Serif", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.dtGueltigBis.Enabled = False
         Me.dtGueltigBis.Format = System.Windows.Forms.DateTimePickerFormat.[Short]
         Me.dtGueltigBis.Location = New System.Drawing.Point(136, 32)
@@ -205,6 +206,7 @@ Partial Class HintergrundOptik
         '
         'dtGueltigVon
         '
+        Me.dtGueltigVon.CalendarFont = New System.Drawing.Font("Microsoft Sans Serif", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.dtGueltigVon.Enabled = False
         Me.dtGueltigVon.Format = System.Windows.Forms.DateTimePickerFormat.[Short]
         Me.dtGueltigVon.Location = New System.Drawing.Point(8, 32)

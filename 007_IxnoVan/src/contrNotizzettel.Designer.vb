@@ -59,6 +59,7 @@ Partial Class contrNotizzettel
         '
         'dtp_Gueltig
         '
+        Me.dtp_Gueltig.CalendarFont = New System.Drawing.Font("Microsoft Sans Serif", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.dtp_Gueltig.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
         Me.dtp_Gueltig.CalendarTitleBackColor = System.Drawing.SystemColors.ControlText
         Me.dtp_Gueltig.CalendarTitleForeColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))

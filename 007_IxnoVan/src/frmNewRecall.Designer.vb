@@ -59,6 +59,7 @@ Partial Class frmNewRecall
         '
         'dtp_StartDate
         '
+        Me.dtp_StartDate.CalendarFont = New System.Drawing.Font("Microsoft Sans Serif", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.dtp_StartDate.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
                     Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.dtp_StartDate.Location = New System.Drawing.Point(77, 15)

@@ -98,13 +98,20 @@ Public Class CalendarViewTests
         End Using
     End Sub
 
-    ' Side calendar (K14 MonthCalendar1_DateSelected): Mono gives a row of days the height of the
-    ' calendar's font (Font.Height) and draws no day number whose line is taller than that.
+    ' Side calendar (K14 MonthCalendar1_DateSelected) and the date pop-ups of the appointment dialog:
+    ' Mono gives a row of days the height of the calendar's font (Font.Height) and draws no day
+    ' number whose line is taller than that. A picker's pop-up takes the picker's own Font whenever
+    ' that is set, so its CalendarFont must come after it.
     <Fact>
-    Public Sub SideCalendar_DayNumbersFitTheirRows()
-        Using kal As New FormKalenderV2, bild As New System.Drawing.Bitmap(1, 1), g As System.Drawing.Graphics = System.Drawing.Graphics.FromImage(bild)
-            Dim schrift As System.Drawing.Font = CType(GetType(FormKalenderV2).GetProperty("MonthCalendar1", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(kal), System.Windows.Forms.MonthCalendar).Font
-            Assert.True(g.MeasureString("30", schrift).Height <= schrift.Height, schrift.ToString)
+    Public Sub SideCalendarAndDatePopups_DayNumbersFitTheirRows()
+        Using kal As New FormKalenderV2, termin As New FormTermin(False), bild As New System.Drawing.Bitmap(1, 1), g As System.Drawing.Graphics = System.Drawing.Graphics.FromImage(bild)
+            Dim schriften As New List(Of System.Drawing.Font) From {CType(GetType(FormKalenderV2).GetProperty("MonthCalendar1", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(kal), System.Windows.Forms.MonthCalendar).Font}
+            For Each name As String In {"dt_datumVon", "dt_datumBis"}
+                schriften.Add(CType(GetType(FormTermin).GetProperty(name, BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(termin), System.Windows.Forms.DateTimePicker).CalendarFont)
+            Next
+            For Each schrift As System.Drawing.Font In schriften
+                Assert.True(g.MeasureString("30", schrift).Height <= schrift.Height, schrift.ToString)
+            Next
         End Using
     End Sub
 
