@@ -198,6 +198,15 @@ Namespace Ribbon
             End Set
         End Property
 
+        ''' <summary>Esc on a bar of the start menu (where the keyboard goes back to when a sub menu
+        ''' closes) closes the start menu; the bar itself then gives up the keyboard. The keys are not
+        ''' handed on to the menu items' shortcuts: under Mono those take the top-level control of the
+        ''' key's window for a Form, and here it is the drop-down the start menu opens in.</summary>
+        Protected Overrides Function ProcessCmdKey(ByRef msg As Message, ByVal keyData As Keys) As Boolean
+            If keyData = Keys.Escape Then TryCast(Parent?.Parent, ToolStripDropDown)?.Close(ToolStripDropDownCloseReason.Keyboard)
+            Return False
+        End Function
+
         ''' <summary>Closes the start menu that holds the item (directly or in a sub menu).</summary>
         Friend Shared Sub SchliessenFuer(ByVal item As ToolStripItem)
             Dim leiste As ToolStrip = item.Owner
