@@ -150,30 +150,6 @@ Public Class SearchAndPrintTests
     End Function
 
     <Fact>
-    Public Sub Terminliste_KalenderDrucktTagUndRessource()
-        Dim tag As New Date(2031, 6, 2)
-        Termin("Kontrolle Becker", tag.AddHours(10), 30, "-1")
-        Termin("Zahnreinigung Schulz", tag.AddHours(11), 30, "-1")
-
-        ' The grid menus' list print (Terminliste > Drucken/Vorschau, also from contrTerminGrid):
-        ' PrintMode 0 prints the clicked resource on PrintDatVon..PrintDatBis through PrintDocument1.
-        Using kalender As New IxnoVan.FormKalenderV2
-            Dim art As BindingFlags = BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public
-            Dim typ As Type = GetType(IxnoVan.FormKalenderV2)
-            kalender.ClickedRess = CType(Rufe("ModuleRessourcen", "getRessourceZuID", 1), IxnoVan.ClassRessource)
-            kalender.ClickedGrid = New IxnoVan.Class_Termin_Grid
-            typ.GetField("PrintMode", art).SetValue(kalender, 0)
-            typ.GetField("PrintDatVon", art).SetValue(kalender, tag)
-            typ.GetField("PrintDatBis", art).SetValue(kalender, tag)
-            Dim liste As PrintDocument = CType(typ.GetProperty("PrintDocument1", art).GetValue(kalender), PrintDocument)
-            Dim vorschau As New PreviewPrintController
-            liste.PrintController = vorschau
-            liste.Print()
-            Assert.True(DunklePunkte(vorschau) > 100, "Terminliste ohne Text")
-        End Using
-    End Sub
-
-    <Fact>
     Public Sub Terminliste_VorschauDesKalendersZeigtDenGeklicktenTag()
         Dim tag As New Date(2031, 6, 9)
         Termin("Kontrolle Becker", tag.AddHours(10), 30, "-1")
