@@ -37,24 +37,12 @@ Public Class AppointmentTests
         Programm.GetType("IxnoVan.ModuleGlobal", True).GetField(feld).SetValue(Nothing, wert)
     End Sub
 
-    ''' <summary>A method of a module (Friend) or of an object, also a private one.</summary>
-    Friend Shared Function Rufe(ByVal ziel As Object, ByVal methode As String, ByVal ParamArray args() As Object) As Object
-        Dim t As Type = If(TypeOf ziel Is String, Programm.GetType("IxnoVan." & CStr(ziel), True), ziel.GetType)
-        Dim passend As MethodInfo = Nothing
-        For Each m As MethodInfo In t.GetMethods(Alle)
-            If m.Name <> methode OrElse m.GetParameters.Length <> args.Length Then Continue For
-            ' Among overloads the one taking the first argument's own type wins.
-            If passend Is Nothing OrElse (args.Length > 0 AndAlso args(0) IsNot Nothing AndAlso m.GetParameters(0).ParameterType Is args(0).GetType) Then passend = m
-        Next
-        If passend Is Nothing Then Throw New MissingMethodException(t.Name, methode)
-        Return passend.Invoke(If(TypeOf ziel Is String, Nothing, ziel), args)
+    Private Shared Function Rufe(ByVal ziel As Object, ByVal methode As String, ByVal ParamArray args() As Object) As Object
+        Return DatenbankFixture.Rufe(ziel, methode, args)
     End Function
 
-    ''' <summary>A control or field of a form (the designer's controls are Friend).</summary>
-    Friend Shared Function Teil(ByVal form As Object, ByVal name As String) As Object
-        Dim p As PropertyInfo = form.GetType.GetProperty(name, Alle)
-        If p IsNot Nothing Then Return p.GetValue(form, Nothing)
-        Return form.GetType.GetField(name, Alle).GetValue(form)
+    Private Shared Function Teil(ByVal form As Object, ByVal name As String) As Object
+        Return DatenbankFixture.Teil(form, name)
     End Function
 
     Private Shared Sub Klick(ByVal form As Object, ByVal handler As String)

@@ -92,7 +92,7 @@ Public Class CalendarViewTests
             kal.BMP_PicCount = 5
             GetType(FormKalenderV2).GetField("BMP_Count_Akt_s", BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).SetValue(kal, 1)
             Rufe(kal, "BMP_NeueArrayPos")
-            Dim seite As System.Windows.Forms.SelectionRange = CType(GetType(FormKalenderV2).GetProperty("MonthCalendar1", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(kal), System.Windows.Forms.MonthCalendar).SelectionRange
+            Dim seite As System.Windows.Forms.SelectionRange = CType(DatenbankFixture.Teil(kal, "MonthCalendar1"), System.Windows.Forms.MonthCalendar).SelectionRange
             Assert.Equal(New Date(2026, 12, 21), seite.Start)
             Assert.Equal(New Date(2026, 12, 27), seite.End)
         End Using
@@ -105,9 +105,9 @@ Public Class CalendarViewTests
     <Fact>
     Public Sub SideCalendarAndDatePopups_DayNumbersFitTheirRows()
         Using kal As New FormKalenderV2, termin As New FormTermin(False), bild As New System.Drawing.Bitmap(1, 1), g As System.Drawing.Graphics = System.Drawing.Graphics.FromImage(bild)
-            Dim schriften As New List(Of System.Drawing.Font) From {CType(GetType(FormKalenderV2).GetProperty("MonthCalendar1", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(kal), System.Windows.Forms.MonthCalendar).Font}
+            Dim schriften As New List(Of System.Drawing.Font) From {CType(DatenbankFixture.Teil(kal, "MonthCalendar1"), System.Windows.Forms.MonthCalendar).Font}
             For Each name As String In {"dt_datumVon", "dt_datumBis"}
-                schriften.Add(CType(GetType(FormTermin).GetProperty(name, BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(termin), System.Windows.Forms.DateTimePicker).CalendarFont)
+                schriften.Add(CType(DatenbankFixture.Teil(termin, name), System.Windows.Forms.DateTimePicker).CalendarFont)
             Next
             For Each schrift As System.Drawing.Font In schriften
                 Assert.True(g.MeasureString("30", schrift).Height <= schrift.Height, schrift.ToString)

@@ -90,8 +90,7 @@ Public Class OutlookSyncTests
     <Fact>
     Public Sub SyncButton_SitsInTheCalendarsSidePanel()
         Using kalender As New IxnoVan.FormKalenderV2
-            Dim teil As Func(Of String, Object) = Function(name) GetType(IxnoVan.FormKalenderV2).GetProperty(name, BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(kalender)
-            Assert.Same(teil("panel_Cockpit"), CType(teil("btn_OutlookSync"), Control).Parent)
+            Assert.Same(DatenbankFixture.Teil(kalender, "panel_Cockpit"), CType(DatenbankFixture.Teil(kalender, "btn_OutlookSync"), Control).Parent)
         End Using
     End Sub
 

@@ -21,11 +21,11 @@ Public Class SettingsTests
         Using form As New Form
             form.Controls.Add(eintrag)
             form.Show()
-            Dim name As TextBox = CType(AppointmentTests.Teil(eintrag, "txt_RessName"), TextBox)
+            Dim name As TextBox = CType(DatenbankFixture.Teil(eintrag, "txt_RessName"), TextBox)
             name.Text = "Sonografie"
-            AppointmentTests.Rufe(eintrag, "ll_Save_LinkClicked", Nothing, Nothing)
+            DatenbankFixture.Rufe(eintrag, "ll_Save_LinkClicked", Nothing, Nothing)
             name.Text = "Sonografie 2"
-            AppointmentTests.Rufe(eintrag, "ll_Save_LinkClicked", Nothing, Nothing)
+            DatenbankFixture.Rufe(eintrag, "ll_Save_LinkClicked", Nothing, Nothing)
         End Using
         Dim id As Integer = eintrag.GetRessource.getID
         Try
@@ -41,7 +41,7 @@ Public Class SettingsTests
         DatenbankFixture.Rufe("ModuleRessourcen", "initRessourcen")
         Using form As New HintergrundOptik
             form.Show()
-            Dim liste As ListBox = CType(AppointmentTests.Teil(form, "LbxWochentag"), ListBox)
+            Dim liste As ListBox = CType(DatenbankFixture.Teil(form, "LbxWochentag"), ListBox)
             ' Each weekday's middle lies in the list's visible area, where a click picks it.
             For tag As Integer = 0 To 6
                 Dim r As Drawing.Rectangle = liste.GetItemRectangle(tag)

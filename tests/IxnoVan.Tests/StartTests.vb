@@ -24,13 +24,27 @@ Public Class DatenbankFixture
         Return If(String.IsNullOrEmpty(wert), vorgabe, wert)
     End Function
 
-    ' ModuleGlobal, ModuleINI and ModuleDatenbank are Friend, so they are called through reflection;
-    ' overloads are told apart by their number of arguments.
-    Public Shared Function Rufe(ByVal modul As String, ByVal methode As String, ByVal ParamArray args() As Object) As Object
-        For Each m As Reflection.MethodInfo In GetType(IxnoVan.ClassUser).Assembly.GetType("IxnoVan." & modul, True).GetMethods()
-            If m.Name = methode AndAlso m.GetParameters.Length = args.Length Then Return m.Invoke(Nothing, args)
+    Private Const Alle As Reflection.BindingFlags = Reflection.BindingFlags.Public Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.Static
+
+    ' ModuleGlobal, ModuleINI and ModuleDatenbank are Friend, so they are called through reflection:
+    ' a method of a module (named) or of an object, also a private one; overloads are told apart by
+    ' their number of arguments, and among those the one taking the first argument's own type wins.
+    Public Shared Function Rufe(ByVal ziel As Object, ByVal methode As String, ByVal ParamArray args() As Object) As Object
+        Dim t As Type = If(TypeOf ziel Is String, GetType(IxnoVan.ClassUser).Assembly.GetType("IxnoVan." & CStr(ziel), True), ziel.GetType)
+        Dim passend As Reflection.MethodInfo = Nothing
+        For Each m As Reflection.MethodInfo In t.GetMethods(Alle)
+            If m.Name <> methode OrElse m.GetParameters.Length <> args.Length Then Continue For
+            If passend Is Nothing OrElse (args.Length > 0 AndAlso args(0) IsNot Nothing AndAlso m.GetParameters(0).ParameterType Is args(0).GetType) Then passend = m
         Next
-        Throw New MissingMethodException(modul, methode)
+        If passend Is Nothing Then Throw New MissingMethodException(t.Name, methode)
+        Return passend.Invoke(If(TypeOf ziel Is String, Nothing, ziel), args)
+    End Function
+
+    ''' <summary>A control or field of a form (the designer's controls are Friend).</summary>
+    Public Shared Function Teil(ByVal form As Object, ByVal name As String) As Object
+        Dim p As Reflection.PropertyInfo = form.GetType.GetProperty(name, Alle)
+        If p IsNot Nothing Then Return p.GetValue(form, Nothing)
+        Return form.GetType.GetField(name, Alle).GetValue(form)
     End Function
 
     ' A number from the test database; @p0, @p1, ... take the values.
