@@ -451,6 +451,7 @@ Public Class ClassTermin
     Overridable Function isOverlapping(ByVal Referenztermin As ClassTermin, ByVal Referenzdatum As Date) As Boolean
         If isAfter(Referenztermin, Referenzdatum) Then Return False
         If isBefore(Referenztermin, Referenzdatum) Then Return False
+        If Referenztermin.istSerie AndAlso Not CType(Referenztermin, ClassSerienTermin).achherrje(Me.getDatumVon.Date) AndAlso Not CType(Referenztermin, ClassSerienTermin).achherrje(Me.getDatumBis.Date) Then Return False
         Return True
     End Function
 
