@@ -97,9 +97,9 @@ Partial Module ModuleDatenbank
                     CMD = New System.Data.OleDb.OleDbCommand(sql)
                     CMD.Connection = globaleConnection
             End Select
-            ' With CloseConnection, closing this reader also closes globaleConnection, unlike the
-            ' other functions here, which use Default.
-            DR = CMD.ExecuteReader(System.Data.CommandBehavior.CloseConnection)
+            ' Like the other functions here, this uses Default, so closing this reader leaves
+            ' globaleConnection open.
+            DR = CMD.ExecuteReader(System.Data.CommandBehavior.Default)
             kategorien = ""
             Do While DR.Read()
                 kategorien = kategorien & DR.GetString(0) & ";"
@@ -109,8 +109,9 @@ Partial Module ModuleDatenbank
                     DR.Close()
                 End If
             End If
-            ' Drops the trailing ';'. With no rows, kategorien is empty and Substring(0, -1)
-            ' throws, so the message box appears and Nothing is returned.
+            ' Drops the trailing ';'. With no rows, kategorien is empty and an empty array is
+            ' returned.
+            If kategorien.Length = 0 Then Return New String() {}
             kategorien = kategorien.Substring(0, kategorien.Length - 1)
 
             ' A category name containing ';' comes back split into several entries.
@@ -159,6 +160,7 @@ Partial Module ModuleDatenbank
                     DR.Close()
                 End If
             End If
+            If kategorien.Length = 0 Then Return New String() {}
             kategorien = kategorien.Substring(0, kategorien.Length - 1)
 
             kategorieliste = Split(kategorien, ";")
