@@ -214,10 +214,10 @@ Partial Module ModuleDatenbank
                 End If
             Next
         Catch ex As Exception
-            ' The error is not rethrown. The user sees a warning, and the caller gets whatever was
-            ' collected before the failure, possibly an empty collection, with no sign that it is
-            ' incomplete.
+            ' The user sees a warning, and the error is then passed on to the caller, so no
+            ' incomplete collection is returned.
             MessageBox.Show(ex.Message, "Fehler in DBGetTermineZuRessourceUndDatumsintervall", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            Throw
         Finally
             ' Closes a reader that an exception left open in the middle of a loop.
             If Not (myReader Is Nothing) Then
@@ -370,6 +370,7 @@ Partial Module ModuleDatenbank
             Next
         Catch ex As Exception
             MessageBox.Show(ex.Message, "Fehler in DBGetTermineZuInhaltUndDatumsintervall", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            Throw
         Finally
             ' Closes a reader that an exception left open, whether from the search or from a
             ' resource query.
