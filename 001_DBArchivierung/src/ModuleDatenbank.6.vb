@@ -460,6 +460,7 @@ Partial Module ModuleDatenbank
             oleTrans.Commit()
         Catch ex As Exception
             result = False
+            termin.setID(0)
             Dim text As String = ""
             Try
                 ' Rollback is guarded so its own failure is added to the message instead of hiding
