@@ -230,7 +230,7 @@ Module ModuleDatenbank
 
             tmp = tmp & "Ein Fehler ist beim Einfügen des Termins aufgetreten" & Chr(13) & Chr(10)
             tmp = tmp & ex.Message & Chr(13) & Chr(10)
-            MessageBox.Show(ex.Message, "Fehler in DBInsertTermin (Serie)", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            MessageBox.Show(tmp, "Fehler in DBInsertTermin (Serie)", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
 
         Finally
 
