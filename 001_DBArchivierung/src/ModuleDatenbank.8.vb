@@ -268,7 +268,7 @@ Partial Module ModuleDatenbank
         Dim tw As System.IO.StreamWriter
 
         dbLoadCommand = "SELECT t.termin_id, t.datumVon, t.datumBis, t.inhalt, t.farbe, t.erledigt, t.erinnern, t.erinnernZeit, "
-        dbLoadCommand &= " t.serie, t.anzahl, t.ende, t.muster, t.nurArbeitstage, t.schrittweite, t.tagDesMonats, t.wochentage "
+        dbLoadCommand &= " t.serie, t.anzahl, t.ende, t.muster, t.nurArbeitstage, t.schrittweite, t.tagDesMonats, t.wochentage, t.wiederErinnernZeit "
         dbLoadCommand &= " FROM Tbl_Termine t WHERE "
 
         dbLoadCommand &= " t.termin_id not in (SELECT termin_id FROM Tbl_TermineRessourcen WHERE "
@@ -289,7 +289,7 @@ Partial Module ModuleDatenbank
                 ' Tbl_TermineRessourcen. The column list must match it, since serie is read by
                 ' position.
                 dbLoadCommand = "SELECT t1.termin_id, t1.datumVon, t1.datumBis, t1.inhalt, t1.farbe, t1.erledigt, t1.erinnern, t1.erinnernZeit, "
-                dbLoadCommand &= " t1.serie, t1.anzahl, t1.ende, t1.muster, t1.nurArbeitstage, t1.schrittweite, t1.tagDesMonats, t1.wochentage "
+                dbLoadCommand &= " t1.serie, t1.anzahl, t1.ende, t1.muster, t1.nurArbeitstage, t1.schrittweite, t1.tagDesMonats, t1.wochentage, t1.wiederErinnernZeit "
                 dbLoadCommand &= " FROM Tbl_Termine t1"
                 dbLoadCommand &= " LEFT JOIN Tbl_TermineRessourcen t2 ON t1.Termin_id = t2.Termin_id"
                 dbLoadCommand &= "  WHERE(t2.Termin_id Is NULL)"
@@ -354,6 +354,7 @@ Partial Module ModuleDatenbank
                     lSerienTermin.setErledigt(lReaderTermine.GetInt32(lReaderTermine.GetOrdinal("erledigt")))
                     lSerienTermin.setErinnern(lReaderTermine.GetInt32(lReaderTermine.GetOrdinal("erinnern")))
                     lSerienTermin.setErinnernZeit(lReaderTermine.GetInt32(lReaderTermine.GetOrdinal("erinnernZeit")))
+                    lSerienTermin.setWiederErinnernZeit(lReaderTermine.GetInt32(lReaderTermine.GetOrdinal("wiederErinnernZeit")))
 
                     lSerienTermin.setAnzahl(lReaderTermine.GetInt32(lReaderTermine.GetOrdinal("anzahl")))
                     lSerienTermin.setEnde(CType(lReaderTermine.GetInt32(lReaderTermine.GetOrdinal("ende")), ClassSerienTermin.endewerte))
