@@ -277,6 +277,7 @@ Partial Module ModuleDatenbank
       Else
          istLOKAL = Boolean.Parse(istLokalSt)
       End If
+      Return Not istLOKAL
    End Function
 
    Public Function istDatenbankOLE() As Boolean
