@@ -38,6 +38,7 @@ Module ModuleProtokoll
     'Protokolliert die Meldung in der Log-Datei
     Public Sub Log(ByVal logMessage As String)
 
+        If logDatei Is Nothing Then Exit Sub
         logDatei.Write(vbNewLine & "Log Entry : ")
         logDatei.WriteLine("{0} / {1} / {2}", gibBenutzer, System.DateTime.Now.ToLongTimeString, System.DateTime.Now.ToLongDateString)
         logDatei.WriteLine("  :{0}", logMessage)
