@@ -123,6 +123,7 @@ Public Class SELREZO
         Dim value As String
 
         fr = New StreamReader(fileName)
+        Try
 
         inh = fr.ReadLine
         Do While Not inh Is Nothing
@@ -136,9 +137,11 @@ Public Class SELREZO
             End If
             inh = fr.ReadLine
         Loop
+        Finally
         If Not fr Is Nothing Then
             fr.Close()
         End If
+        End Try
     End Sub
 
     ''' <summary>
@@ -153,15 +156,18 @@ Public Class SELREZO
         Dim key As String
         Dim value As String
         fr = File.OpenRead(fileName)
+        Try
         inh = fr.ReadByte
         Do Until inh = -1
             aktzeichen = Chr(inh)
             Select Case aktzeichen
                 Case Chr(10) 'Zeilenende
                 Case Chr(13) 'neue Zeile einlesen
+                    If Trim(bisher) <> "" Then
                     key = Mid(bisher, 4, 4)
                     value = Mid(bisher, 8)
                     setValue(CType(key, Integer), value)
+                    End If
                     bisher = ""
                 Case Else
                     bisher = bisher & Chr(inh)
@@ -174,9 +180,11 @@ Public Class SELREZO
             value = Mid(bisher, 8)
             setValue(CType(key, Integer), value)
         End If
+        Finally
         If Not fr Is Nothing Then
             fr.Close()
         End If
+        End Try
     End Sub
 
     Public Sub write(ByVal fileName As String, Optional ByVal append As Boolean = True)
@@ -203,9 +211,9 @@ Public Class SELREZO
         'abarbeiten der Namenseinträge
         'sortieren ist sicher schöner, aber brauch ich nicht
         For Each tmpKey As Object In myHashtable.Keys
-            ' These three are already written in the header and are skipped here. The other fields
+            ' These are already written in the header and are skipped here. The other fields
             ' follow the Hashtable order, which is unspecified.
-            If tmpKey = GDT_Konstanten.EmpfaengerID Or tmpKey = GDT_Konstanten.SenderID Or tmpKey = GDT_Konstanten.Version Then
+            If tmpKey = GDT_Konstanten.EmpfaengerID Or tmpKey = GDT_Konstanten.SenderID Or tmpKey = GDT_Konstanten.Version Or tmpKey = GDT_Konstanten.Satzart Or tmpKey = GDT_Konstanten.Dateilaenge Then
             Else
                 tmpStr = tmpKey.ToString & getValue(tmpKey)
                 arrList.Add(getLengthAsString(tmpStr, gesamt) & tmpStr)
