@@ -63,6 +63,7 @@ Public Class FormStart
     'Somit geht der Platz frei
     Private Function DBReorg() As Boolean
         Dim ok As Boolean = False
+        Dim verschoben As Boolean = False
         Try
 
             'Eventuell eine Datensicherung erstellen
@@ -70,7 +71,7 @@ Public Class FormStart
                 Dim DBSource As String = DB_Pfad & "\" & DB_Datei
                 ' The backup is taken before the rename, so it holds the uncompacted original.
                 ' With a short time of 14:05 the time part is 1405.
-                Dim DBDest As String = DB_Pfad & "\Sicherung" & System.DateTime.Now.ToShortDateString & "_" & System.DateTime.Now.ToShortTimeString.Substring(0, 2) & System.DateTime.Now.ToShortTimeString.Substring(3, 2) & ".mdb"
+                Dim DBDest As String = DB_Pfad & "\Sicherung" & System.DateTime.Now.ToString("dd.MM.yyyy") & "_" & System.DateTime.Now.ToString("HHmm") & ".mdb"
                 ' File.Copy does not overwrite, so a second run within the same minute throws and
                 ' reaches the Catch.
                 File.Copy(DBSource, DBDest)
@@ -78,6 +79,7 @@ Public Class FormStart
 
             'MDB im gleichen Pfad in die temporäre MDB umbenennen
             System.IO.File.Move(DB_Pfad & "\" & DB_Datei, DB_Pfad & "\ReorgTemp.mdb")
+            verschoben = True
 
             'Mach die Reorg mit der JET.DLL
             Dim justEngine As JRO.JetEngine = New JRO.JetEngineClass
@@ -91,12 +93,22 @@ Public Class FormStart
             ' ReorgTemp.mdb is the source and the original name becomes the new compacted file.
             ' The target must not exist, which is why the original was moved away first.
             justEngine.CompactDatabase(strDestCs, strSourceCS)
+            ' The compacted database is in place again, so a later failure must not replace it
+            ' with ReorgTemp.mdb.
+            verschoben = False
 
             'Temp. DB löschen
             File.Delete(DB_Pfad & "\ReorgTemp.mdb")
 
             ok = True
         Catch ex As Exception
+            If verschoben AndAlso File.Exists(DB_Pfad & "\ReorgTemp.mdb") Then
+                Try
+                    If File.Exists(DB_Pfad & "\" & DB_Datei) Then File.Delete(DB_Pfad & "\" & DB_Datei)
+                    File.Move(DB_Pfad & "\ReorgTemp.mdb", DB_Pfad & "\" & DB_Datei)
+                Catch
+                End Try
+            End If
             MessageBox.Show("Fehler bei der Reorganisation" & vbCrLf & ex.Message & vbCrLf & "Dieser Text wurde in die Zwischenablage kopiert")
             ok = False
         End Try
