@@ -21,7 +21,7 @@ Module ModINI
     Private Declare Ansi Function WritePrivateProfileString Lib "kernel32" _
     Alias "WritePrivateProfileStringA" (ByVal lpApplicationName As String, _
     ByVal lpKeyName As String, ByVal lpString As String, _
-    ByVal lpFileName As String) As Int64
+    ByVal lpFileName As String) As Int32
 
     Public DB_SOURCE As String = "Data source=c:\entwicklung\db\user.mdb;"
     Public DB_Provider As String = "Provider=Microsoft.Jet.OLEDB.4.0;"
