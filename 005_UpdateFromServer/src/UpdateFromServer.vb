@@ -82,6 +82,7 @@ Public Class UpdateFromServer
     End Sub
 
     Private Sub btn_start_Click(sender As Object, e As EventArgs) Handles btn_start.Click
+        If worker IsNot Nothing AndAlso worker.IsAlive Then Exit Sub
         worker = New System.Threading.Thread(AddressOf CopyFiles)
         worker.IsBackground = True
         worker.Start()
