@@ -156,7 +156,7 @@ Public Class Crypt
     End Function
 
     Public Shared Sub encryptFile(ByVal filename As String, ByVal cryptfilename As String, ByVal passadd As String, ByVal passmul As String)
-        Dim orgFile As New System.IO.FileStream(filename, System.IO.FileMode.Open)
+        Using orgFile As New System.IO.FileStream(filename, System.IO.FileMode.Open)
         Dim data() As Byte
         Dim cryptFile As New System.IO.FileStream(cryptfilename, System.IO.FileMode.Create)
 
@@ -167,10 +167,11 @@ Public Class Crypt
 
         orgFile.Close()
         cryptFile.Close()
+        End Using
     End Sub
 
     Public Shared Sub decryptFile(ByVal filename As String, ByVal cryptfilename As String, ByVal passadd As String, ByVal passmul As String)
-        Dim cryptFile As New System.IO.FileStream(filename, System.IO.FileMode.Open)
+        Using cryptFile As New System.IO.FileStream(filename, System.IO.FileMode.Open)
         Dim data() As Byte
         Dim orgFile As New System.IO.FileStream(cryptfilename, System.IO.FileMode.Create)
 
@@ -181,6 +182,7 @@ Public Class Crypt
 
         orgFile.Close()
         cryptFile.Close()
+        End Using
     End Sub
 
     Private Shared Function calcModInverse(ByVal n As Integer) As Integer
