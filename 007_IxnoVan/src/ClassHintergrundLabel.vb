@@ -104,14 +104,21 @@ Public Class ClassHintergrundLabel : Inherits Windows.Forms.Label
         If Me.WasZyklus <> refHGL.WasZyklus Then
             Return False
         End If
-        ' Both labels need parseable dates in both fields: Date.Parse throws on "" or Nothing and
-        ' reads the text in the current culture.
-        If Date.Parse(Me.Gueltig_Von).Date <> Date.Parse(refHGL.Gueltig_Von).Date Then
+        ' An empty date ("" or Nothing) only matches another empty date; set dates are read in the
+        ' current culture.
+        If Not sameDate(Me.Gueltig_Von, refHGL.Gueltig_Von) Then
             Return False
         End If
-        If Date.Parse(Me.Gueltig_Bis).Date <> Date.Parse(refHGL.Gueltig_Bis).Date Then
+        If Not sameDate(Me.Gueltig_Bis, refHGL.Gueltig_Bis) Then
             Return False
         End If
         Return True
+    End Function
+
+    Private Shared Function sameDate(ByVal a As String, ByVal b As String) As Boolean
+        If String.IsNullOrEmpty(a) OrElse String.IsNullOrEmpty(b) Then
+            Return String.IsNullOrEmpty(a) AndAlso String.IsNullOrEmpty(b)
+        End If
+        Return Date.Parse(a).Date = Date.Parse(b).Date
     End Function
 End Class
