@@ -434,7 +434,8 @@ Public Class ClassSerienTermin
             End Select
 
             If DateDiff(DateInterval.Day, vari, zeitpunkt.Date) >= 0 Then
-                vari = vari.AddMonths(getSchrittweite())
+                Dim monatsanfang As Date = New Date(vari.Year, vari.Month, 1).AddMonths(getSchrittweite())
+                vari = monatsanfang.AddDays(Math.Min(getTagDesMonats(), Date.DaysInMonth(monatsanfang.Year, monatsanfang.Month)) - 1)
             Else
                 Exit Do
             End If
@@ -456,7 +457,7 @@ Public Class ClassSerienTermin
             Return False
         End If
 
-        If DateDiff(DateInterval.Day, Me.getDatumVon.Date, New Date(Me.getDatumVon.Year, getSchrittweite(), getTagDesMonats()).Date) > 0 Then
+        If DateDiff(DateInterval.Day, Me.getDatumVon.Date, New Date(Me.getDatumVon.Year, getSchrittweite(), getTagDesMonats()).Date) >= 0 Then
             vari = New Date(getDatumVon.Year, getSchrittweite(), getTagDesMonats())
         Else
             vari = New Date(getDatumVon.Year + 1, getSchrittweite(), getTagDesMonats())
@@ -622,9 +623,14 @@ Public Class ClassSerienTermin
     End Function
 
     ''' <summary>
-    ''' Overlaps only when it is neither wholly after nor wholly before the reference.
+    ''' Overlaps only when it is neither wholly after nor wholly before the reference. A single
+    ''' reference on days this series does not occur on never overlaps.
     ''' </summary>
     Public Overrides Function isOverlapping(ByVal Referenztermin As ClassTermin, ByVal Referenzdatum As Date) As Boolean
+        If Not Referenztermin.istSerie() AndAlso Not achherrje(Referenztermin.getDatumVon().Date) AndAlso Not achherrje(Referenztermin.getDatumBis().Date) Then
+            Return False
+        End If
+
         If isAfter(Referenztermin, Referenzdatum) Then
             Return False
         End If
