@@ -285,6 +285,7 @@ Public Class ClassTermin
                     Color.FromArgb(255 * f, StyleHG_TRes.R, StyleHG_TRes.G, StyleHG_TRes.B))
 
         gr.FillRectangle(Brush, rectg)
+        Brush.Dispose()
 
         '############################################################################################
         '### Draw Rectangle HighlightClicked 
@@ -774,10 +775,9 @@ Public Class ClassTermin
     End Function
     Public Overridable Function isValidAt(ByVal zeitpunkt As Date) As Boolean
         ' Compares calendar days only, inclusive at both ends, so 23:00 to 01:00 the next day is
-        ' valid on both days. The "dd.MM.yyyy" text is parsed back by CDate using the current
-        ' culture.
-        If CDate(Format(Me.getDatumVon, "dd.MM.yyyy")) <= CDate(Format(zeitpunkt, "dd.MM.yyyy")) _
-         And CDate(Format(zeitpunkt, "dd.MM.yyyy")) <= CDate(Format(Me.getDatumBis, "dd.MM.yyyy")) Then
+        ' valid on both days.
+        If Me.getDatumVon.Date <= zeitpunkt.Date _
+         And zeitpunkt.Date <= Me.getDatumBis.Date Then
             Return True
         Else
             Return False
