@@ -110,13 +110,15 @@ Public Class Class_FormStyle
             MaskStyle.FahneZeichnen(Grafik_Head, New Point(0, (CInt(PicBox_Head.Height / 2))), Fahnenweite, MaskStyle.Color_Cockpit_HG, Bezeichnung)
 
             ' Bild erstellen und Grafik entsorgen 
+            Dim oldImage As Image = PicBox_Head.BackgroundImage
             PicBox_Head.BackgroundImage = bitmap_Head
-            ' Only the Graphics is disposed here. The bitmap is still in use as the picture box's
-            ' background.
+            If oldImage IsNot Nothing Then oldImage.Dispose()
+            ' The Graphics and the previous background are disposed here. The new bitmap is still
+            ' in use as the picture box's background.
             Grafik_Head.Dispose()
 
         Catch ex As Exception
-            Call Me.SetForm()
+            ' The banner stays as it was until the next redraw.
         End Try
      
     End Sub
