@@ -240,7 +240,9 @@ Public Partial Class Class_FormStyle_RoundCorner
             End Select
             MaskStyle.FahneZeichnen(grTmp, New Point(4, PicBox_Head.Height / 2), fhwidth, MaskStyle.Color_Cockpit_HG, Bezeichnung)
 
+            Dim oldHeadImage As Image = PicBox_Head.BackgroundImage
             PicBox_Head.BackgroundImage = bmpTmp
+            If oldHeadImage IsNot Nothing Then oldHeadImage.Dispose()
             grTmp.Dispose()
 
             'Rand zeichnen
@@ -291,7 +293,11 @@ Public Partial Class Class_FormStyle_RoundCorner
             Exit Sub
         Catch ex As Exception
 
-            SetForm()
+            If Not SetFormRetrying Then
+                SetFormRetrying = True
+                SetForm()
+                SetFormRetrying = False
+            End If
             Exit Sub
         End Try
 
@@ -424,7 +430,12 @@ Public Partial Class Class_FormStyle_RoundCorner
         End If
     End Sub
     Dim FormUpdateRunning As Boolean = False
+    Dim SetFormRetrying As Boolean = False
     Private Sub thr_Panel_ChangeSize_MouseMove()
+        If ThisForm.InvokeRequired Then
+            ThisForm.Invoke(New MethodInvoker(AddressOf thr_Panel_ChangeSize_MouseMove))
+            Exit Sub
+        End If
         ' A worker that finds the flag set returns without resizing.
         If FormUpdateRunning = False Then
             FormUpdateRunning = True
