@@ -241,6 +241,7 @@ Public Class Class_Styles
         ' Start and end colour are the same, so this gradient brush paints a flat fill.
         Dim LinkerPin As New Drawing2D.LinearGradientBrush(Rect, Farbe, Farbe, 0, True)
         g.FillRectangle(LinkerPin, Rect)
+        LinkerPin.Dispose()
         ' DrawImage stretches the MaskStyle image into Rect, whose size comes from this instance's
         ' Head_Mask_links. Both images need the same size or the mask is scaled.
         g.DrawImage(MaskStyle.Head_Mask_links, Rect)
@@ -250,6 +251,7 @@ Public Class Class_Styles
         LinkerPin = New Drawing2D.LinearGradientBrush(Rect, Farbe, Farbe, 0, True)
 
         g.FillRectangle(LinkerPin, Rect)
+        LinkerPin.Dispose()
         g.DrawImage(MaskStyle.Head_Mask_Flaeche, Rect)
 
         ' The right cap starts exactly where the middle section ends, with no gap or overlap.
@@ -257,6 +259,7 @@ Public Class Class_Styles
         LinkerPin = New Drawing2D.LinearGradientBrush(Rect, Farbe, Farbe, 0, True)
 
         g.FillRectangle(LinkerPin, Rect)
+        LinkerPin.Dispose()
         g.DrawImage(MaskStyle.Head_Mask_rechts, Rect)
 
         ' The text starts 10 pixels right of Pos.X but keeps the full width Breite, so it reaches
@@ -276,7 +279,10 @@ Public Class Class_Styles
         Else
             Farbe = SolvaNex.FormTools.Color_FromHex("#ffffff")
         End If
-        g.DrawString(Text, Font(12), New SolidBrush(Farbe), r2, sfCentered)
+        Using TextFont As Drawing.Font = Font(12), TextBrush As New SolidBrush(Farbe)
+            g.DrawString(Text, TextFont, TextBrush, r2, sfCentered)
+        End Using
+        sfCentered.Dispose()
 
 
     End Sub
