@@ -183,6 +183,9 @@ Public Class Class_Termin_GDI
         ' The text is always black and is laid out inside the block's rectangle, so long titles
         ' wrap within 30 px.
         gr.DrawString(TerminText, TerminFont, System.Drawing.Brushes.Black, New RectangleF(LocationStart.X, LocationStart.Y, Width, Height))
+        FillBrush.Dispose()
+        DrawPen.Dispose()
+        format1.Dispose()
 
 
     End Sub
