@@ -587,6 +587,7 @@ Public Class Class_Termin_Grid
                 ' Start and end colour are the same, so the gradient brush fills evenly.
                 Dim br As New System.Drawing.Drawing2D.LinearGradientBrush(rect2, TerminFarbe, TerminFarbe, 0.0F, True)
                 GraphicContainer.FillRectangle(br, rect2)
+                br.Dispose()
 
                 Dim DateTimeJetzt As New DateTime(DateTime.Today.Year, DateTime.Today.Month, DateTime.Today.Day, DateTime.Now.Hour, DateTime.Now.Minute, DateTime.Now.Second)
 
@@ -676,6 +677,7 @@ Public Class Class_Termin_Grid
 
                     If Not OnlyTimeLine Then _
                     GraphicContainer.DrawString(Text, StrFontArial, New SolidBrush(SolvaNex.FormTools.Color_FromHex("#6e6e6e")), rect3, myFormatFar)
+                    StrFontArial.Dispose()
 
                 End If
 
@@ -1361,6 +1363,8 @@ Public Class Class_Termin_Grid
 
             ' The prepared bitmap goes over the plain fill in rect2.
             gr.DrawImage(OwnFarbverlauf, rect2)
+            GraphicOwn.Dispose()
+            OwnFarbverlauf.Dispose()
 
 
         End If 'RandLi
