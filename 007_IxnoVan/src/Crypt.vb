@@ -121,32 +121,43 @@ Public Class Crypt
         Dim fs, csfs As IO.FileStream
         Dim buf() As Byte
         fs = New IO.FileStream(filename, IO.FileMode.Open)
-        csfs = New IO.FileStream(cryptfilename, IO.FileMode.Create)
-        ReDim buf(CInt(fs.Length - 1))
-        fs.Read(buf, 0, CInt(fs.Length))
+        Try
+            csfs = New IO.FileStream(cryptfilename, IO.FileMode.Create)
+            Try
+                ReDim buf(CInt(fs.Length - 1))
+                fs.Read(buf, 0, CInt(fs.Length))
 
-        csfs.Write(encrypt(buf, passadd, passmul), 0, buf.Length)
-
-        fs.Close()
-        csfs.Close()
+                csfs.Write(encrypt(buf, passadd, passmul), 0, buf.Length)
+            Finally
+                csfs.Close()
+            End Try
+        Finally
+            fs.Close()
+        End Try
     End Sub
 
     Public Shared Sub decryptFile(ByVal filename As String, ByVal cryptfilename As String, ByVal passadd As String, ByVal passmul As String)
         Dim fs, csfs As IO.FileStream
         Dim buf() As Byte
         fs = New IO.FileStream(filename, IO.FileMode.Open)
-        csfs = New IO.FileStream(cryptfilename, IO.FileMode.Create)
-        ReDim buf(CInt(fs.Length - 1))
-        fs.Read(buf, 0, CInt(fs.Length))
+        Try
+            csfs = New IO.FileStream(cryptfilename, IO.FileMode.Create)
+            Try
+                ReDim buf(CInt(fs.Length - 1))
+                fs.Read(buf, 0, CInt(fs.Length))
 
-        csfs.Write(decrypt(buf, passadd, passmul), 0, buf.Length)
-
-        fs.Close()
-        csfs.Close()
+                csfs.Write(decrypt(buf, passadd, passmul), 0, buf.Length)
+            Finally
+                csfs.Close()
+            End Try
+        Finally
+            fs.Close()
+        End Try
     End Sub
 
     Private Shared Function calcModInverse(ByVal n As Integer) As Integer
         Dim y As Decimal, i As Integer
+        If n Mod CHAR_COUNT = 0 Then Throw New ArgumentException("The multiplier password contains a character without a modular inverse.")
         Do
             i += 1
             y = (i * n) Mod CHAR_COUNT
