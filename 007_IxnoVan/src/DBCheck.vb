@@ -230,6 +230,7 @@ Public Class DBCheck
                                 myCon.close()
                             Catch ex3 As Exception
                                 MessageBox.Show("Fehler bei: CREATE DATABSE " & gibDatenbanknamen() & vbCrLf & ex3.Message)
+                                myCon.close()
                                 Exit Sub
                             End Try
 
