@@ -7,10 +7,14 @@ Public Class FormEingabe
     Private Sub btn_liste_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_liste.Click
         Dim frm As FormListen
         frm = New FormListen()
+        Try
         Select Case frm.ShowDialog(Me)
             Case Windows.Forms.DialogResult.OK
 
         End Select
+        Finally
+            frm.Dispose()
+        End Try
     End Sub
     Private Sub btn_ok_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_ok.Click
         ' Each flag is set before it is written, so this session uses the new choice at once.
