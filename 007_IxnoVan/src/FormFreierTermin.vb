@@ -108,8 +108,8 @@ Public Class FormFreierTermin
     ''' <summary>
     ''' Selects the last entry not later than newTime, so a time between two steps snaps down: 08:07
     ''' selects "08:05", since "08:10" is the first greater entry. Zero-padded "HH:mm" makes string
-    ''' order equal time order. A time of 23:55 or later finds no greater entry and leaves the
-    ''' selection unchanged.
+    ''' order equal time order. A time of 23:55 or later finds no greater entry and selects the
+    ''' last entry.
     ''' </summary>
     Private Sub selectTime(ByVal cmb As Qios.DevSuite.Components.QComboBox, ByVal newTime As Date)
         Dim index As Integer
@@ -117,6 +117,7 @@ Public Class FormFreierTermin
 
         selectedTime = Format(newTime, "HH:mm")
 
+        cmb.SelectedIndex = cmb.Items.Count - 1
         For index = 0 To cmb.Items.Count - 1
             If cmb.Items(index) > selectedTime Then
                 cmb.SelectedIndex = index - 1
