@@ -131,7 +131,7 @@ Partial Public Class FormGridSettings
         Try
             ' The height is fixed at 1080 and must match the Hoehe given to both grids.
             Dim DemoBitMap As New Bitmap(Panel1.Width, 1080, Imaging.PixelFormat.Format32bppRgb)
-            Dim DemoGrafik As Graphics = Graphics.FromImage(DemoBitMap)
+            Using DemoGrafik As Graphics = Graphics.FromImage(DemoBitMap)
 
 
             Dim DemoTermine1 As New ArrayList
@@ -226,6 +226,7 @@ Partial Public Class FormGridSettings
                 .Termine = DemoTermine2.Clone
             End With
             DemoGrid2.Draw(DemoGrafik, Panel1.BackColor, False)
+            End Using
             PicBox_Grid.Location = New Point(0, 0)
             PicBox_Grid.Size = DemoBitMap.Size
             ' The picture box is set 20 pixels narrower than the bitmap, so its right edge is cut
