@@ -114,7 +114,7 @@ Public Class FormHintergrund
                 ' Delete comes before insert: all rows of this resource and status are replaced by
                 ' the list. If an insert fails, the rows already inserted remain and the flag
                 ' stays set.
-                hintergrundAuswerten(hgKernzeit)
+                If rb_Kernzeit.Checked Then hintergrundAuswerten(hgKernzeit)
                 If hintergrundLoeschen(True) = True Then
                     If hintergrundSpeichern(hgKernzeit) = True Then
                         erfolg = True
@@ -123,7 +123,7 @@ Public Class FormHintergrund
                 End If
             End If
             If flagAenderungSonst Then
-                hintergrundAuswerten(hgSonstige)
+                If rb_sonstige.Checked Then hintergrundAuswerten(hgSonstige)
                 If hintergrundLoeschen(False) = True Then
                     If hintergrundSpeichern(hgSonstige) = True Then
                         erfolg = True
@@ -559,6 +559,11 @@ Public Class FormHintergrund
 
         checkEinstellungen = False
 
+        If cmb_Ressourcen.SelectedIndex = -1 Then
+            MessageBox.Show(i18n("Please choose a resource."))
+            Exit Function
+        End If
+
         'wenn SONSTIGE => Beschreibung angeben!
         If rb_sonstige.Checked Then
             If txt_beschreibung.Text.Trim = "" Then
@@ -811,8 +816,8 @@ Public Class FormHintergrund
                                 neuHG.Gueltig_Bis = neuHG.Gueltig_Von
                             End If
 
-                            If rb_Kernzeit.Checked Then
-                                ' The status follows the mode radio button and matches the status
+                            If hgList Is hgKernzeit Then
+                                ' The status follows the list being rebuilt and matches the status
                                 ' that Save deletes.
                                 neuHG.Status = "kz"
 
@@ -892,7 +897,7 @@ Public Class FormHintergrund
                                 neuHG.Gueltig_Bis = neuHG.Gueltig_Von
                             End If
 
-                            If rb_Kernzeit.Checked Then
+                            If hgList Is hgKernzeit Then
                                 neuHG.Status = "kz"
 
                             Else
@@ -964,7 +969,7 @@ Public Class FormHintergrund
                         neuHG.Gueltig_Bis = neuHG.Gueltig_Von
                     End If
 
-                    If rb_Kernzeit.Checked Then
+                    If hgList Is hgKernzeit Then
                         neuHG.Status = "kz"
                     Else
                         neuHG.Status = "rz"
@@ -995,7 +1000,7 @@ Public Class FormHintergrund
 
         Dim resID As Integer = getAlleRessourcen().Item(cmb_Ressourcen.SelectedIndex).getID
         Dim myCommand As IDbCommand
-        Dim myReader As System.Data.IDataReader
+        Dim myReader As System.Data.IDataReader = Nothing
         Dim zwischenHG As ClassHintergrund
 
         'vorher alle Elemente löschen
@@ -1035,16 +1040,15 @@ Public Class FormHintergrund
 
             End While
 
+        Catch ex As Exception
+
+            MessageBox.Show(ex.Message)
+        Finally
             If Not myReader Is Nothing Then
                 If Not myReader.IsClosed Then
                     myReader.Close()
                 End If
             End If
-
-        Catch ex As Exception
-
-            MessageBox.Show(ex.Message)
-        Finally
 
         End Try
 
