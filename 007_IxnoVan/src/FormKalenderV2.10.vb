@@ -44,6 +44,12 @@ Partial Public Class FormKalenderV2
         Me.Panel_bittewarten.Size = New System.Drawing.Size(Me.SplitContainer1.Width, Me.SplitContainer1.Height)
         Me.Panel_bittewarten.Visible = True
 
+        For idx As Integer = Me.Panel_bittewarten.Controls.Count - 1 To 0 Step -1
+            If TypeOf Me.Panel_bittewarten.Controls(idx) Is contrNotizContainer Then
+                Me.Panel_bittewarten.Controls(idx).Dispose()
+            End If
+        Next
+
         Dim NotizContainer As contrNotizContainer = New contrNotizContainer
         NotizContainer.Location = New System.Drawing.Point(6, 30)
         ' The note container is inset inside the overlay by CM_TERMIN_LOE (12) in width and 36 in
@@ -367,6 +373,12 @@ Partial Public Class FormKalenderV2
                 zeileIstTrennlinie = False
             End If
 
+            If i > 0 AndAlso UBound(MyXString) >= 2 AndAlso Not (zeileIstTrennlinie And linienGesetzt) Then
+                If i + zeilenFuerTermintext(ev.Graphics, MyXString(2), BreitenArr(2)) > absatz Then
+                    Exit Do
+                End If
+            End If
+
             'für jede spalte eine Zelle ..
             For SpaltenCounter = 0 To UBound(MyXString)
                 'X-Position der Spalte
@@ -460,7 +472,7 @@ Partial Public Class FormKalenderV2
                 End If
                 ' Vertical separator at the left edge of every column except the first.
                 If SpaltenCounter > 0 And linienGesetzt Then
-                    ev.Graphics.DrawLine(New Pen(Drawing.Color.Black), rectf.X, rectf.Y, rectf.X, rectf.Y + rectf.Height)
+                    ev.Graphics.DrawLine(Pens.Black, rectf.X, rectf.Y, rectf.X, rectf.Y + rectf.Height)
                 End If
 
 
@@ -473,14 +485,28 @@ Partial Public Class FormKalenderV2
         Loop
 
         'Wenn noch weitere Zeilen vorhanden sind, eine weitere Seite drucken
-        If Not MyXString Is Nothing Then
-            ' MyXString is Nothing only when the list ran out, so a page that ends full asks for
-            ' another one.
+        If Not MyXString Is Nothing AndAlso globalerZeilenCounter < AliasList.Count Then
+            ' MyXString is Nothing only when the list ran out. A page that ends full asks for
+            ' another one only while entries remain.
             ev.HasMorePages = True
         Else
             ev.HasMorePages = False
         End If
     End Sub
+
+    Private Function zeilenFuerTermintext(ByVal g As System.Drawing.Graphics, ByVal text As String, ByVal breite As Single) As Integer
+        Dim anzahl As Integer = 0
+        Do While text.Length > 0
+            Dim rest As String = ""
+            Do While g.MeasureString(text, myFont).ToSize.Width > breite
+                rest = text.Substring(text.Length - 1, 1) & rest
+                text = text.Substring(0, text.Length - 1)
+            Loop
+            text = rest.Trim
+            anzahl = anzahl + 1
+        Loop
+        Return Math.Max(1, anzahl)
+    End Function
 
     ''' <summary>
     ''' Collects the day's appointments for checked resources, sorted with ClassTerminComparer and
@@ -496,6 +522,7 @@ Partial Public Class FormKalenderV2
         For currentTag As Integer = 0 To alleTermineProTag.Count - 1
             Dim termin As ClassTermin
             termin = alleTermineProTag(currentTag)
+            i = 0
             For Each res As ClassRessource In GetSelectedRessourcen()
                 Try
 
@@ -520,6 +547,7 @@ Partial Public Class FormKalenderV2
 
                 Catch ex As Exception
                 End Try
+                i = i + 1
             Next
 
         Next
