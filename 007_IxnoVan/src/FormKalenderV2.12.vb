@@ -59,6 +59,8 @@ Partial Public Class FormKalenderV2
                     Scroll_From_UD_RD = New Bitmap(BMP_Scroll_UD_From) 'nach
                     'Invertiert
                     If BMP_ScrollToRight = False Then
+                        Scroll_To_RD.Dispose() : Scroll_To_U_RD.Dispose() : Scroll_To_UD_RD.Dispose()
+                        Scroll_From_RD.Dispose() : Scroll_From_U_RD.Dispose() : Scroll_From_UD_RD.Dispose()
                         Scroll_To_RD = New Bitmap(BMP_Scroll_From) 'von
                         Scroll_To_U_RD = New Bitmap(BMP_Scroll_U_From) 'von
                         Scroll_To_UD_RD = New Bitmap(BMP_Scroll_UD_From) 'von
@@ -80,6 +82,7 @@ Partial Public Class FormKalenderV2
                     Dim graph_Kalender As Graphics = Graphics.FromImage(BMP_Kal_Cur_G)
                     Dim graph_Kalender_U As Graphics = Graphics.FromImage(BMP_Kal_Cur_U_G)
                     Dim graph_Kalender_UD As Graphics = Graphics.FromImage(BMP_Kal_Cur_UD_G)
+                    Try
 
                     If BMP_ScrollToRight = True Then
                         ' Frame b puts the left b * SegPixel columns of the target at the right
@@ -168,7 +171,13 @@ Partial Public Class FormKalenderV2
 
                         BMP_Show_Image()
                     End If 'if ScrollToRight = True()
-                    graph_Kalender.Dispose()
+                    Finally
+                        graph_Kalender.Dispose()
+                        graph_Kalender_U.Dispose()
+                        graph_Kalender_UD.Dispose()
+                        Scroll_To_RD.Dispose() : Scroll_To_U_RD.Dispose() : Scroll_To_UD_RD.Dispose()
+                        Scroll_From_RD.Dispose() : Scroll_From_U_RD.Dispose() : Scroll_From_UD_RD.Dispose()
+                    End Try
                 End SyncLock
                 End SyncLock
                 End SyncLock
@@ -224,7 +233,7 @@ Partial Public Class FormKalenderV2
             'Schleife reicht minus1 wegen überschriften
             For I As Integer = 0 To BMP_KalGridZuBMPArrays.Length - 2
                 ' BMP_KalGrid(I) is only used for entries that are not Nothing.
-                If BMP_KalGridZuBMPArrays(I) IsNot Nothing Then
+                If BMP_KalGridZuBMPArrays(I) IsNot Nothing AndAlso BMP_KalGrid(I) IsNot Nothing Then
 
                     ' An exception shows the message and restarts the whole page from the array
                     ' and bitmap stored at that moment; the Do ends only after a pass without an
@@ -250,13 +259,14 @@ Partial Public Class FormKalenderV2
                                     ' replaced by further clones of it.
                                     Dim bmp_new As Bitmap = CType(BMP_KalGrid(I).Clone, Bitmap)
                                     Dim m_graphics As Graphics = Graphics.FromImage(bmp_new)
+                                    Try
                                     SyncLock bmp_new
                                         SyncLock m_graphics
                                             SyncLock GridsNewArr
                                                 For n As Integer = 0 To GridsNewArr.Length - 1
                                                     Dim tmp As Class_Termin_Grid = GridsNewArr(n)
-                                                    ' An exception repeats the same grid without a
-                                                    ' message, starting again with ClearAllTermine.
+                                                    ' An exception shows a message and the next grid
+                                                    ' follows.
                                                     Do
                                                         Try
                                                             ' Cancel leaves the remaining grids as they were,
@@ -323,14 +333,15 @@ Partial Public Class FormKalenderV2
                                                                     If Me.BMP_Count_Akt = I And Me.BMP_Count_Akt_s = I Then
                                                                         ' Wenn eines der Bilder zu einem der aktuell angezeigten Bilder gehört, 
                                                                         SyncLock PicBox_Kalender
-                                                                            PicBox_Kalender.Image = CType(bmp_new, Bitmap)
+                                                                            PicBox_Kalender.Image = CType(bmp_new.Clone, Bitmap)
                                                                         End SyncLock
                                                                     End If
                                                                 End If
                                                             End If
                                                             CanContinueInner = True
                                                         Catch ex As Exception
-                                                            CanContinueInner = False
+                                                            MessageBox.Show("Fehler beim aktualisieren thr_refreshAllGrids:" + vbCrLf + ex.Message)
+                                                            CanContinueInner = True
                                                         End Try
                                                     Loop While CanContinueInner = False
                                                 Next
@@ -338,6 +349,10 @@ Partial Public Class FormKalenderV2
                                         End SyncLock
 
                                     End SyncLock
+                                    Finally
+                                        m_graphics.Dispose()
+                                        bmp_new.Dispose()
+                                    End Try
                                 End SyncLock
                             End SyncLock
                             CanContinueOuter = True
@@ -387,8 +402,8 @@ Partial Public Class FormKalenderV2
 
             If GridsArr IsNot Nothing Then
                 CanContinue = True
-                ' An exception restarts the page without a message. Grids already changed in place
-                ' stay changed; only the bitmap is taken again from BMP_KalGrid(I).
+                ' An exception shows a message and the next page follows. Grids already changed in
+                ' place stay changed.
                 Do
                     Try
                         'Bitmap zum bearbeiten holen
@@ -467,7 +482,8 @@ Partial Public Class FormKalenderV2
                         Next
                         CanContinue = True
                     Catch ex As Exception
-                        CanContinue = False
+                        MessageBox.Show("Fehler beim aktualisieren thr_RefreshAllGridsByDate:" + vbCrLf + ex.Message)
+                        CanContinue = True
                     End Try
                 Loop While CanContinue = False
             End If
