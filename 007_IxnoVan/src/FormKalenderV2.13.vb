@@ -39,21 +39,19 @@ Partial Public Class FormKalenderV2
             'bearbeite nur, wenn 'was drin' ist
             If TerminGridArray IsNot Nothing Then
                 Erledigt = True
-                ' On an exception the index starts again from a fresh clone of
-                ' BMP_KalGrid(counter). That clone already holds any grids published before the
-                ' failure.
+                ' On an exception the rest of this index is skipped. Grids published before the
+                ' failure stay stored.
                 Do
 
-
+                    Dim BMP As Bitmap = Nothing
+                    Dim Grafik As Graphics = Nothing
                     Try
 
-                        Dim BMP As Bitmap
                         ' All grids of this index draw into one working copy. Each publish below
                         ' clones it again, so the picture fills in grid by grid.
                         BMP = CType(BMP_KalGrid(counter).Clone, Bitmap)
 
 
-                        Dim Grafik As Graphics
 
                         Grafik = Graphics.FromImage(BMP)
                         Dim _TerminGrid As Class_Termin_Grid
@@ -144,7 +142,10 @@ Partial Public Class FormKalenderV2
 
                     Catch ex As Exception
 
-                        Erledigt = False
+                        Erledigt = True
+                    Finally
+                        If Grafik IsNot Nothing Then Grafik.Dispose()
+                        If BMP IsNot Nothing Then BMP.Dispose()
                     End Try
 
                 Loop Until Erledigt = True
@@ -261,6 +262,8 @@ Partial Public Class FormKalenderV2
             End If
 
         Next
+        Grafik.Dispose()
+        BMP.Dispose()
         RefreshRunning = False
 
 
@@ -276,12 +279,12 @@ Partial Public Class FormKalenderV2
         FormWarten.Show()
 
         RefreshRunning = True
-        Dim BMP As Bitmap
-
+        Dim BMP As Bitmap = Nothing
+        Dim Grafik As Graphics = Nothing
+        Try
 
         BMP = CType(BMP_KalGrid(BMP_Count_Akt).Clone, Bitmap)
 
-        Dim Grafik As Graphics
         Grafik = Graphics.FromImage(BMP)
 
         Dim counter_Akt As Integer = BMP_Count_Akt
@@ -366,8 +369,12 @@ Partial Public Class FormKalenderV2
 
         Next
         RefreshRunning = False
-        FormWarten.Close()
-        FormWarten.Dispose()
+        Finally
+            If Grafik IsNot Nothing Then Grafik.Dispose()
+            If BMP IsNot Nothing Then BMP.Dispose()
+            FormWarten.Close()
+            FormWarten.Dispose()
+        End Try
         If WorkerRefreshGridByDateInCurrentBMP_CloseAfter = True Then
             Me.Close()
         End If
@@ -376,7 +383,7 @@ Partial Public Class FormKalenderV2
     <MethodImpl(MethodImplOptions.Synchronized)>
     Public Sub Thr_RefreshBMPArrays()
         RefreshRunning = True
-        ' An exception ends the loop silently, leaves RefreshRunning True and skips the close.
+        ' An exception ends the loop silently and skips the close.
         Try
             For counter = 0 To BMP_KalGrid.Length - 2
 
@@ -409,7 +416,7 @@ Partial Public Class FormKalenderV2
                 Me.Close()
             End If
         Catch ex As Exception
-
+            RefreshRunning = False
         End Try
 
 
@@ -505,18 +512,17 @@ Partial Public Class FormKalenderV2
         Next
 
         For counter = 0 To TerminGridArray.Length - 1
-            OldTerminGridArray(counter).CloneMeTo()
+            TerminGridArray(counter) = CType(OldTerminGridArray(counter).CloneMeTo(), Class_Termin_Grid)
         Next
 
         Fertig = True
 
         For counter = 0 To TerminGridArray.Length - 1
-            ' An exception repeats only the current grid.
+            ' An exception skips only the current grid.
             Do
                 Try
                     Dim _TerminGrid2 As Class_Termin_Grid
-                    _TerminGrid2 = New Class_Termin_Grid
-                    TerminGridArray(counter).CloneMeTo()
+                    _TerminGrid2 = CType(TerminGridArray(counter).CloneMeTo(), Class_Termin_Grid)
 
                     If _TerminGrid2.Ressource = ClickedGrid.Ressource And _TerminGrid2.Datum = ClickedGrid.Datum Then
 
@@ -537,14 +543,14 @@ Partial Public Class FormKalenderV2
                         _TerminGrid2.Draw(Grafik, Panel_Kalender.BackColor, False)
 
                         SyncLock TerminGridArray(counter)
-                            _TerminGrid2.CloneMeTo()
+                            TerminGridArray(counter) = CType(_TerminGrid2.CloneMeTo(), Class_Termin_Grid)
                         End SyncLock
 
                     End If
 
                     Fertig = True
                 Catch ex As Exception
-                    Fertig = False
+                    Fertig = True
                 End Try
             Loop Until Fertig = True
 
@@ -591,7 +597,7 @@ Partial Public Class FormKalenderV2
         Next
 
         For counter = 0 To TerminGridArray.Length - 1
-            OldTerminGridArray(counter).CloneMeTo()
+            TerminGridArray(counter) = CType(OldTerminGridArray(counter).CloneMeTo(), Class_Termin_Grid)
         Next
 
         For counter = 0 To TerminGridArray.Length - 1
@@ -640,6 +646,9 @@ Partial Public Class FormKalenderV2
         SyncLock PicBox_Kalender
             PicBox_Kalender.Image = CType(BMP.Clone, Bitmap)
         End SyncLock
+
+        Grafik.Dispose()
+        BMP.Dispose()
 
     End Sub
 
