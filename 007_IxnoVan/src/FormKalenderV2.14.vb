@@ -265,10 +265,11 @@ Partial Public Class FormKalenderV2
                             Dim CurrTermin As ClassTermin
                             CurrTermin = CType(ddd, ClassTermin)
                             Dim a As Integer
-                            ' Pat_NR_AIS is trimmed and parsed, and -1 hides the patient entry.
-                            ' Text that is not a number throws, which ends the handler through the
-                            ' Catch.
-                            a = CInt(Convert.ToInt64(CurrTermin.Pat_NR_AIS.Trim))
+                            ' Pat_NR_AIS is parsed with surrounding spaces ignored, and -1 hides
+                            ' the patient entry. Empty text or text that is not a number counts as
+                            ' -1.
+                            Dim n As Long
+                            If Long.TryParse(CurrTermin.Pat_NR_AIS, n) Then a = CInt(n) Else a = -1
 
                             If a = -1 Then ' LEER
                                 ContMen_RM_Grid.Items(CM_PATIENT_AUFRUFEN).Visible = False
@@ -323,7 +324,8 @@ Partial Public Class FormKalenderV2
 
                             Dim CurrTermin As ClassTermin, a As Integer
                             CurrTermin = CType(ddd, ClassTermin)
-                            a = CInt(Convert.ToInt64(CurrTermin.Pat_NR_AIS))
+                            Dim n As Long
+                            If Long.TryParse(CurrTermin.Pat_NR_AIS, n) Then a = CInt(n) Else a = -1
 
                             If a = -1 Then ' LEER
                                 ContMen_RM_Grid.Items(CM_PATIENT_AUFRUFEN).Visible = False
@@ -336,7 +338,7 @@ Partial Public Class FormKalenderV2
 
                     Select Case AnbindungAIS
                         Case "Q-Med"
-                            ContMen_RM_Grid.Items(CM_PATIENT_AUFRUFEN).Visible = True
+                            ' The visibility was set above from the patient number.
                         Case Else
                             ContMen_RM_Grid.Items(CM_PATIENT_AUFRUFEN).Visible = False
                     End Select
