@@ -201,7 +201,7 @@ Partial Public Class FormKalenderV2
 
                 Grid_FeiertagsTerminEndeUhr = CType(Data, Integer)
             Catch ex As Exception
-                Grid_FeiertagsTerminEndeUhr = 23
+                Grid_FeiertagsTerminEndeUhr = 19
             End Try
         End If
         Data = "" 'clear
