@@ -77,7 +77,7 @@ Partial Public Class FormKalenderV2
         DBSettings_Set(Sektion & "ToolStripNav", SB1ToolStripMenuItem.Checked.ToString, ThisWorkstationName)
         DBSettings_Set(Sektion & "ToolStripFilter", SB2ToolStripMenuItem.Checked.ToString, ThisWorkstationName)
         DBSettings_Set(Sektion & "OptBreite", TStripMenuItem_OptimaleBreite.Checked.ToString, ThisWorkstationName)
-        DBSettings_Set(Sektion & "OptimaleHoehe", Not mi_FitHeight.Checked, ThisWorkstationName)
+        DBSettings_Set(Sektion & "OptimaleHoehe", TStripMenuItem_OptimaleHoehe.Checked.ToString, ThisWorkstationName)
         DBSettings_Set(Sektion & "Hoehe", ToolStripTextBox_Hoehe.Text, ThisWorkstationName)
         DBSettings_Set(Sektion & "Kal_Rechts", TStripMenuItem_KalenderRechtsZeigen.Checked.ToString, ThisWorkstationName)
         DBSettings_Set(Sektion & "TageNebeneinander", TStripMenuItem_TageNebeneinander.Checked.ToString, ThisWorkstationName)
@@ -465,13 +465,12 @@ Partial Public Class FormKalenderV2
     Private Sub Timer_Uhrzeit_AddOn_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer_Uhrzeit_AddOn.Tick
 
 
-        ThreadUhrzeit = New Threading.Thread(AddressOf Uhrzeit_AddOn)
-        ThreadUhrzeit.Start()
+        Uhrzeit_AddOn()
 
     End Sub
 
     ''' <summary>
-    ''' This runs on its own thread, started by each tick. Any exception is swallowed, and
+    ''' This runs on the UI thread, called by each tick. Any exception is swallowed, and
     ''' LastMousePos is still updated below, so the next tick's test for "mouse has not moved" uses
     ''' this tick's position.
     ''' </summary>
@@ -619,20 +618,22 @@ Partial Public Class FormKalenderV2
         Dim pRec As Rectangle
 
         pRec = New Rectangle(0, 0, pb_TerminInfo.Width, pb_TerminInfo.Height)
-        bgra_Full.FillRectangle(New SolidBrush(Color.Silver), pRec)
+        bgra_Full.FillRectangle(Brushes.Silver, pRec)
 
         pRec = New Rectangle(CM_WOCHENANZEIGE, 5, pb_TerminInfo.Width - CM_WOCHENANZEIGE, CM_WOCHENANZEIGE)
-        bgra_Full.DrawString(te.getDatumVon.ToShortDateString & " " & te.getDatumVon.ToShortTimeString, myFont_Medium, New SolidBrush(Color.Black), pRec)
+        bgra_Full.DrawString(te.getDatumVon.ToShortDateString & " " & te.getDatumVon.ToShortTimeString, myFont_Medium, Brushes.Black, pRec)
 
         pRec = New Rectangle(CM_WOCHENANZEIGE, 20, pb_TerminInfo.Width - CM_WOCHENANZEIGE, CM_WOCHENANZEIGE)
-        bgra_Full.DrawString(te.getDatumBis.ToShortDateString & " " & te.getDatumBis.ToShortTimeString, myFont_Medium, New SolidBrush(Color.Black), pRec)
+        bgra_Full.DrawString(te.getDatumBis.ToShortDateString & " " & te.getDatumBis.ToShortTimeString, myFont_Medium, Brushes.Black, pRec)
 
         pRec = New Rectangle(CM_WOCHENANZEIGE, 50, pb_TerminInfo.Width - CM_WOCHENANZEIGE, pb_TerminInfo.Height - 50)
-        bgra_Full.DrawString((te.PatName_text.Trim & vbNewLine & vbNewLine & te.getText.Trim).Trim, myFont_Medium, New SolidBrush(Color.Black), pRec)
+        bgra_Full.DrawString((te.PatName_text.Trim & vbNewLine & vbNewLine & te.getText.Trim).Trim, myFont_Medium, Brushes.Black, pRec)
 
-        ' The bitmap stays in use by the picture box. Only the Graphics and the path are disposed
-        ' here.
+        ' The bitmap stays in use by the picture box. The bitmap it replaces, the Graphics and the
+        ' path are disposed here.
+        Dim oldBMP As Image = pb_TerminInfo.Image
         pb_TerminInfo.Image = aBMP
+        If oldBMP IsNot Nothing Then oldBMP.Dispose()
 
         Dim myH As Int32 = Panel_TerminInfo.Height
 
@@ -647,7 +648,9 @@ Partial Public Class FormKalenderV2
 
         myPath.CloseFigure()
         ' Only the area inside the path stays visible and clickable.
+        Dim oldRegion As Region = Panel_TerminInfo.Region
         Panel_TerminInfo.Region = New Region(myPath)
+        If oldRegion IsNot Nothing Then oldRegion.Dispose()
 
 
         myPath.Dispose()
