@@ -23,6 +23,7 @@ Partial Public Class FormKalenderV2
 
         g.Dispose()
         bmp.Dispose()
+        MyFont.Dispose()
     End Function
 
     ''' <summary>
@@ -207,12 +208,14 @@ Partial Public Class FormKalenderV2
 
         Dim OB As New Form_Webappointment
         OB.ShowDialog()
+        OB.Dispose()
 
     End Sub
 
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
         Dim F As New Form_WorkstationAdmin
         F.ShowDialog()
+        F.Dispose()
     End Sub
 
     Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
@@ -270,7 +273,9 @@ Partial Public Class FormKalenderV2
             ' against the archive.
             AbmeldenToolStripMenuItem_Click(New System.Object, New System.EventArgs)
 
-            MonthCalendar1.SelectionRange.Start = TempDat
+            ' TempDat is Date.MinValue until the one-day flow view has run; MonthCalendar refuses
+            ' a date before its MinDate, so the selection is only moved to a set date.
+            If TempDat <> Date.MinValue Then MonthCalendar1.SelectionStart = TempDat
         End If
     End Sub
 
@@ -284,6 +289,8 @@ Partial Public Class FormKalenderV2
 
     '### Menüinteraktionen
 #Region "Menü Interaktionen"
+
+    Private WebAppDialogOffen As Boolean = False
 
     Private Sub WebTermin_AutomatischeAktualisierung_An()
         Try
@@ -316,8 +323,11 @@ Partial Public Class FormKalenderV2
         ' manual one. It is switched back on afterwards only if this station is still the named
         ' one.
         WebTermin_AutomatischeAktualisierung_Aus()
+        WebAppDialogOffen = True
         Dim F As New Form_WebApp
         F.ShowDialog()
+        F.Dispose()
+        WebAppDialogOffen = False
         WebTermin_AutomatischeAktualisierung_An()
     End Sub
 
@@ -506,16 +516,26 @@ Partial Public Class FormKalenderV2
                 ' Logs from every run are appended, so the list grows across syncs.
                 OnlineSyncLogs.Add(Log)
             Next
-            Me.picbox_onlineSyncInProgress.Visible = False
-            Me.picBox_onlineSyncInProgress_silent.Visible = True
-
-            Me.AktualisierenToolStripMenuItem.PerformClick()
+            Form.Dispose()
 
         Catch ex As Exception
+            OnlineSyncLogs.Add(ex.ToString)
         End Try
-        ' Reached even after an exception, so the flag is always reset and the timer re-enabled.
+        ' Reached even after an exception, so the flag is always reset and the display, the
+        ' refresh and the timer are handled on the UI thread.
         OnlineSyncRunning = False
-        Me.TimerOnlineSync.Enabled = True
+        If Me.IsHandleCreated AndAlso Not Me.IsDisposed Then
+            Me.BeginInvoke(New MethodInvoker(AddressOf OnlineSync_Beendet))
+        End If
+    End Sub
+
+    Private Sub OnlineSync_Beendet()
+        Me.picbox_onlineSyncInProgress.Visible = False
+        Me.AktualisierenToolStripMenuItem.PerformClick()
+        If WebAppDialogOffen = False Then
+            Me.TimerOnlineSync.Enabled = True
+            Me.picBox_onlineSyncInProgress_silent.Visible = True
+        End If
     End Sub
 
     Private Sub picBox_onlineSyncInProgress_silent_MouseDown( _
@@ -527,6 +547,7 @@ Partial Public Class FormKalenderV2
             Dim F As New Form_WebAPPLogList
             F.Logs = OnlineSyncLogs
             F.ShowDialog()
+            F.Dispose()
         Else
             StartOnlineSync()
         End If
