@@ -441,7 +441,7 @@ Partial Public Class FormKalenderV2
     Private Sub CockpitZeichnen()
         'Cockpit
         Dim bmpCockpitAll As Bitmap
-        Dim gCockpitAll As Graphics
+        Dim gCockpitAll As Graphics = Nothing
         Dim SetHead, SetFlaechen, SetNavTop, SetStartY, SetFahneredu As Integer
 
         Try
@@ -469,15 +469,14 @@ Partial Public Class FormKalenderV2
             'Explorerleiste bemalen
             Dim temppic As Bitmap
             temppic = New Bitmap(MaskStyle.Cockpit_Uhr_HG_mitte.Width, SplitContainer1.Panel1.Height)
-            Dim tempg As Graphics
-            tempg = Graphics.FromImage(temppic)
+            Using tempg As Graphics = Graphics.FromImage(temppic)
             Dim targetrec As Rectangle
             targetrec = New Rectangle(0, SetHead, MaskStyle.Cockpit_Uhr_HG_oben.Width, MaskStyle.Cockpit_Uhr_HG_oben.Height)
             tempg.DrawImage(MaskStyle.Cockpit_Uhr_HG_oben, targetrec)
             targetrec = New Rectangle(0, SetHead + MaskStyle.Cockpit_Uhr_HG_oben.Height, MaskStyle.Cockpit_Uhr_HG_mitte.Width, SplitContainer1.Panel1.Height - SetHead - MaskStyle.Cockpit_Uhr_HG_oben.Height + 50)
             tempg.DrawImage(MaskStyle.Cockpit_Uhr_HG_mitte, targetrec)
             SplitContainer1.Panel1.BackgroundImage = temppic
-            tempg.Dispose()
+            End Using
 
             'Hintergrund einlesen
             Dim targetrec3 = New Rectangle(pb_HG_Cockpit.Width - MaskStyle.Cockpit_HG_oben.Width, SetHead, MaskStyle.Cockpit_HG_oben.Width, MaskStyle.Cockpit_HG_oben.Height)
@@ -542,6 +541,8 @@ Partial Public Class FormKalenderV2
             FormTools.abrunden(MonthCalendar1, 3, 3, MonthCalendar1.Width - 6, MonthCalendar1.Height - 6, CM_PATIENT_AUFRUFEN)
         Catch ex As Exception
             MessageBox.Show(ex.Message)
+        Finally
+            If gCockpitAll IsNot Nothing Then gCockpitAll.Dispose()
         End Try
     End Sub
 
