@@ -296,6 +296,7 @@ Partial Public Class FormKalenderV2
                 btn_1.Checked = True
         End Select
 
+        Timer_Uhrzeit_AddOn.Interval = CM_PATIENT_AUFRUFEN
         Try
             Timer_Uhrzeit_AddOn.Interval = CInt(Convert.ToInt64(ModuleINI.getSetting(ModuleGlobal.getAppPath & "Kalender.ini", "Allgemein", "UhrzeitAddOnWaitms")))
         Catch ex As Exception
@@ -304,7 +305,6 @@ Partial Public Class FormKalenderV2
         End Try
 
 
-        Timer_Uhrzeit_AddOn.Interval = CM_PATIENT_AUFRUFEN
         Start_Uhrzeit_AddOn()
 
 
@@ -515,6 +515,7 @@ Partial Public Class FormKalenderV2
                 BMP_KalGridZuBMPArrays(I) = New Class_Termin_Grid
             End If
         Next
+        Bmp.Dispose()
     End Sub
 
     Private Sub FormKalenderV2_ResizeBegin(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ResizeBegin
