@@ -525,10 +525,11 @@ Partial Public Class FormKalenderV2
 			NewPrintSetting.Ressource = NewPrintSetting.Ressource & ressource.getName & " / "
 		Next
 		' This cuts the trailing " / " by ending one character before the last slash, so
-		' "Ressourcen: A / B / " becomes "Ressourcen: A / B". It needs at least one selected
-		' resource. With none there is no slash, LastIndexOf returns -1, and Substring gets a
-		' length of -2 and throws.
-		NewPrintSetting.Ressource = NewPrintSetting.Ressource.Substring(0, NewPrintSetting.Ressource.LastIndexOf("/") - 1)
+		' "Ressourcen: A / B / " becomes "Ressourcen: A / B". With no selected resource there is
+		' no slash, and the text is left as it is.
+		If NewPrintSetting.Ressource.LastIndexOf("/") > 0 Then
+			NewPrintSetting.Ressource = NewPrintSetting.Ressource.Substring(0, NewPrintSetting.Ressource.LastIndexOf("/") - 1)
+		End If
 
 		If NewPrintSetting.ShowDialog = Windows.Forms.DialogResult.OK Then
 			PrintDatVon = NewPrintSetting.DatumVon
@@ -560,9 +561,11 @@ Partial Public Class FormKalenderV2
 		For Each ressource As ClassRessource In myRessourcen
 			NewPrintSetting.Ressource = NewPrintSetting.Ressource & ressource.getName & " / "
 		Next
-		' Same trimming as the previous print menu: at least one selected resource is required, or
-		' Substring throws.
-		NewPrintSetting.Ressource = NewPrintSetting.Ressource.Substring(0, NewPrintSetting.Ressource.LastIndexOf("/") - 1)
+		' Same trimming as the previous print menu. Without a selected resource the text is left
+		' as it is.
+		If NewPrintSetting.Ressource.LastIndexOf("/") > 0 Then
+			NewPrintSetting.Ressource = NewPrintSetting.Ressource.Substring(0, NewPrintSetting.Ressource.LastIndexOf("/") - 1)
+		End If
 
 		If NewPrintSetting.ShowDialog = Windows.Forms.DialogResult.OK Then
 			PrintDatVon = NewPrintSetting.DatumVon
