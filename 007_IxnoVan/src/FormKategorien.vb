@@ -88,9 +88,15 @@ Public Class FormKategorien
         ' renamed to "Neu" becomes "abcdeNeu".
         neueKategorie = listAll(position).Substring(0, 5) & neuerName
 
+        Dim idxNeu As Integer = listNew.IndexOf(listAll(position))
+
         listAll(position) = neueKategorie
 
-        listChange.Add(neueKategorie)
+        If idxNeu >= 0 Then
+            listNew(idxNeu) = neueKategorie
+        Else
+            listChange.Add(neueKategorie)
+        End If
 
     End Sub
 
@@ -144,7 +150,11 @@ Public Class FormKategorien
         kategorie = CType(listAll(position), String)
 
         listAll.RemoveAt(position)
-        listDelete.Add(kategorie)
+        If listNew.Contains(kategorie) Then
+            listNew.Remove(kategorie)
+        Else
+            listDelete.Add(kategorie)
+        End If
 
         ' Returning to the first entry keeps position from pointing past the end of the shortened
         ' list.
