@@ -117,7 +117,10 @@ Public Class FormPreviewAppointment
 #Region " T I M E R "
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         ' The countdown freezes while the mouse is inside, so fading resumes from the same value.
-        If Me.wait = True Then Exit Sub
+        If Me.wait = True Then
+            If Me.Bounds.Contains(Control.MousePosition) Then Exit Sub
+            Me.wait = False
+        End If
         Me.c_opacity -= 1
 
         If Me.c_opacity = 0 Then
@@ -145,7 +148,7 @@ Public Class FormPreviewAppointment
             ' restarts the fade.
             If .X > 4 And .X < Me.Width - 4 And .Y > 4 And .Y < Me.Height - 4 Then
                 Me.wait = True
-                Me.Timer1.Enabled = False
+                Me.Timer1.Enabled = True
                 Me.Opacity = 100
             Else
                 Me.Timer1.Enabled = True
