@@ -146,6 +146,11 @@ Public Class FormRessourcen
             [single] = False
         End If
 
+        If listAll.Count = 0 Then
+            btn_loeschen.Enabled = False
+            Exit Sub
+        End If
+
         Dim r As ClassRessource
         r = listAll.Item(position)
         txt_name.Text = r.getName
@@ -158,7 +163,7 @@ Public Class FormRessourcen
         End If
 
         ' Delete is disabled while only one resource is left, so this dialog never empties the
-        ' list and DatenAufbereiten always has an item at position.
+        ' list itself.
         btn_loeschen.Enabled = Not [single]
     End Sub
 
