@@ -101,9 +101,6 @@ Public Class FormRessourcenEingabe
                 End If
             End If
         End If
-        ' clearen primary list
-        tempR.getPrimaryRessourcen().Clear()
-
         If rb_secondary.Checked Then
             If txt_anzahlPrimary.Text.Trim = "" Or Not IsNumeric(txt_anzahlPrimary.Text) Then
                 MessageBox.Show(MSG_KEINE_ZAHL, TITEL_KEINE_ZAHL, MessageBoxButtons.OK, MessageBoxIcon.Warning)
@@ -112,12 +109,18 @@ Public Class FormRessourcenEingabe
             ' IsNumeric accepts decimals and CInt rounds half to even, so "2.5" becomes 2 and
             ' "3.5" becomes 4.
             index = CInt(txt_anzahlPrimary.Text)
+            If index < 1 Then
+                MessageBox.Show(MSG_KEINE_ZAHL, TITEL_KEINE_ZAHL, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                Return False
+            End If
             ' The count may not exceed the ticked entries. Three ticked entries allow 1 to 3, and
             ' 4 is rejected.
             If index > clst_primary.CheckedItems.Count Then
                 MessageBox.Show(MSG_ZAHL_ZU_GROSS, TITEL_KEINE_ZAHL, MessageBoxButtons.OK, MessageBoxIcon.Warning)
                 Return False
             End If
+            ' clearen primary list
+            tempR.getPrimaryRessourcen().Clear()
             tempR.setLevel(2)
             tempR.setAnzahlPrimary(index)
             For j = 0 To clst_primary.CheckedItems.Count - 1
@@ -127,6 +130,7 @@ Public Class FormRessourcenEingabe
                 tempR.getPrimaryRessourcen.Add(getRessourceZuName(tempPrimName))
             Next
         Else
+            tempR.getPrimaryRessourcen().Clear()
             tempR.setLevel(1)
         End If
 
