@@ -72,7 +72,7 @@ Public Class FormRessourcenZuweisen
     End Sub
 
     Private Function getIDfromText(ByVal Text As String) As Integer
-        Return Text.Substring(Text.IndexOf("[") + 1, Text.LastIndexOf("]") - Text.IndexOf("[") - 1)
+        Return Text.Substring(Text.LastIndexOf("[") + 1, Text.LastIndexOf("]") - Text.LastIndexOf("[") - 1)
     End Function
 
     Private Sub btn_schliessen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_schliessen.Click
