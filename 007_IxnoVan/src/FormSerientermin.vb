@@ -72,11 +72,10 @@ Public Class FormSerientermin
         ' setting throws there, and zero or less never lets the loop end.
         Dim intervall As String = System.Configuration.ConfigurationSettings.AppSettings("Intervall_Termin")
         initZeiten("00:00", "23:59", intervall)
-        ' The configured interval must be 13 minutes or less, because index 108 needs at least 109
-        ' entries. With 15 minutes only 96 entries exist (00:00 to 23:45), so index 96 already
-        ' throws.
-        cmb_beginn_zeit.SelectedIndex = 96
-        cmb_ende_zeit.SelectedIndex = 108
+        ' The default indexes are derived from the configured interval, so that begin and end
+        ' point to 08:00 and 09:00 (or the nearest earlier entry) for any interval.
+        cmb_beginn_zeit.SelectedIndex = 480 \ CInt(intervall)
+        cmb_ende_zeit.SelectedIndex = 540 \ CInt(intervall)
         setContext()
         initMitTermin()
     End Sub
