@@ -32,7 +32,7 @@ Public Class FormSyncSettings
 
         If SelectedRessource <> "" Then
             Combo_KalRess.SelectedItem = SelectedRessource
-        Else
+        ElseIf Combo_KalRess.Items.Count > 0 Then
             'Beim ersten Start wird die erste Ressource vorausgewählt
             Combo_KalRess.SelectedItem = Combo_KalRess.Items.Item(0) 'Erste Ressource
         End If
