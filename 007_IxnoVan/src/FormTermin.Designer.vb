@@ -502,7 +502,7 @@ Partial Class FormTermin
         Me.fwQMedFile.EnableRaisingEvents = True
         Me.fwQMedFile.Filter = "*.txt"
         Me.fwQMedFile.IncludeSubdirectories = True
-        Me.fwQMedFile.NotifyFilter = System.IO.NotifyFilters.LastAccess
+        Me.fwQMedFile.NotifyFilter = CType((System.IO.NotifyFilters.LastWrite Or System.IO.NotifyFilters.LastAccess), System.IO.NotifyFilters)
         Me.fwQMedFile.Path = System.Windows.Forms.Application.StartupPath
         Me.fwQMedFile.SynchronizingObject = Me
         '
