@@ -98,12 +98,15 @@ Public Class FormTermin
     End Sub
 
     ''' <summary>
-    ''' Runs only when both module flags are set. Each call starts a new thread; earlier ones are
-    ''' not stopped here.
+    ''' Runs only when both module flags are set. Each call stops an earlier thread that is still
+    ''' running and starts a new one.
     ''' </summary>
     Private Sub CheckRessourcenVerfuegbarkeit()
         If Not GlobaleTerminListe Then Exit Sub
         If bCheckRessourcenVerfuegbarkeit Then
+            If Worker IsNot Nothing AndAlso Worker.IsAlive = True Then
+                Worker.Abort()
+            End If
             Worker = New Thread(AddressOf StartCheck)
             Worker.IsBackground = True
             Worker.Start()
@@ -162,7 +165,7 @@ Public Class FormTermin
         End If
 
         If isSecondary And lv_ressourcen.CheckedItems.Count < mySecondaryRes.getAnzahlPrimary Then
-            MessageBox.Show(i18n("select at least %0 ressources!" & mySecondaryRes.getAnzahlPrimary), i18n("Input Date"), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            MessageBox.Show(i18n("select at least %0 ressources!", mySecondaryRes.getAnzahlPrimary), i18n("Input Date"), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             Exit Sub
         End If
 
@@ -452,6 +455,9 @@ Public Class FormTermin
                 aktSerie = CType(myTermin, ClassSerienTermin)
             Else
                 aktSerie = New ClassSerienTermin
+                aktSerie.Pat_NR_AIS = myTermin.Pat_NR_AIS
+                aktSerie.PatName_text = myTermin.PatName_text
+                aktSerie.PatWebID = myTermin.PatWebID
             End If
 
             ' Once a series is set, times come only from the series dialog.
@@ -534,7 +540,7 @@ Public Class FormTermin
         If cmb_beginn.SelectedIndex >= cmb_ende.SelectedIndex Then
 
             cmb_ende.SelectedIndex = Math.Min(cmb_ende.Items.Count - 1, cmb_beginn.SelectedIndex + 1)
-            cmb_ende.Text = cmb_ende.SelectedValue
+            cmb_ende.Text = cmb_ende.SelectedItem
         End If
 
 
@@ -555,9 +561,9 @@ Public Class FormTermin
             ' an integer string, otherwise Integer.Parse throws. The first entry of a new
             ' appointment counts from the begin slot; every later entry adds to the current end,
             ' so durations add up.
-            cmb_ende.SelectedIndex = cmb_beginn.SelectedIndex + Fix(Integer.Parse(klasseselect.Dauer) / terminIntervall)
+            cmb_ende.SelectedIndex = Math.Min(cmb_ende.Items.Count - 1, cmb_beginn.SelectedIndex + Fix(Integer.Parse(klasseselect.Dauer) / terminIntervall))
         Else
-            cmb_ende.SelectedIndex += Fix(Integer.Parse(klasseselect.Dauer) / terminIntervall)
+            cmb_ende.SelectedIndex = Math.Min(cmb_ende.Items.Count - 1, cmb_ende.SelectedIndex + Fix(Integer.Parse(klasseselect.Dauer) / terminIntervall))
         End If
 
 
@@ -664,6 +670,7 @@ Public Class FormTermin
             Dim lPat As ClassPPPatient = getPatientdata(True)
             Dim ask As Boolean = True
             While ask
+                If lPat Is Nothing Then Exit While
                 Select Case MessageBox.Show("Patient: " & lPat.getNachname & " " & lPat.getVorname & " eintragen?" & vbCrLf & vbCrLf &
                                 "Ja - trägt den angezeigten Patienten ein" & vbCrLf &
                                 "Nein - lädt den aktuellen QMed-Patienten in dieses Fenster" & vbCrLf &
@@ -700,6 +707,7 @@ Public Class FormTermin
                         ask = False
                 End Select
             End While
+            WebTerminZuordnungAktiv = False
         End If
         
     End Sub
@@ -836,6 +844,7 @@ Public Class FormTermin
             cmb_erinnern.SelectedItem = myTermin.getErinnernZeit.ToString
         End If
 
+        btn_pat2.Enabled = Not getPatientdata(False) Is Nothing
         If getPatientdata(False) Is Nothing Then
             btn_pat2.Enabled = False
         Else
@@ -843,7 +852,6 @@ Public Class FormTermin
                 btn_pat2.Enabled = False
             End If
         End If
-        btn_pat2.Enabled = Not getPatientdata(False) Is Nothing
         initEingabeliste(cmb_eintrag)
 
         cbx_PrivatPatient.Checked = (myTermin.PrivatPatient)
@@ -900,7 +908,7 @@ Public Class FormTermin
         End If
 
         btn_Serie.Visible = getWithSeries()
-        btn_Serie.Visible = True
+        btn_Serie.Visible = istNeu OrElse myTermin.istSerie
 
         CheckRessourcenVerfuegbarkeit()
         ToolTip1.SetToolTip(lbl_LastChange, myTermin.LastChange.ToString)
