@@ -181,6 +181,10 @@ Public Class FormTerminsuche : Inherits Qios.DevSuite.Components.Ribbon.QRibbonF
 
     End Sub
 
+    Private Sub pd_terminsuche_BeginPrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles pd_terminsuche.BeginPrint
+        globalerZeilenCounter = 0
+    End Sub
+
     Private Sub btn_schrift_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_schrift.Click
 
         Dim Dlg As New FontDialog
@@ -602,6 +606,8 @@ Public Class FormTerminsuche : Inherits Qios.DevSuite.Components.Ribbon.QRibbonF
 
         End If
 
+        Forma.Dispose()
+
         'Aktualisierungen wieder zulassen
         globalerTimerAkt.Enabled = mitAktualisierung
 
@@ -740,7 +746,7 @@ Public Class FormTerminsuche : Inherits Qios.DevSuite.Components.Ribbon.QRibbonF
             Me.storedPageSettings.PrinterSettings.Duplex = System.Int32.Parse(myWert)
 
         Else
-            Me.storedPageSettings.PrinterSettings.Duplex = 0
+            Me.storedPageSettings.PrinterSettings.Duplex = System.Drawing.Printing.Duplex.Default
         End If
 
     End Sub
@@ -893,7 +899,7 @@ Public Class FormTerminsuche : Inherits Qios.DevSuite.Components.Ribbon.QRibbonF
 
                 If LineIsDelimiter And withGridLines Then
                     y = BoxRect.Y + (BoxRect.Height / 2) 'Breiter Rahmen Top-Linie im ersten Blockedging
-                    ev.Graphics.DrawLine(New System.Drawing.Pen(System.Drawing.Color.Black), BoxRect.X, y, BoxRect.X + BoxRect.Width, y)
+                    ev.Graphics.DrawLine(System.Drawing.Pens.Black, BoxRect.X, y, BoxRect.X + BoxRect.Width, y)
                 Else
                     ev.Graphics.DrawString(zeilenInhalt(zelle), myFont, System.Drawing.Brushes.Black, BoxRect)
                 End If
@@ -901,7 +907,7 @@ Public Class FormTerminsuche : Inherits Qios.DevSuite.Components.Ribbon.QRibbonF
                 'Soll die äußere senkrechte Linie vorher gedruckt werden
                 If zelle > 0 And withGridLines Then
 
-                    ev.Graphics.DrawLine(New System.Drawing.Pen(System.Drawing.Color.Black), BoxRect.X, BoxRect.Y, BoxRect.X, BoxRect.Y + BoxRect.Height)
+                    ev.Graphics.DrawLine(System.Drawing.Pens.Black, BoxRect.X, BoxRect.Y, BoxRect.X, BoxRect.Y + BoxRect.Height)
 
                 End If
 
@@ -913,9 +919,8 @@ Public Class FormTerminsuche : Inherits Qios.DevSuite.Components.Ribbon.QRibbonF
 
 
         End While
-        ' zeilenInhalt is Nothing only when the rows ran out. It is still set when the page filled
-        ' up first, which requests another page.
-        If Not zeilenInhalt Is Nothing Then
+        ' Another page is requested only while rows remain after this page.
+        If globalerZeilenCounter < zuDruckendeRessourcen.Count Then
             ev.HasMorePages = True
         Else
             ev.HasMorePages = False
@@ -952,8 +957,11 @@ Public Class FormTerminsuche : Inherits Qios.DevSuite.Components.Ribbon.QRibbonF
             ' A successful lookup starts the search right away with the new patient number.
             Me.btn_suche_Click(New Object, New System.EventArgs)
         Catch ex As Exception
-            ' On failure the number is set to "0" and no search is run.
+            ' On failure the number is set to "0", the result list is cleared and the error is shown.
             Me.txt_QMedPatID.Text = "0"
+            Me.clst_ergebnis.Items.Clear()
+            Me.btn_suche.Enabled = True
+            MessageBox.Show(ex.Message, i18n("Date Search"), MessageBoxButtons.OK, MessageBoxIcon.Warning)
         End Try
 
     End Sub
@@ -1072,8 +1080,8 @@ Public Class FormTerminsuche : Inherits Qios.DevSuite.Components.Ribbon.QRibbonF
                 out = out & resprim.getName & ", "
             Next
 
-            ' With no primary resources, out is empty and Substring(0, -2) throws.
-            out = out.Substring(0, out.Length - 2)
+            ' With no primary resources, out is empty and only the first resource is shown.
+            If out.Length > 0 Then out = out.Substring(0, out.Length - 2)
             out = out & " (" & res.getName & ")"
 
         End If
