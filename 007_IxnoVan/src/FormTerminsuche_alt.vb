@@ -112,6 +112,7 @@ Public Class FormTerminsuche_alt
         globalerZeilenCounter = 0
         If PrintPreviewDialog1.ShowDialog(Me) = DialogResult.OK Then
         End If
+        PrintPreviewDialog1.Dispose()
 
     End Sub
 
@@ -378,24 +379,28 @@ Public Class FormTerminsuche_alt
                 rectf.Width = maxBreite(j)
                 If drawLine And withLines Then
                     yLen = rectf.Y + rectf.Height / 2
-                    ev.Graphics.DrawLine(New Pen(Color.Black), rectf.X, yLen, rectf.X + rectf.Width, yLen)
+                    ev.Graphics.DrawLine(Pens.Black, rectf.X, yLen, rectf.X + rectf.Width, yLen)
                 Else
                     ev.Graphics.DrawString(zeile(j), myFont, Brushes.Black, rectf)
                 End If
-                If j > 0 And withLines Then ev.Graphics.DrawLine(New Pen(Color.Black), rectf.X, rectf.Y, rectf.X, rectf.Y + rectf.Height)
+                If j > 0 And withLines Then ev.Graphics.DrawLine(Pens.Black, rectf.X, rectf.Y, rectf.X, rectf.Y + rectf.Height)
             Next
             linecount += 1
             globalerZeilenCounter += 1
         End While
 
-        ' zeile is still set only when the loop stopped because the page was full, so another page
-        ' is requested.
-        If zeile IsNot Nothing Then
+        ' zeile is still set only when the loop stopped because the page was full; another page
+        ' is requested only if rows remain.
+        If zeile IsNot Nothing AndAlso globalerZeilenCounter < texte.Count Then
             ev.HasMorePages = True
         Else
             ev.HasMorePages = False
         End If
 
+    End Sub
+
+    Private Sub pd_BeginPrint(ByVal sender As Object, ByVal ev As System.Drawing.Printing.PrintEventArgs) Handles pd_terminsuche.BeginPrint
+        globalerZeilenCounter = 0
     End Sub
 
     Private Sub setContext()
