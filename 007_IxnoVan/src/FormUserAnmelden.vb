@@ -29,6 +29,7 @@ Public Class FormUserAnmelden
         MyStyle = New Class_FormStyle_RoundCorner(Me, "IxnoVan", False, False, False, False)
         SetContext()
         lblHinweis.Text = Hinweis
+        If Not String.IsNullOrEmpty(Hinweis) Then grpbx_Info.Visible = True
         txtUserName.Text = Username
         txtPasswort.Focus()
     End Sub
