@@ -29,6 +29,7 @@ Public Class FormUserRechte
                 If Zaehler = CInt(clbVerweigert.Items(i).substring(clbVerweigert.Items(i).indexof("[") + 1, clbVerweigert.Items(i).LastIndexOf("]") - clbVerweigert.Items(i).IndexOf("[") - 1)) Then clbVerweigert.SetItemChecked(i, True)
             Next
         Next
+        Me.btnSpeichern.Enabled = False
     End Sub
     Private Sub SetContext()
         Me.Text = i18n("User rights")
@@ -110,6 +111,16 @@ Public Class FormUserRechte
             End If
         Next
 
+    End Sub
+
+    Private Sub clbZugewiesen_ItemCheck(ByVal sender As Object, ByVal e As System.Windows.Forms.ItemCheckEventArgs) Handles clbZugewiesen.ItemCheck
+        Me.btnSpeichern.Enabled = True
+        If e.NewValue = System.Windows.Forms.CheckState.Checked Then clbVerweigert.SetItemChecked(e.Index, False)
+    End Sub
+
+    Private Sub clbVerweigert_ItemCheck(ByVal sender As Object, ByVal e As System.Windows.Forms.ItemCheckEventArgs) Handles clbVerweigert.ItemCheck
+        Me.btnSpeichern.Enabled = True
+        If e.NewValue = System.Windows.Forms.CheckState.Checked Then clbZugewiesen.SetItemChecked(e.Index, False)
     End Sub
 
     Private Sub clbVerweigert_SelectedValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles clbVerweigert.SelectedValueChanged
