@@ -90,7 +90,7 @@ Public Class Form_DBWizard
                     Case "TP1"
                         btn_weiter.Text = "Fertig"
                         EinzelplatzEinstellen()
-                        btn_back.Enabled = False
+                        btn_back.Enabled = Not btn_weiter.Enabled
                         TabControl1.SelectTab("TP99")
                     Case "TP99"
                         ok = True
@@ -100,6 +100,7 @@ Public Class Form_DBWizard
                 Select Case TabControl1.SelectedTab.Name
                     Case "TP1"
                         TabControl1.SelectTab("TP2")
+                        btn_weiter.Enabled = False
                         ManuellEinstellen()
                     Case "TP2"
                         btn_weiter.Text = "Fertig"
@@ -192,6 +193,7 @@ Public Class Form_DBWizard
         frm.Dispose()
         ' Back stays enabled after an error so the user can return to TP1 and choose Manuell.
         If error_v = False Then btn_back.Enabled = False
+        btn_weiter.Enabled = Not error_v
         System.Threading.Thread.Sleep(2000)
     End Sub
 
@@ -253,14 +255,15 @@ Public Class Form_DBWizard
 
         'Datenbankdatei erstellen
         Dim sDatenbankpfad As String = gibDatenbankpfad() & gibDatenbanknamen()
-        ' An existing database file is never overwritten; creation errors are only shown to the
-        ' user.
+        ' An existing database file is never overwritten; creation errors are shown to the
+        ' user and Weiter stays disabled until the user goes back.
         If Not System.IO.File.Exists(sDatenbankpfad) Then
             Dim mCatalog As ADOX.Catalog = New ADOX.CatalogClass
             Try
                 mCatalog.Create("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & sDatenbankpfad)
             Catch ex As Exception
                 MessageBox.Show(ex.Message)
+                btn_weiter.Enabled = False
             End Try
         Else
             MessageBox.Show("Es existiert schon eine Datenbankdatei.")
@@ -338,6 +341,7 @@ Public Class Form_DBWizard
     Private Sub btn_back_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_back.Click
         TabControl1.SelectTab("TP1")
         btn_weiter.Text = "Weiter"
+        check_mode_selected()
     End Sub
 
     Private Sub StartTP4()
