@@ -135,6 +135,8 @@ Public Class Form_Drucken
         End If
 
 
+        If GetSelectedRessourcen().Count = 0 Then Exit Sub
+
         ' Without any installed printer nothing is changed on the calendar and only a message is
         ' shown.
         If PrinterSettings.InstalledPrinters.Count > 0 Then
@@ -258,9 +260,16 @@ Public Class Form_Drucken
                 End If
             Next
         Next
+        myGraphicsObject.Dispose()
+        BMP_Draw.Dispose()
         ' HasMorePages makes the PrintDocument raise PrintPage again; the page count comes from
         ' PrintPages.
         If PrintPage < PrintPages Then e.HasMorePages = True Else e.HasMorePages = False
+    End Sub
+
+    Private Sub PrintDocument_BeginPrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles PrintDocument.BeginPrint
+        PrintPage = 0
+        PrintItemsCounter = 0
     End Sub
 
     ''' <summary>
