@@ -8,7 +8,7 @@ Public Class Form_ImportPatient
         [OF].Multiselect = False
         If [OF].ShowDialog = Windows.Forms.DialogResult.OK Then
             Me.txt_SrcFile.Text = [OF].FileName
-            Me.txt_DestFile.Text = Me.txt_SrcFile.Text.Substring(0, Me.txt_SrcFile.Text.LastIndexOf(".")) & ".txt"
+            Me.txt_DestFile.Text = Path.ChangeExtension(Me.txt_SrcFile.Text, ".txt")
         End If
     End Sub
 
@@ -16,6 +16,8 @@ Public Class Form_ImportPatient
     Private Sub btn_Start_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_Start.Click
 
 
+        If worker IsNot Nothing AndAlso worker.IsAlive Then Return
+        btn_SaveFileLines.Enabled = False
         lbox_Result.Items.Clear()
 
         worker = New Thread(AddressOf StartWorker)
@@ -75,7 +77,13 @@ Public Class Form_ImportPatient
     ''' disabled.
     ''' </summary>
     Private Sub StartWorker()
-        Dim f As FileStream = New FileStream(Me.txt_SrcFile.Text, FileMode.Open)
+        Dim f As FileStream = Nothing
+        Try
+            f = New FileStream(Me.txt_SrcFile.Text, FileMode.Open, FileAccess.Read)
+        Catch ex As Exception
+            MessageBox.Show("Fehler im Thread" & ex.Message)
+            Return
+        End Try
         ' Overrides the value read in Load, so the file is always decoded as code page 437.
         CodePage = 437
         Dim sr As StreamReader
@@ -119,7 +127,7 @@ Public Class Form_ImportPatient
                             ' Every "8000" line closes the patient collected so far, but only
                             ' "6100" starts a new one.
                             If patext = True Then
-                                Me.lbox_Result.Items.Add(PatientenNummer & vbTab & TitelTemp & vbTab & VornameTemp & vbTab & NachnameTemp & vbTab & GebMiTemp.ToShortDateString & vbTab & CheckStrasse & vbTab & CheckPLZ & vbTab & CheckOrt & vbTab & CheckGEschlecht & vbTab & CheckTel)
+                                AddResultLine(PatientenNummer & vbTab & TitelTemp & vbTab & VornameTemp & vbTab & NachnameTemp & vbTab & GebMiTemp.ToShortDateString & vbTab & CheckStrasse & vbTab & CheckPLZ & vbTab & CheckOrt & vbTab & CheckGEschlecht & vbTab & CheckTel)
                             End If
 
                             PatientenNummer = ""
@@ -135,7 +143,7 @@ Public Class Form_ImportPatient
                             patext = True
                         Else
                             If patext = True Then
-                                Me.lbox_Result.Items.Add(PatientenNummer & vbTab & TitelTemp & vbTab & VornameTemp & vbTab & NachnameTemp & vbTab & GebMiTemp.ToShortDateString & vbTab & CheckStrasse & vbTab & CheckPLZ & vbTab & CheckOrt & vbTab & CheckGEschlecht & vbTab & CheckTel)
+                                AddResultLine(PatientenNummer & vbTab & TitelTemp & vbTab & VornameTemp & vbTab & NachnameTemp & vbTab & GebMiTemp.ToShortDateString & vbTab & CheckStrasse & vbTab & CheckPLZ & vbTab & CheckOrt & vbTab & CheckGEschlecht & vbTab & CheckTel)
                             End If
 
                             PatientenNummer = ""
@@ -216,7 +224,7 @@ Public Class Form_ImportPatient
                 End Select
                 ' Percentage of bytes consumed. The StreamReader reads ahead in blocks, so this
                 ' can reach 100 before the last lines are handled.
-                Me.ProgressBar1.Value = (f.Position / f.Length) * 100
+                SetProgress((f.Position / f.Length) * 100)
                 aktLine = sr.ReadLine
 
             Loop
@@ -224,15 +232,39 @@ Public Class Form_ImportPatient
 
             ' The last patient has no following "8000" line, so it is flushed here.
             If patext = True Then
-                Me.lbox_Result.Items.Add(PatientenNummer & vbTab & TitelTemp & vbTab & VornameTemp & vbTab & NachnameTemp & vbTab & GebMiTemp.ToShortDateString & vbTab & CheckStrasse & vbTab & CheckPLZ & vbTab & CheckOrt & vbTab & CheckGEschlecht & vbTab & CheckTel)
+                AddResultLine(PatientenNummer & vbTab & TitelTemp & vbTab & VornameTemp & vbTab & NachnameTemp & vbTab & GebMiTemp.ToShortDateString & vbTab & CheckStrasse & vbTab & CheckPLZ & vbTab & CheckOrt & vbTab & CheckGEschlecht & vbTab & CheckTel)
             End If
             sr.Close()
-            Me.btn_SaveFileLines.Enabled = True
+            SetSaveEnabled(True)
         Catch ex As Exception
             sr.Close()
 
             MessageBox.Show("Fehler im Thread" & ex.Message)
         End Try
+    End Sub
+
+    Private Sub AddResultLine(ByVal line As String)
+        If Me.InvokeRequired Then
+            Me.Invoke(New Action(Of String)(AddressOf AddResultLine), line)
+        Else
+            Me.lbox_Result.Items.Add(line)
+        End If
+    End Sub
+
+    Private Sub SetProgress(ByVal value As Integer)
+        If Me.InvokeRequired Then
+            Me.Invoke(New Action(Of Integer)(AddressOf SetProgress), value)
+        Else
+            Me.ProgressBar1.Value = value
+        End If
+    End Sub
+
+    Private Sub SetSaveEnabled(ByVal value As Boolean)
+        If Me.InvokeRequired Then
+            Me.Invoke(New Action(Of Boolean)(AddressOf SetSaveEnabled), value)
+        Else
+            Me.btn_SaveFileLines.Enabled = value
+        End If
     End Sub
 
     Private Sub PatDataSave(ByVal PatID As String, ByVal Email As String, ByVal EmailKZ As String, ByRef List As Collection)
@@ -267,8 +299,8 @@ Public Class Form_ImportPatient
     End Function
 
     Private Sub frm_Start_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
-        ' StartWorker updates the list box, progress bar and button directly from its own thread,
-        ' which this setting allows.
+        ' StartWorker passes its list box, progress bar and button updates to the UI thread; its
+        ' remaining control reads from its own thread are allowed by this setting.
         Windows.Forms.Control.CheckForIllegalCrossThreadCalls = False
         Try
             ' Val gives 0 for a missing or non-numeric entry. In StartWorker, 0 selects the system
