@@ -12,7 +12,7 @@ Public Class Form_ImportRecalls
         o.Multiselect = False
         If o.ShowDialog = Windows.Forms.DialogResult.OK Then
             Me.txt_SrcFile.Text = o.FileName
-            Me.txt_DestFile.Text = Me.txt_SrcFile.Text.Substring(0, Me.txt_SrcFile.Text.LastIndexOf(".")) & ".txt"
+            Me.txt_DestFile.Text = Path.ChangeExtension(Me.txt_SrcFile.Text, ".txt")
         End If
     End Sub
 
@@ -30,7 +30,13 @@ Public Class Form_ImportRecalls
         Dim strLen As String = Nothing
 
         Dim FileLines As Collection
-        Dim fs As New System.IO.FileStream(Me.txt_SrcFile.Text, IO.FileMode.Open)
+        Dim fs As System.IO.FileStream = Nothing
+        Try
+            fs = New System.IO.FileStream(Me.txt_SrcFile.Text, IO.FileMode.Open)
+        Catch ex As Exception
+            MessageBox.Show("Fehler im Thread" & ex.Message)
+            Exit Sub
+        End Try
         CodePage = 437
         Dim sr As System.IO.StreamReader
         If CodePage = 0 Then
@@ -63,8 +69,11 @@ Public Class Form_ImportRecalls
             strFileLine = sr.ReadLine
             While strFileLine IsNot Nothing
                 ' Each line has a 3-character length, then a 4-character field code, then the
-                ' content from index 7. A line shorter than 7 characters makes GetFK throw, which
-                ' ends the whole read in the Catch.
+                ' content from index 7. A line shorter than 7 characters is skipped.
+                If strFileLine.Length < 7 Then
+                    strFileLine = sr.ReadLine
+                    Continue While
+                End If
                 Select Case GetFK(strFileLine)
                     ' Field 8000 with content 6100 starts a patient block. Any other 8000 closes
                     ' the current block and stops collecting until the next 6100.
@@ -109,7 +118,7 @@ Public Class Form_ImportRecalls
                 End Select
                 ' Position counts bytes the reader has buffered, so the bar advances in
                 ' buffer-sized steps.
-                Me.ProgressBar1.Value = CInt(fs.Position / fs.Length * 100)
+                SetProgress(CInt(fs.Position / fs.Length * 100))
 
                 strFileLine = sr.ReadLine
             End While
@@ -117,7 +126,7 @@ Public Class Form_ImportRecalls
             PatDataSave(StartedPat, cESV_Datum, cESV_Inhalt)
 
             sr.Close()
-            Me.btn_SaveFileLines.Enabled = True
+            EnableSaveButton()
         Catch ex As Exception
             sr.Close()
             MessageBox.Show("Fehler im Thread" & ex.Message)
@@ -131,7 +140,7 @@ Public Class Form_ImportRecalls
             ' is skipped.
             If Datum.Count = Inhalt.Count Then
                 For nIdx As Integer = 1 To Datum.Count
-                    Me.lbox_Result.Items.Add(PatID & vbTab & Datum.Item(nIdx) & vbTab & Inhalt.Item(nIdx))
+                    AddResultLine(PatID & vbTab & Datum.Item(nIdx) & vbTab & Inhalt.Item(nIdx))
                 Next
             Else
                 MessageBox.Show("Datum und Inhalt haben verschiedene längen.")
@@ -161,9 +170,36 @@ Public Class Form_ImportRecalls
         GetLen = str.Substring(0, 3)
     End Function
 
+    Private Delegate Sub StringDelegate(ByVal text As String)
+    Private Delegate Sub IntegerDelegate(ByVal value As Integer)
+
+    Private Sub AddResultLine(ByVal line As String)
+        If Me.InvokeRequired Then
+            Me.Invoke(New StringDelegate(AddressOf AddResultLine), line)
+        Else
+            Me.lbox_Result.Items.Add(line)
+        End If
+    End Sub
+
+    Private Sub SetProgress(ByVal value As Integer)
+        If Me.InvokeRequired Then
+            Me.Invoke(New IntegerDelegate(AddressOf SetProgress), value)
+        Else
+            Me.ProgressBar1.Value = value
+        End If
+    End Sub
+
+    Private Sub EnableSaveButton()
+        If Me.InvokeRequired Then
+            Me.Invoke(New MethodInvoker(AddressOf EnableSaveButton))
+        Else
+            Me.btn_SaveFileLines.Enabled = True
+        End If
+    End Sub
+
 
     Private Sub frm_Start_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        ' This lets the worker thread write to the list and progress bar directly.
+        ' This lets the worker thread read the text boxes directly.
         Control.CheckForIllegalCrossThreadCalls = False
 
         Try
