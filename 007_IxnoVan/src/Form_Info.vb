@@ -18,7 +18,11 @@ Public Class Form_Info
     End Sub
 
     Private Sub thr_Scroll()
-        ListBox_Info.AutoScrollOffset = New System.Drawing.Point(300, 300)
+        ListBox_Info.BeginInvoke(New Action(AddressOf ScrollList))
+    End Sub
+
+    Private Sub ScrollList()
+        ListBox_Info.TopIndex = 300 \ ListBox_Info.ItemHeight
     End Sub
 
 
