@@ -363,7 +363,7 @@ Public Class Form_MySQLAdmin
             Dim Ordner As String = MySettings.MySQLAutoBackupFolder
             ' Date and time follow the current culture with separators removed. Seconds are
             ' appended without padding, so 09:05:07 gives "0905" + "7" = "09057".
-            Dim Datei As String = MySettings.MySQLAutoBackupFile + "_" + Date.Now.ToShortDateString.Replace(".", "") + "_" + Date.Now.ToShortTimeString.Replace(":", "") + Date.Now.Second.ToString + ".sql"
+            Dim Datei As String = MySettings.MySQLAutoBackupFile + "_" + Date.Now.ToShortDateString.Replace(".", "").Replace("/", "") + "_" + Date.Now.ToShortTimeString.Replace(":", "") + Date.Now.Second.ToString + ".sql"
             Dim Backupfile As String = System.IO.Path.Combine(Ordner, Datei)
 
             SolvaNex.FormTools.AnwendungStartenWait(Me.MySQLServerPath + "createdump.bat", _
@@ -405,17 +405,19 @@ Public Class Form_MySQLAdmin
     End Sub
 
     Private Sub thr_Import()
-        ' Any exception, such as a missing restore file at FileMode.Open, skips the rest without a
+        ' Any exception, such as a missing restore file at FileMode.Open, skips the rest and shows a
         ' message. The wait circle is still hidden afterwards.
+        Dim fs As IO.FileStream = Nothing
+        Dim fw As IO.FileStream = Nothing
         Try
             If Me.cbx_Umlautkonvertierung.Checked = True Then
                 Me.pb_Convertierung.Visible = True
-                Dim fs As New IO.FileStream(Me.txt_RestoreFile.Text, IO.FileMode.Open)
+                fs = New IO.FileStream(Me.txt_RestoreFile.Text, IO.FileMode.Open)
                 ' Encoding.Default is the system ANSI code page. Reader and writer both use it, so
                 ' the converted copy stays in that encoding.
                 Dim reader As New IO.StreamReader(fs, System.Text.Encoding.Default)
                 ' FileMode.Create overwrites an existing "_konv" file from an earlier run.
-                Dim fw As New IO.FileStream(Me.txt_RestoreFile.Text + "_konv", IO.FileMode.Create, IO.FileAccess.Write)
+                fw = New IO.FileStream(Me.txt_RestoreFile.Text + "_konv", IO.FileMode.Create, IO.FileAccess.Write)
                 Dim ue As New IO.StreamWriter(fw, System.Text.Encoding.Default)
                 Dim inStr As String = reader.ReadLine
                 While (inStr IsNot Nothing)
@@ -449,7 +451,9 @@ Public Class Form_MySQLAdmin
                                       Me.MyDBPath.Substring(0, 2) + " """ + Me.MySQLServerPath + "bin"" """ + Me.MySQLServerPath + "bin\mysql.exe"" " + gibDatasource() + " " + gibDatenbankuser() + " " + gibDatenbankpasswort() + " " + gibDatenbanknamen() + " """ + Me.txt_RestoreFile.Text + """", True, False, True)
             Me.txt_RestoreFile.Enabled = True
         Catch ex As Exception
-
+            If fw IsNot Nothing Then fw.Close()
+            If fs IsNot Nothing Then fs.Close()
+            MessageBox.Show("Die Wiederherstellung ist fehlgeschlagen: " + ex.Message, "Fehler", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
         Me.UcWaitCircle1.Visible = False
     End Sub
