@@ -205,7 +205,7 @@ Partial Public Class Form_RecallStart
             RIds(RIds.Length - 1).RecallID = mContrRecall.Recall.id
         Next
 
-        If Not RIds Is Nothing Then
+        If RIds.Length > 0 Then
             ' Both counters must be reset before each print or preview. Otherwise a second run
             ' would start after the last printed entry and keep counting pages.
             IDcounter = 0
@@ -311,6 +311,13 @@ Partial Public Class Form_RecallStart
             e.HasMorePages = False
         End If
 
+        sf.Dispose()
+        FontText.Dispose()
+    End Sub
+
+    Private Sub PrintDocument_BeginPrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles PrintDocument.BeginPrint
+        IDcounter = 0
+        PrintPage = 0
     End Sub
 
     Private Sub tsmi_1Woche_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmi_1Woche.Click
