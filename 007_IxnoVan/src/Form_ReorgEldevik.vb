@@ -4,9 +4,8 @@ Imports System.Threading
 Public Class Form_ReorgEldevik
 
     Private Sub Form_ReorgEldevik_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        ' StartWork runs on its own thread and writes the text boxes and the progress bar
-        ' directly; with this check left on, those writes throw InvalidOperationException while
-        ' debugging.
+        ' StartWork runs on its own thread and passes its reads and writes of the controls to the
+        ' UI thread through Invoke.
         Control.CheckForIllegalCrossThreadCalls = False
     End Sub
 
@@ -60,12 +59,29 @@ Public Class Form_ReorgEldevik
     ''' oldest.
     ''' </summary>
     Private Sub TextBoxNeuerEintrag(ByVal value As String)
+        If Me.InvokeRequired Then
+            Me.Invoke(New Action(Of String)(AddressOf TextBoxNeuerEintrag), value)
+            Return
+        End If
         TextBox1.Text = TextBox2.Text
         TextBox2.Text = TextBox3.Text
         TextBox3.Text = TextBox4.Text
         TextBox4.Text = TextBox5.Text
         TextBox5.Text = value
     End Sub
+
+    Private Sub FortschrittSetzen(ByVal value As Integer)
+        If Me.InvokeRequired Then
+            Me.Invoke(New Action(Of Integer)(AddressOf FortschrittSetzen), value)
+            Return
+        End If
+        ProgressBar1.Value = value
+    End Sub
+
+    Private Function UIWert(ByVal f As Func(Of Object)) As Object
+        If Me.InvokeRequired Then Return Me.Invoke(f)
+        Return f()
+    End Function
 
     Private Sub Patientendaten_anonymisieren()
         Patientendaten_anonymisieren_worker()
@@ -138,7 +154,7 @@ Public Class Form_ReorgEldevik
         Dim Progress As Integer
         Dim KAN As String = ""
         Try
-            MaxNr = Convert.ToInt64(Me.txt_patNRMax.Text)
+            MaxNr = Convert.ToInt64(UIWert(Function() Me.txt_patNRMax.Text))
         Catch ex As Exception
 
         End Try
@@ -154,12 +170,12 @@ Public Class Form_ReorgEldevik
         MaxNr = TerminIDs.Length - 1
         For i = MaxCount To MaxNr
             TextBoxNeuerEintrag("Hole ID:" + CStr(TerminIDs(i)))
-            Termin = DBGetTerminZuID(TerminIDs(i), Nothing, Me.cbx_OldMethod.Checked)
+            Termin = DBGetTerminZuID(TerminIDs(i), Nothing, CBool(UIWert(Function() Me.cbx_OldMethod.Checked)))
             ' An ID whose appointment cannot be loaded is still updated by its ID alone, so no ID
             ' is skipped.
             If Termin Is Nothing = False Then
                 TextBoxNeuerEintrag("Update:" + i.ToString)
-                If Me.chkbx_Anonymize.Checked = True Then
+                If CBool(UIWert(Function() Me.chkbx_Anonymize.Checked)) = True Then
                     Termin.setText(AnonymizeText(Termin.getText))
                     If Termin.Pat_NR_AIS = "" = False Then
                         Pat = DBPat_LoadbyAIS(Termin.Pat_NR_AIS)
@@ -184,8 +200,12 @@ Public Class Form_ReorgEldevik
                 DBUpdateTerminByIDForReorg(TerminIDs(i))
             End If
             ' With 5 IDs, MaxNr is 4, so i = 2 gives 50 and the last index gives exactly 100.
-            Progress = CInt((i * 100) / MaxNr)
-            ProgressBar1.Value = Progress
+            If MaxNr > 0 Then
+                Progress = CInt((i * 100) / MaxNr)
+            Else
+                Progress = 100
+            End If
+            FortschrittSetzen(Progress)
         Next
     End Sub
 
@@ -209,6 +229,13 @@ Public Class Form_ReorgEldevik
         ' form.
         If worker Is Nothing = False Then worker.Abort()
         Me.Close()
+    End Sub
+
+    Private Sub Form_ReorgEldevik_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+        If worker Is Nothing = False Then
+            worker.Abort()
+            worker.Join()
+        End If
     End Sub
 
     Private Sub txt_patNRMax_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txt_patNRMax.TextChanged
