@@ -112,7 +112,7 @@ Public Class Form_RessourcenAdmin
         Dim tmp_uc_Ressource As uc_Ressource = sender
         Dim index As Integer = Flow_Ressourcen.Controls.GetChildIndex(tmp_uc_Ressource)
 
-        Flow_Ressourcen.Controls.SetChildIndex(tmp_uc_Ressource, index - 1)
+        Flow_Ressourcen.Controls.SetChildIndex(tmp_uc_Ressource, Math.Max(0, index - 1))
         ' After each move, the order of every entry is written again, not only the one that moved.
         SaveReihenfolge()
     End Sub
