@@ -45,7 +45,7 @@ Public Class Form_SelectDatabase
     Private Sub initForm()
         Try
             txt_DBDatei.Text = getDBSetting((getAppPath() & "Kalender.ini"), "Datenbank/OLEDB/Datasource") & "\" & getDBSetting((getAppPath() & "Kalender.ini"), "Datenbank/OLEDB/Database")
-            If txt_DBDatei.Text = "" Then
+            If txt_DBDatei.Text = "" OrElse txt_DBDatei.Text = "\" Then
                 txt_DBDatei.Text = System.Windows.Forms.Application.StartupPath & "\Termine.mdb"
             End If
             txt_MySQL_Host.Text = getDBSetting((getAppPath() & "Kalender.ini"), "Datenbank/MYSQL/Datasource")
@@ -83,12 +83,14 @@ Public Class Form_SelectDatabase
             Try
                 ' Splits at the last backslash, so "C:\Praxis\Termine.mdb" gives DBPfad
                 ' "C:\Praxis" and DBName "Termine.mdb". Without a backslash, LastIndexOf returns
-                ' -1, Substring throws, and both values become empty.
+                ' -1, Substring throws, and the user is asked for a full path.
                 DBPfad = txt_DBDatei.Text.Substring(0, txt_DBDatei.Text.LastIndexOf("\"))
                 DBName = txt_DBDatei.Text.Substring(txt_DBDatei.Text.LastIndexOf("\") + 1)
             Catch ex As Exception
                 DBPfad = ""
                 DBName = ""
+                System.Windows.Forms.MessageBox.Show("Bitte geben Sie den vollständigen Pfad zur Datenbankdatei an.", "Datenbank wählen", System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Exclamation)
+                Exit Sub
             End Try
 
             ' This must be read before the setDBSetting calls below, or it would compare the new
@@ -116,6 +118,10 @@ Public Class Form_SelectDatabase
                     ' This creates an empty Jet file only, with no tables. If the user answers No,
                     ' the settings stay saved anyway.
                     MeineCatalog.Create("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & neueDB)
+                    If System.Runtime.InteropServices.Marshal.IsComObject(MeineCatalog) Then
+                        System.Runtime.InteropServices.Marshal.ReleaseComObject(MeineCatalog.ActiveConnection)
+                        System.Runtime.InteropServices.Marshal.ReleaseComObject(MeineCatalog)
+                    End If
                 End If
             End If
         End If

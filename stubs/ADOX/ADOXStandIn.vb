@@ -22,6 +22,13 @@ Namespace ADOX
             End Using
         End Sub
 
+        ''' <summary>Nothing: the stand-in holds no connection, the new file is closed once Create returns.</summary>
+        Public ReadOnly Property ActiveConnection() As Object
+            Get
+                Return Nothing
+            End Get
+        End Property
+
     End Class
 
     Public Class CatalogClass
