@@ -2,13 +2,17 @@ Public Class Form_TermineNachVorn
 
     Private Sub btn_vor_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_vor.Click
 
-        Call DevDB_AlleTermineVerschieben(Convert.ToInt64(txt_Wochen.Text), True)
+        Dim Wochen As Integer
+        If Not Integer.TryParse(txt_Wochen.Text, Wochen) Then Return
+        Call DevDB_AlleTermineVerschieben(Wochen, True)
 
     End Sub
 
     Private Sub btn_zurück_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_zurück.Click
 
-        Call DevDB_AlleTermineVerschieben(Convert.ToInt64(txt_Wochen.Text), False)
+        Dim Wochen As Integer
+        If Not Integer.TryParse(txt_Wochen.Text, Wochen) Then Return
+        Call DevDB_AlleTermineVerschieben(Wochen, False)
 
     End Sub
 
@@ -32,10 +36,12 @@ Public Class Form_TermineNachVorn
 
                 If DBSetTermin(MyItem.Item(i), False) = False Then MessageBox.Show("Fehler")
                 ' Example: 5 appointments give 100/4*i, i.e. 0, 25, 50, 75, 100.
-                ProgressBar1.Value = 100 / (MyItem.Count - 1) * i
+                ProgressBar1.Value = If(MyItem.Count > 1, 100 / (MyItem.Count - 1) * i, 100)
             Next
             ProgressBar1.Value = 0
         Catch ex As Exception
+            ProgressBar1.Value = 0
+            MessageBox.Show("Fehler: " & ex.Message)
 
         End Try
 
