@@ -54,6 +54,12 @@ Partial Public Class Form_WebApp
         cbx_AutoAktualisierung.Enabled = Me.tp_WebKal.Enabled
     End Sub
     Private Sub Form_WebApp_Shown(sender As Object, e As EventArgs) Handles Me.Shown
+        ' Without the calendar record from the web service (not reachable, or an error in Init)
+        ' there is nothing to edit or save, so the dialog closes again.
+        If WebKal Is Nothing Then
+            Me.Close()
+            Exit Sub
+        End If
         ' Set only once the form is first shown, so it stays False during Init and Load.
         FormLoadOK = True
     End Sub
@@ -67,7 +73,7 @@ Partial Public Class Form_WebApp
         Try
             If Not WB.isAlive Then
                 MessageBox.Show("Achtung der Web-Dienst konnte nicht erreicht werden. Bitte prüfen Sie Ihre Internetverbindung.")
-                Me.Close()
+                Exit Try
             End If
 
             WebKal = WB.WebKalGet(lic.LicenceCode, WebPass)
@@ -99,6 +105,7 @@ Partial Public Class Form_WebApp
                 btn_Anmelden.Enabled = True
             End If
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
         End Try
 
 
