@@ -216,6 +216,7 @@ End Select
         Dim colDelT As New ClassTerminCollection
 
         For Each dblDeletedID As Integer In MyService.AppointmentDelete_GetAll(KalID, ResID)
+            Dim bGefunden As Boolean = False
 
             ' colAlleTermine_pub is shared, so it is scanned under a lock. Clones are collected,
             ' so the database and record-card writes below run outside the lock.
@@ -223,21 +224,27 @@ End Select
                 For Each objKalTermin As ClassTermin In colAlleTermine_pub
                     If objKalTermin.WebID = dblDeletedID Then
                         objKalTermin.WebDeleted = True
+                        bGefunden = True
                         colDelT.Add(objKalTermin.Clone)
                     End If
                 Next
             End SyncLock
 
-            ' The deleted ID is acknowledged on the server whether or not a local appointment
-            ' matched, so it is never reported again.
-            MyService.AppointmentDelete_Del(KalID, ResID, dblDeletedID)
-            Threading.Thread.Sleep(50)
+            ' A deleted ID with no local match is acknowledged here; matched IDs are acknowledged
+            ' after the local save succeeds.
+            If Not bGefunden Then
+                MyService.AppointmentDelete_Del(KalID, ResID, dblDeletedID)
+                Threading.Thread.Sleep(50)
+            End If
         Next
 
         'Termine aktualisieren
         For Each objKalTermin As ClassTermin In colDelT
             'AK in DB updaten
-            DBSetTermin(objKalTermin, False)
+            If DBSetTermin(objKalTermin, False) Then
+                MyService.AppointmentDelete_Del(KalID, ResID, objKalTermin.WebID)
+                Threading.Thread.Sleep(50)
+            End If
             AddStatus("Aktualisiere abgesagten Termin...")
 
             'Karteikarteneintrag ändern.
@@ -299,14 +306,18 @@ End Select
         ' If loading fails, the fields keep their previous contents.
         If FormLoadOK Then
             Try
-                MyPatient = getPatientdata(True)
-                txt_User_PatID.Text = MyPatient.getPatientennummer
-                txt_User_PatDaten.Text = MyPatient.getAnrede & vbCrLf
-                txt_User_PatDaten.Text = txt_User_PatDaten.Text & (MyPatient.getTitel & " " & MyPatient.getVorname).Trim & " " & (MyPatient.getNamenszusatz & " " & MyPatient.getNachname).Trim & vbCrLf
-                txt_User_PatDaten.Text = txt_User_PatDaten.Text & MyPatient.getStrasse & vbCrLf & MyPatient.getPlz & " " & MyPatient.getOrt & vbCrLf
-                txt_User_PatDaten.Text = txt_User_PatDaten.Text & "Tel.: " & MyPatient.getTel & vbCrLf
-                txt_User_PatDaten.Text = txt_User_PatDaten.Text & "Geb.: " & MyPatient.getGeburtsdatum & " " & MyPatient.getGeschlecht
-                txt_User_Email.Text = MyPatient.Email
+                Dim objNeuPat As ClassPPPatient = getPatientdata(True)
+                Dim sPatID As String = objNeuPat.getPatientennummer
+                Dim sDaten As String = objNeuPat.getAnrede & vbCrLf
+                sDaten = sDaten & (objNeuPat.getTitel & " " & objNeuPat.getVorname).Trim & " " & (objNeuPat.getNamenszusatz & " " & objNeuPat.getNachname).Trim & vbCrLf
+                sDaten = sDaten & objNeuPat.getStrasse & vbCrLf & objNeuPat.getPlz & " " & objNeuPat.getOrt & vbCrLf
+                sDaten = sDaten & "Tel.: " & objNeuPat.getTel & vbCrLf
+                sDaten = sDaten & "Geb.: " & objNeuPat.getGeburtsdatum & " " & objNeuPat.getGeschlecht
+                Dim sEmail As String = objNeuPat.Email
+                MyPatient = objNeuPat
+                txt_User_PatID.Text = sPatID
+                txt_User_PatDaten.Text = sDaten
+                txt_User_Email.Text = sEmail
             Catch ex As Exception
 
             End Try
