@@ -72,17 +72,19 @@ Public Class Form_WorkstationAdmin
             Dim ws As Class_Workstation = DBWorkstation_GetWSfromID(CInt(Int(dgv_Workstations.SelectedRows(0).Cells(0).Value)))
 
             ' Every station is cleared first so that only one stays marked as server. Failures in
-            ' this loop are not reported.
+            ' this loop are reported together with the final update.
+            Dim allCleared As Boolean = True
             For Each wstatus As Class_Workstation In DBWorkstation_GetAll()
                 wstatus.isServer = False
-                DBWorkstation_Set(wstatus)
+                If DBWorkstation_Set(wstatus) = -1 Then allCleared = False
             Next
 
             ws.isServer = True
-            If Not DBWorkstation_Set(ws) Then
+            If DBWorkstation_Set(ws) = -1 OrElse Not allCleared Then
                 MessageBox.Show("Fehler beim aktualisieren...")
             End If
         Catch ex As Exception
+            MessageBox.Show("Fehler beim aktualisieren..." & vbNewLine & ex.Message)
         End Try
         FillList()
 
