@@ -47,8 +47,9 @@ Public Class HintergrundOptik
     End Sub
 
     Private Sub btnFarbewaehlen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnFarbewaehlen.Click
-        ColorDialog1.ShowDialog(Me)
-        picFarbanzeige.BackColor = ColorDialog1.Color
+        If ColorDialog1.ShowDialog(Me) = System.Windows.Forms.DialogResult.OK Then
+            picFarbanzeige.BackColor = ColorDialog1.Color
+        End If
     End Sub
 
     Private Sub btnTerminEintragen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnTerminEintragen.Click
@@ -165,7 +166,7 @@ Public Class HintergrundOptik
         If combWdhAnz.Text.Trim.Length = 0 Or combWdhAnz.Text.Trim = "0" Then
             eingabeTextCheck += i18n("3* the repeat value must be greater than 1.") & vbCrLf
         End If
-        If combWdhAnz.Text.Trim.Length = 0 Then
+        If combWoMo.Text.Trim.Length = 0 Then
             eingabeTextCheck += i18n("4* Select week or Month.") & vbCrLf
         End If
         If anzMinuten < 10 Then
@@ -189,7 +190,7 @@ Public Class HintergrundOptik
             End If
         End If
         ' A monthly interval always needs a validity period.
-        If combWoMo.Text.Substring(0, 1) = "M" And cbxGueltigEingrenzen.Checked = False Then
+        If combWoMo.Text.StartsWith("M", StringComparison.Ordinal) And cbxGueltigEingrenzen.Checked = False Then
             eingabeTextCheck += i18n("9 * if the interval is 'month' a validation is needed.") & vbCrLf
         End If
         If cbxGueltigEingrenzen.Checked And LbxWochentag.SelectedItems.Count > 1 Then
@@ -398,8 +399,8 @@ Public Class HintergrundOptik
         ' that also clears the inputs.
         If Check_Eingabe() = True Then 'wenn der rückgabewert (also checkeingabe) positiv ist, die Datenbank updaten, ansonsten nicht
 
-            ' With "s" this inserts one row per selected weekday. With "u" each pass targets the
-            ' same lfdNr of the current grid row.
+            ' With "s" this inserts one row per selected weekday. With "u" the first pass updates
+            ' the lfdNr of the current grid row and each further weekday is inserted as a new row.
             For idxWochentag As Integer = 0 To LbxWochentag.SelectedItems.Count - 1
 
                 '--> Es werden immer für jeden ausgewählten Wochentag Einstellungen eingetragen wegen der Übersichtlichkeit. Selbst wenn keine Gültigkeit ausgewählt wurde
@@ -435,7 +436,7 @@ Public Class HintergrundOptik
                 Next
                 'Die Termindaten auf DB schreiben
                 Try
-                    If flag = "s" Then 'append new termindaten (insert into)
+                    If flag = "s" Or idxWochentag > 0 Then 'append new termindaten (insert into)
                         insertCMD = DBSetSQLCommand("INSERT INTO Hintergrund (Gueltig_Von, Gueltig_Bis, Wochentag, StartZeit, EndeZeit, AnzZyklus, WasZyklus, Farbe, Status, Bezeichnung, Ressource, RefDat) " & _
                             "VALUES (@p1, @p2, @p3, @p4, @p5, @p6, @p7, @p8, @p9, @p10, @p11, @p12)", globaleConnection)
                     Else
@@ -462,7 +463,7 @@ Public Class HintergrundOptik
                     DBSetSQLParameterInt(insertCMD, "@p8", picFarbanzeige.BackColor.ToArgb)
                     DBSetSQLParameterStr(insertCMD, "@p9", sqlStatus)
                     DBSetSQLParameterStr(insertCMD, "@p10", sqlBezeichnung)
-                    If flag = "s" Then
+                    If flag = "s" Or idxWochentag > 0 Then
                         'die Ressource muss durch aufruf eines labels oder der Liste ausgewählt werden
                         DBSetSQLParameterInt(insertCMD, "@p11", getAlleRessourcen.Item(combRessource.SelectedIndex).getID)
                         ' RefDat is set only on insert, so an update keeps the old reference date.
@@ -559,7 +560,7 @@ Public Class HintergrundOptik
         'cmd objekte
         Dim ReadCMD As IDbCommand 'for reading correct data from registered src event
         Dim writeCMD As IDbCommand
-        Dim EventReader As IDataReader
+        Dim EventReader As IDataReader = Nothing
         'sqlcommand für das lesen des wiederholungsdatums:
 
         sqlReadCMD = "SELECT Bezeichnung, Wochentag, StartZeit, EndeZeit, Gueltig_von, " & _
@@ -601,6 +602,9 @@ Public Class HintergrundOptik
             EventReader.Close()
         Catch ex As System.Exception
             System.Windows.Forms.MessageBox.Show(ex.Message)
+        Finally
+            If Not EventReader Is Nothing Then EventReader.Close()
+            If globaleConnection2.State = ConnectionState.Open Then globaleConnection2.Close()
         End Try
 
     End Sub
