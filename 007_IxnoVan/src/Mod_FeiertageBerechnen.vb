@@ -107,11 +107,11 @@ Module Mod_FeiertageBerechnen
         A2 = JahrA Mod 4
         A3 = JahrA Mod 7
 
-        A4 = Val((8 * Val(JahrA / 100) + 13) / 25 - 2)
+        A4 = (8 * (JahrA \ 100) + 13) \ 25 - 2
 
         Dim MeinVal As Long
 
-        Dim A4a As Long = Val(JahrA / 100) - Val(JahrA / 400) - 2
+        Dim A4a As Long = JahrA \ 100 - JahrA \ 400 - 2
 
         A4 = (15 + A4a - A4) Mod 30
 
