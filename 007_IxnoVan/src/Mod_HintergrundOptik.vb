@@ -100,9 +100,10 @@ Module Mod_HintergrundOptik
                                         If RefDa = AktDat Then
                                             GetHintergrundFarbe = Farbe(i)
                                         End If
-                                        ' AnzZykl must be at least 1 here, since RefDa only
-                                        ' advances by that many months.
+                                        ' RefDa only advances by AnzZykl months, so with AnzZykl
+                                        ' below 1 only GültigVon itself is checked.
                                         RefDa = RefDa.AddMonths(AnzZykl(i))
+                                        If AnzZykl(i) < 1 Then Exit Do
                                     Loop
                                 Else
                                     GetHintergrundFarbe = Farbe(i)
@@ -123,6 +124,7 @@ Module Mod_HintergrundOptik
                                             GetHintergrundFarbe = Farbe(i)
                                         End If
                                         RefDa = RefDa.AddMonths(AnzZykl(i))
+                                        If AnzZykl(i) < 1 Then Exit Do
                                     Loop
                                 Else
                                     GetHintergrundFarbe = Farbe(i)
@@ -142,6 +144,7 @@ Module Mod_HintergrundOptik
                                         GetHintergrundFarbe = Farbe(i)
                                     End If
                                     RefDa = RefDa.AddMonths(AnzZykl(i))
+                                    If AnzZykl(i) < 1 Then Exit Do
                                 Loop
                             End If
                         End If
@@ -175,7 +178,7 @@ Module Mod_HintergrundOptik
         ReDim RefDat(0)
 
         Dim cmd As IDbCommand
-        Dim reader As IDataReader
+        Dim reader As IDataReader = Nothing
 
         Dim strWhere As String
         Dim strSQL As String
@@ -237,6 +240,7 @@ Module Mod_HintergrundOptik
             ' Errors are only shown here, so callers get no exception.
             MessageBox.Show("Fehler Update Hintergrund: " & ex.Message)
         Finally
+            If reader IsNot Nothing AndAlso Not reader.IsClosed Then reader.Close()
         End Try
 
     End Sub
