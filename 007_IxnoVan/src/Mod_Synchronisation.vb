@@ -54,7 +54,7 @@ Module Mod_Synchronisation
             ' An empty OutlookID marks an appointment not yet in Outlook. Storing the
             ' GlobalAppointmentID below keeps it from being created again on the next run.
             If KalenderTermine.Item(IntCounter).OutlookID = "" Then
-                NewAppoint = OutlookFolder.Application.CreateItem(Outlook.OlItemType.olAppointmentItem)
+                NewAppoint = OutlookFolder.Items.Add(Outlook.OlItemType.olAppointmentItem)
                 NewAppoint.Start = KalenderTermine.Item(IntCounter).getDatumVon
                 NewAppoint.End = KalenderTermine.Item(IntCounter).getDatumBis
                 Try
@@ -87,6 +87,7 @@ Module Mod_Synchronisation
                     KalenderTermine.Item(IntCounter).OutlookID = NewAppoint.GlobalAppointmentID
                     DBSetTermin(KalenderTermine.Item(IntCounter), False)
                 End If
+                If Runtime.InteropServices.Marshal.IsComObject(NewAppoint) Then Runtime.InteropServices.Marshal.ReleaseComObject(NewAppoint)
             End If
             ' Example: at index 50 of 200 appointments the bar shows 25.
             ProgBar.Value = 100 * IntCounter / KalenderTermine.Count
@@ -177,6 +178,7 @@ Module Mod_Synchronisation
         For IntCounter4 = 1 To OutLookTermine.Count
             NewAppoint = OutLookTermine.Item(IntCounter4)
             strOutlookIDs(IntCounter4) = NewAppoint.GlobalAppointmentID
+            If Runtime.InteropServices.Marshal.IsComObject(NewAppoint) Then Runtime.InteropServices.Marshal.ReleaseComObject(NewAppoint)
         Next
         ' This is how a deletion in Outlook reaches the calendar: a stored appointment whose
         ' OutlookID no longer appears in the folder is deleted.
@@ -252,6 +254,12 @@ Module Mod_Synchronisation
             Next
             ProgBar.Value = 100 * CurrentItem / SearchedItems
         Next
+        If Runtime.InteropServices.Marshal.IsComObject(OutlookAPP) Then
+            Runtime.InteropServices.Marshal.ReleaseComObject(OutLookTermine)
+            Runtime.InteropServices.Marshal.ReleaseComObject(OutlookFolder)
+            Runtime.InteropServices.Marshal.ReleaseComObject(OutlookNS)
+            Runtime.InteropServices.Marshal.ReleaseComObject(OutlookAPP)
+        End If
         ProgBar.Visible = False
         StatusTXT.Visible = False
     End Sub

@@ -166,6 +166,11 @@ Namespace Microsoft.Office.Interop.Outlook
             Return New AppointmentItem(mApp, mEntryID, Liste(Index - 1))
         End Function
 
+        ''' <summary>A new, unsaved appointment that Save puts into this folder.</summary>
+        Public Function Add(ByVal Type As Object) As Object
+            Return New AppointmentItem(mApp, mEntryID)
+        End Function
+
         Public Function GetEnumerator() As IEnumerator Implements IEnumerable.GetEnumerator
             Return Termine().Select(Function(x) New AppointmentItem(mApp, mEntryID, x)).ToList().GetEnumerator()
         End Function
