@@ -83,10 +83,13 @@ Partial Module ModuleDatenbank
             End If
             Dim dr As IDataReader
             dr = cmd.ExecuteReader()
-            Do While dr.Read()
-                allUserName.Add(dr.GetString(1) & " (" & dr.GetString(3) & " " & dr.GetString(4) & ") [" & dr.GetInt32(0) & "]")
-            Loop
-            dr.Close()
+            Try
+                Do While dr.Read()
+                    allUserName.Add(dr.GetString(1) & " (" & dr.GetString(3) & " " & dr.GetString(4) & ") [" & dr.GetInt32(0) & "]")
+                Loop
+            Finally
+                dr.Close()
+            End Try
         Catch ex As Exception
             MessageBox.Show(ex.Message, "Fehler bei SELECT DBUser_GetAllUserName")
         End Try
@@ -423,14 +426,17 @@ Partial Module ModuleDatenbank
     Public Function DBUser_UserErlaubteRechte_Update(ByVal RechteErlaubt As Collection, ByVal UserID As Integer) As Boolean
         Dim ok As Boolean = False
         Dim sqlDelete As String = "DELETE FROM tbl_User_User_Erlaubte_Rechte WHERE User_ID = @p1"
+        Dim tx As IDbTransaction = Nothing
         Try
             Dim dbtyp As String = gibDatenbanktyp()
             Dim cmd As IDbCommand
             Dim da As IDbDataAdapter
+            tx = globaleConnection.BeginTransaction()
             If dbtyp = DBTYP_MYSQL Then
                 sqlDelete = sqlDelete.Replace("@", "?")
                 cmd = New MySql.Data.MySqlClient.MySqlCommand(sqlDelete)
                 cmd.Connection = globaleConnection
+                cmd.Transaction = tx
                 cmd.Parameters.Clear()
                 cmd.Parameters.Add(New MySql.Data.MySqlClient.MySqlParameter("?p1", UserID))
                 da = New MySql.Data.MySqlClient.MySqlDataAdapter
@@ -441,6 +447,7 @@ Partial Module ModuleDatenbank
                 For Each r As Integer In RechteErlaubt
                     cmd = New MySql.Data.MySqlClient.MySqlCommand(sqlUpdate)
                     cmd.Connection = globaleConnection
+                    cmd.Transaction = tx
                     cmd.Parameters.Clear()
                     cmd.Parameters.Add(New MySql.Data.MySqlClient.MySqlParameter("?p1", UserID))
                     cmd.Parameters.Add(New MySql.Data.MySqlClient.MySqlParameter("?p2", r))
@@ -450,6 +457,7 @@ Partial Module ModuleDatenbank
             ElseIf dbtyp = DBTYP_OLEDB Then
                 cmd = New OleDbCommand(sqlDelete)
                 cmd.Connection = globaleConnection
+                cmd.Transaction = tx
                 cmd.Parameters.Clear()
                 cmd.Parameters.Add(New OleDbParameter("@p1", UserID))
                 da = New OleDbDataAdapter
@@ -459,6 +467,7 @@ Partial Module ModuleDatenbank
                 For Each r As Integer In RechteErlaubt
                     cmd = New OleDbCommand(sqlUpdate)
                     cmd.Connection = globaleConnection
+                    cmd.Transaction = tx
                     cmd.Parameters.Clear()
                     cmd.Parameters.Add(New OleDbParameter("@p1", UserID))
                     cmd.Parameters.Add(New OleDbParameter("@p2", r))
@@ -466,8 +475,15 @@ Partial Module ModuleDatenbank
                     cmd.ExecuteNonQuery()
                 Next
             End If
+            tx.Commit()
             ok = True
         Catch ex As Exception
+            If tx IsNot Nothing Then
+                Try
+                    tx.Rollback()
+                Catch
+                End Try
+            End If
             MessageBox.Show(ex.Message, "Fehler bei UpdateErlaubteRechte")
         End Try
         Return ok
