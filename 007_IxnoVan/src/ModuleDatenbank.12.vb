@@ -362,7 +362,7 @@ Partial Module ModuleDatenbank
 
         Dim cmd As IDbCommand
         Dim dataadapter As IDbDataAdapter
-        Dim dr As IDataReader
+        Dim dr As IDataReader = Nothing
 
         Dim UserDaten(4) As String
         Dim sqlquery As String
@@ -405,6 +405,8 @@ Partial Module ModuleDatenbank
 
         Catch exp As Exception
             MessageBox.Show(exp.Message, "Fehler bei SELECT DBUser_GetGruppezuUser")
+        Finally
+            If dr IsNot Nothing AndAlso Not dr.IsClosed Then dr.Close()
         End Try
 
         Return UserDaten
