@@ -81,6 +81,9 @@ Partial Module ModuleDatenbank
             reader.Close()
 
         Catch ex As Exception
+            If reader IsNot Nothing AndAlso Not reader.IsClosed Then
+                reader.Close()
+            End If
             MessageBox.Show(ex.Message, "Fehler bei SELECT DBUser_GetRechte_I_ByID")
         End Try
 
@@ -187,7 +190,7 @@ Partial Module ModuleDatenbank
             reader.Close()
 
         Catch ex As Exception
-            If Not reader.IsClosed Then
+            If reader IsNot Nothing AndAlso Not reader.IsClosed Then
                 reader.Close()
             End If
             MessageBox.Show(ex.Message, "Fehler bei SELECT DBUser_GEtAlleRechte_S")
@@ -240,7 +243,7 @@ Partial Module ModuleDatenbank
             reader.Close()
 
         Catch ex As Exception
-            If Not reader.IsClosed Then
+            If reader IsNot Nothing AndAlso Not reader.IsClosed Then
                 reader.Close()
             End If
             MessageBox.Show(ex.Message, "Fehler bei SELECT DBUser_GEtAlleRechte_S")
@@ -292,7 +295,7 @@ Partial Module ModuleDatenbank
             reader.Close()
 
         Catch ex As Exception
-            If Not reader.IsClosed Then
+            If reader IsNot Nothing AndAlso Not reader.IsClosed Then
                 reader.Close()
             End If
             MessageBox.Show(ex.Message, "Fehler bei SELECT DBUser_GetAlleRessourcen")
@@ -340,7 +343,7 @@ Partial Module ModuleDatenbank
             reader.Close()
 
         Catch ex As Exception
-            If Not reader.IsClosed Then
+            If reader IsNot Nothing AndAlso Not reader.IsClosed Then
                 reader.Close()
             End If
             MessageBox.Show(ex.Message, "Fehler bei SELECT DBUser_GetAnzahlBenutzer")
@@ -377,6 +380,7 @@ Partial Module ModuleDatenbank
                 rechteDatei.Add(zeile)
             End If
         Loop While zeile IsNot Nothing
+        sr.Close()
 
         plString = "SELECT * FROM Tbl_User_Rechte"
 
@@ -496,7 +500,8 @@ Partial Module ModuleDatenbank
 
         Catch ex As Exception
             ' Any error, including a malformed file line, ends the sync at that point. Statements
-            ' already executed stay in the database and nothing is shown to the user.
+            ' already executed stay in the database and the error is shown to the user.
+            MessageBox.Show(ex.Message, "Fehler bei DBUser_CheckSettings")
             Try
                 If Not reader.IsClosed Then
                     reader.Close()
@@ -505,7 +510,7 @@ Partial Module ModuleDatenbank
             End Try
         End Try
 
-        If Not reader.IsClosed Then
+        If reader IsNot Nothing AndAlso Not reader.IsClosed Then
             reader.Close()
         End If
 
@@ -548,7 +553,7 @@ Partial Module ModuleDatenbank
         sqlInsert = "INSERT INTO Tbl_Patient (pat_nr_ais, pat_anrede, pat_titel, pat_name, pat_vorname, pat_gebdat, pat_str, pat_plz, pat_ort, pat_tel,pat_onlineID, pat_online, pat_email, pat_onlineTransfer) VALUES (@p1, @p2, @p3, @p4, @p5, @p6, @p7, @p8, @p9, @p10, @p11, @p12, @p13, @ot)"
 
         Try
-            ' If this check fails, vorhanden stays False and an INSERT is tried instead.
+            ' If this check fails, the function returns False without saving.
             cmd = DBSetSQLCommand(sqlSelect, globaleConnection)
             DBSetSQLParameterStr(cmd, "@pat_nr_ais", Patient.getPatientennummer())
             reader = cmd.ExecuteReader
@@ -557,6 +562,7 @@ Partial Module ModuleDatenbank
             End While
             reader.Close()
         Catch ex As Exception
+            Return erfolg
         End Try
 
         If vorhanden Then
