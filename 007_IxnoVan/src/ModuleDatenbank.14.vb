@@ -10,7 +10,7 @@ Partial Module ModuleDatenbank
         Dim ergListe() As ClassPPPatient = {}
         Dim sSQL As String
         Dim oDBCom As System.Data.IDbCommand
-        Dim readerDB As System.Data.IDataReader
+        Dim readerDB As System.Data.IDataReader = Nothing
 
         sSQL = "SELECT * FROM Tbl_Patient"
         Try
@@ -71,6 +71,9 @@ Partial Module ModuleDatenbank
             readerDB.Close()  'Datenbank-Verbindung schließen
 
         Catch ex As Exception
+            If readerDB IsNot Nothing AndAlso Not readerDB.IsClosed Then
+                readerDB.Close()
+            End If
         End Try
         Return ergListe
     End Function
@@ -81,7 +84,7 @@ Partial Module ModuleDatenbank
         Dim ergListe() As ClassPPPatient = {}
         Dim sSQL As String
         Dim oDBCom As System.Data.IDbCommand
-        Dim readerDB As System.Data.IDataReader
+        Dim readerDB As System.Data.IDataReader = Nothing
 
         sSQL = "SELECT * FROM Tbl_Patient WHERE Pat_online<>0"
         Try
@@ -128,7 +131,9 @@ Partial Module ModuleDatenbank
             readerDB.Close()  'Datenbank-Verbindung schließen
 
         Catch ex As Exception
-
+            If readerDB IsNot Nothing AndAlso Not readerDB.IsClosed Then
+                readerDB.Close()
+            End If
         End Try
         Return ergListe
     End Function
@@ -162,6 +167,7 @@ Partial Module ModuleDatenbank
             oDBCom.ExecuteNonQuery()
 
         Catch ex As Exception
+            System.Windows.Forms.MessageBox.Show(ex.Message, "Fehler: DBGlobTermList_AddChange")
         End Try
     End Sub
 
@@ -258,7 +264,7 @@ Partial Module ModuleDatenbank
                 readerDB.Close() 'Datenbank-Verbindung schließen
 
             Catch ex As Exception
-                If (Not readerDB.IsClosed) Then
+                If readerDB IsNot Nothing AndAlso Not readerDB.IsClosed Then
                     readerDB.Close()
                 End If
             End Try
@@ -310,7 +316,7 @@ Partial Module ModuleDatenbank
             readerDB.Close()
             Return ergRecallIDs
         Catch ex As Exception
-            If (Not readerDB.IsClosed) Then
+            If readerDB IsNot Nothing AndAlso Not readerDB.IsClosed Then
                 readerDB.Close()
             End If
             Return Nothing
@@ -439,7 +445,7 @@ Partial Module ModuleDatenbank
             readerDB.Close()
             Return ergRecall
         Catch ex As Exception
-            If (Not readerDB.IsClosed) Then
+            If readerDB IsNot Nothing AndAlso Not readerDB.IsClosed Then
                 readerDB.Close()
             End If
             ' The message box caption names a different method than this one, so search by that
