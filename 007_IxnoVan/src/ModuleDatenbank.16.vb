@@ -155,12 +155,16 @@ Partial Module ModuleDatenbank
                 myTransaction.Commit()
 
                 'PatternID holen
-                sql_command = "SELECT max(rp_id) FROM Tbl_RecallPattern"
+                If gibDatenbanktyp() = ModuleDatenbank.DBTYP_MYSQL Then
+                    sql_command = "SELECT LAST_INSERT_ID()"
+                Else
+                    sql_command = "SELECT @@IDENTITY"
+                End If
                 existingcommand = DBSetSQLCommand(sql_command, globaleConnection)
                 existingcommand.Transaction = myTransaction
                 myReader = existingcommand.ExecuteReader()
                 While myReader.Read
-                    ID = myReader.GetInt32(0)
+                    ID = CInt(myReader.GetValue(0))
                 End While
                 myReader.Close()
                 myReader.Dispose()
@@ -254,6 +258,7 @@ Partial Module ModuleDatenbank
             End While
             datard.Close()
         Catch ex As Exception
+            If datard IsNot Nothing AndAlso Not datard.IsClosed Then datard.Close()
             MessageBox.Show(ex.Message, "Fehler: DBRecall_GetAllRecallPatternItem")
         End Try
         ' With no matching row RecallList was never dimensioned, so Nothing is returned rather
@@ -432,6 +437,7 @@ Partial Module ModuleDatenbank
             End While
             datard.Close()
         Catch ex As Exception
+            If datard IsNot Nothing AndAlso Not datard.IsClosed Then datard.Close()
             MessageBox.Show("Fehler: " & ex.Message, "DBPinboard_GetAllNotepads")
         End Try
         ' As with the recall items, no rows gives Nothing, not an empty array. A NULL in pbi_text
@@ -619,7 +625,8 @@ Partial Module ModuleDatenbank
         'änderung von NVARCHAR(FLOAT) zu INT
         Try
             ' Each step has its own Try. A failing statement is shown with its message, and the
-            ' next step still runs.
+            ' next step still runs. When the copy into Tbl_ress_temp fails, Tbl_Ressourcen is
+            ' not dropped and rebuilt, and only the IDs are set below.
             sql_alter = "ALTER TABLE Tbl_Ressourcen ALTER COLUMN ressource_id INT"
             command_alter = DBSetSQLCommand(sql_alter, globaleConnection)
             command_alter.ExecuteNonQuery()
@@ -637,34 +644,37 @@ Partial Module ModuleDatenbank
             command_create.ExecuteNonQuery()
         Catch ex As Exception
             MessageBox.Show(sql_create & vbNewLine & ex.Message)
+            success = False
         End Try
 
-        Try
-            sql_create = "DROP TABLE Tbl_Ressourcen"
-            command_create = DBSetSQLCommand(sql_create, globaleConnection)
-            command_create.ExecuteNonQuery()
-        Catch ex As Exception
-            MessageBox.Show(sql_create & vbNewLine & ex.Message)
-        End Try
+        If success Then
+            Try
+                sql_create = "DROP TABLE Tbl_Ressourcen"
+                command_create = DBSetSQLCommand(sql_create, globaleConnection)
+                command_create.ExecuteNonQuery()
+            Catch ex As Exception
+                MessageBox.Show(sql_create & vbNewLine & ex.Message)
+            End Try
 
-        Try
-            ' SELECT ... INTO copies columns and data only; indexes and keys of the dropped
-            ' Tbl_Ressourcen are not recreated by it.
-            sql_create = "SELECT * INTO Tbl_Ressourcen FROM Tbl_ress_temp"
+            Try
+                ' SELECT ... INTO copies columns and data only; indexes and keys of the dropped
+                ' Tbl_Ressourcen are not recreated by it.
+                sql_create = "SELECT * INTO Tbl_Ressourcen FROM Tbl_ress_temp"
 
-            command_create = DBSetSQLCommand(sql_create, globaleConnection)
-            command_create.ExecuteNonQuery()
-        Catch ex As Exception
-            MessageBox.Show(sql_create & vbNewLine & ex.Message)
-        End Try
+                command_create = DBSetSQLCommand(sql_create, globaleConnection)
+                command_create.ExecuteNonQuery()
+            Catch ex As Exception
+                MessageBox.Show(sql_create & vbNewLine & ex.Message)
+            End Try
 
-        Try
-            sql_create = "DROP TABLE tbl_ress_temp"
-            command_create = DBSetSQLCommand(sql_create, globaleConnection)
-            command_create.ExecuteNonQuery()
-        Catch ex As Exception
-            MessageBox.Show(sql_create & vbNewLine & ex.Message)
-        End Try
+            Try
+                sql_create = "DROP TABLE tbl_ress_temp"
+                command_create = DBSetSQLCommand(sql_create, globaleConnection)
+                command_create.ExecuteNonQuery()
+            Catch ex As Exception
+                MessageBox.Show(sql_create & vbNewLine & ex.Message)
+            End Try
+        End If
 
         ' Rows are matched by name. Every row with that name gets the entry's ID, a later entry
         ' with the same name overwrites an earlier one, and rows whose name is in no entry keep
