@@ -102,11 +102,16 @@ Partial Module ModuleDatenbank
 
             If Workstation.ID = -1 Then
                 ' The command is reused for the new ID, and its parameters stay attached. The
-                ' largest ws_id is taken to be the row just inserted.
-                oDbCommand.CommandText = "SELECT max(ws_id) FROM Tbl_workstations"
+                ' identity generated on this connection by the insert above is read back.
+                Select Case gibDatenbanktyp()
+                    Case DBTYP_MYSQL
+                        oDbCommand.CommandText = "SELECT LAST_INSERT_ID()"
+                    Case Else
+                        oDbCommand.CommandText = "SELECT @@IDENTITY"
+                End Select
                 Dim oDBReader As IDataReader = oDbCommand.ExecuteReader(CommandBehavior.Default)
                 While oDBReader.Read
-                    meID = oDBReader.GetInt32(0)
+                    meID = Convert.ToInt32(oDBReader.GetValue(0))
                 End While
                 If oDBReader.IsClosed = False Then oDBReader.Close()
             Else
@@ -291,7 +296,7 @@ Partial Module ModuleDatenbank
             globaleConnection3.Open()
             Dim oDbCommand As IDbCommand = DBSetSQLCommand(SQL, globaleConnection3)
 
-            DBSetSQLParameterBoo(oDbCommand, "@server", True)
+            DBSetSQLParameterInt(oDbCommand, "@server", CInt(True))
             oDBReader = oDbCommand.ExecuteReader()
             While oDBReader.Read
                 Result.ID = oDBReader.GetInt32(oDBReader.GetOrdinal("ws_id"))
