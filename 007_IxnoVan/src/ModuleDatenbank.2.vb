@@ -863,8 +863,12 @@ Partial Module ModuleDatenbank
             '++++++++++++++++++++++++++++++++++++++
             '      
             ' Jetzt splitten
-            kategorienOD = kategorienOD.Substring(0, kategorienOD.Length - 1)
-            katListe = Split(kategorienOD, ";")
+            If kategorienOD.Length = 0 Then
+                katListe = New String() {}
+            Else
+                kategorienOD = kategorienOD.Substring(0, kategorienOD.Length - 1)
+                katListe = Split(kategorienOD, ";")
+            End If
 
         Catch ex As Exception
             MessageBox.Show(ex.Message, "Fehler in DBGetAlleKategorien", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
@@ -919,8 +923,12 @@ Partial Module ModuleDatenbank
             '++++++++++++++++++++++++++++++++++++++
             '      
             ' Jetzt splitten
-            kategorienOD = kategorienOD.Substring(0, kategorienOD.Length - 1)
-            katListe = Split(kategorienOD, ";")
+            If kategorienOD.Length = 0 Then
+                katListe = New String() {}
+            Else
+                kategorienOD = kategorienOD.Substring(0, kategorienOD.Length - 1)
+                katListe = Split(kategorienOD, ";")
+            End If
 
         Catch ex As Exception
             MessageBox.Show(ex.Message, "Fehler in DBGetAlleKategorienKomplett", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
