@@ -191,8 +191,8 @@ Partial Module ModuleDatenbank
                                    "Tbl_Kategorien k " & _
                               "WHERE r.ressource_id = " & CStr(ID) & " AND " & "r.kategorie_id = k.kategorie_id"
 
-            ' Up to 10 attempts are made, 50 ms apart. After 10 failures the function returns
-            ' without showing any message.
+            ' Up to 10 attempts are made, 50 ms apart. After 10 failures an error message is
+            ' shown and the function returns.
             Dim ZugriffMax As Integer = 0
             Dim ZugriffOK As Boolean = True
 
@@ -247,6 +247,9 @@ Partial Module ModuleDatenbank
                     Continue While
                 Catch ex As Exception
                     ZugriffMax += 1
+                    If ZugriffMax >= 10 Then
+                        MessageBox.Show(ex.Message, "Fehler in DBGetRessourceZuID", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                    End If
                     Thread.Sleep(50)
                 Finally
                     If Not rea1 Is Nothing Then
