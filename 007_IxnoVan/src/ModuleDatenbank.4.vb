@@ -162,9 +162,21 @@ Partial Module ModuleDatenbank
                     TempSerie.setSchrittweite(nReader.GetInt32(nReader.GetOrdinal("schrittweite")))
                     TempSerie.setTagDesMonats(nReader.GetInt32(nReader.GetOrdinal("tagDesMonats")))
                     TempSerie.setWochentage(nReader.GetInt32(nReader.GetOrdinal("wochentage")))
-                    TempSerie.Pat_NR_AIS = nReader.GetString(nReader.GetOrdinal("pat_nr_ais"))
-                    TempSerie.PatName_text = nReader.GetString(nReader.GetOrdinal("pat_name_text"))
-                    TempSerie.PrivatPatient = nReader.GetInt32(nReader.GetOrdinal("PrivatPat")) <> 0
+                    Try
+                        TempSerie.Pat_NR_AIS = nReader.GetString(nReader.GetOrdinal("pat_nr_ais"))
+                    Catch ex As Exception
+                        TempSerie.Pat_NR_AIS = "-1"
+                    End Try
+                    Try
+                        TempSerie.PatName_text = nReader.GetString(nReader.GetOrdinal("pat_name_text"))
+                    Catch ex As Exception
+                        TempSerie.PatName_text = ""
+                    End Try
+                    Try
+                        TempSerie.PrivatPatient = nReader.GetInt32(nReader.GetOrdinal("PrivatPat")) <> 0
+                    Catch ex As Exception
+                        TempSerie.PrivatPatient = False
+                    End Try
                     Try
                         TempSerie.OutlookID = nReader.GetString(nReader.GetOrdinal("OutlookID"))
                     Catch ex As Exception
@@ -246,10 +258,10 @@ Partial Module ModuleDatenbank
                 Try
                     Dim ResArray() As String
                     Try
-                        ' Val turns each part into a number. An empty or non-numeric part gives 0,
-                        ' so "3;7;" adds 3, 7 and 0, and an empty text adds a single 0. A leading
+                        ' Val turns each part into a number. Empty parts are skipped, and a
+                        ' non-numeric part gives 0. A leading
                         ' number is kept, so "12x" gives 12.
-                        ResArray = myTermin.txtPriRess.Split(";")
+                        ResArray = myTermin.txtPriRess.Split(New Char() {";"c}, StringSplitOptions.RemoveEmptyEntries)
                         For iii = 0 To ResArray.Length - 1
                             myTermin.addPrimaryRessource(Val(ResArray(iii)))
                         Next
@@ -259,7 +271,7 @@ Partial Module ModuleDatenbank
                     ' Kept in its own Try so that a failure on the primary list does not stop the
                     ' assigned list from loading.
                     Try
-                        ResArray = myTermin.txtRess.Split(";")
+                        ResArray = myTermin.txtRess.Split(New Char() {";"c}, StringSplitOptions.RemoveEmptyEntries)
                         For iii = 0 To ResArray.Length - 1
                             myTermin.addRessource(Val(ResArray(iii)))
                         Next
