@@ -111,10 +111,10 @@ Partial Module ModuleDatenbank
                     Try : ActTermin.PrivatPatient = Convert.ToBoolean(DBResult.GetInt32(DBResult.GetOrdinal("PrivatPat"))) : Catch ex As Exception : End Try
                     Try : ActTermin.OutlookID = DBResult.GetString(DBResult.GetOrdinal("OutlookID")) : Catch ex As Exception : End Try
                     Try : ActTermin.LastChange = DBResult.GetDateTime(DBResult.GetOrdinal("LastChange")) : Catch ex As Exception : End Try
-                    ' Both assignments share one Try. If reading PriRessourcen fails, txtRess is
-                    ' not set either. If only Ressourcen fails, txtPriRess keeps the value just
-                    ' read.
-                    Try : ActTermin.txtPriRess = DBResult.GetString(DBResult.GetOrdinal("PriRessourcen")) : ActTermin.txtRess = DBResult.GetString(DBResult.GetOrdinal("Ressourcen")) : Catch ex As Exception : End Try
+                    ' Each assignment has its own Try, so a failure reading one column does not
+                    ' skip the other.
+                    Try : ActTermin.txtPriRess = DBResult.GetString(DBResult.GetOrdinal("PriRessourcen")) : Catch ex As Exception : End Try
+                    Try : ActTermin.txtRess = DBResult.GetString(DBResult.GetOrdinal("Ressourcen")) : Catch ex As Exception : End Try
                     Try : ActTermin.isWebTermin = DBResult.GetString(DBResult.GetOrdinal("isWebTermin")) : ActTermin.PatWebID = DBResult.GetString(DBResult.GetOrdinal("PatWebID")) : Catch ex As Exception : End Try
                     Try : ActTermin.WebID = DBResult.GetInt32(DBResult.GetOrdinal("WebID")) : Catch ex As Exception : End Try
                     Try : ActTermin.WebDeleted = DBResult.GetBoolean(DBResult.GetOrdinal("WebDeleted")) : Catch ex As Exception : End Try
@@ -148,7 +148,8 @@ Partial Module ModuleDatenbank
                     Try : ActSerieTermin.PrivatPatient = Convert.ToBoolean(DBResult.GetInt32(DBResult.GetOrdinal("PrivatPat"))) : Catch ex As Exception : End Try
                     Try : ActSerieTermin.OutlookID = DBResult.GetString(DBResult.GetOrdinal("OutlookID")) : Catch ex As Exception : End Try
                     Try : ActSerieTermin.LastChange = DBResult.GetDateTime(DBResult.GetOrdinal("LastChange")) : Catch ex As Exception : End Try
-                    Try : ActSerieTermin.txtPriRess = DBResult.GetString(DBResult.GetOrdinal("PriRessourcen")) : ActSerieTermin.txtRess = DBResult.GetString(DBResult.GetOrdinal("Ressourcen")) : Catch ex As Exception : End Try
+                    Try : ActSerieTermin.txtPriRess = DBResult.GetString(DBResult.GetOrdinal("PriRessourcen")) : Catch ex As Exception : End Try
+                    Try : ActSerieTermin.txtRess = DBResult.GetString(DBResult.GetOrdinal("Ressourcen")) : Catch ex As Exception : End Try
                     Try : ActSerieTermin.isWebTermin = DBResult.GetString(DBResult.GetOrdinal("isWebTermin")) : ActSerieTermin.PatWebID = DBResult.GetString(DBResult.GetOrdinal("PatWebID")) : Catch ex As Exception : End Try
                     Try : ActSerieTermin.WebID = DBResult.GetInt32(DBResult.GetOrdinal("WebID")) : Catch ex As Exception : End Try
                     Try : ActSerieTermin.WebDeleted = DBResult.GetBoolean(DBResult.GetOrdinal("WebDeleted")) : Catch ex As Exception : End Try
@@ -165,9 +166,9 @@ Partial Module ModuleDatenbank
             End If
 
             ' The command and its parameters are reused. The second query must keep the names
-            ' @p_r_id, @p_i_start and @p_i_ende. Rows from the two passes are not merged, so a
-            ' termin_id linked to this resource in both link tables is added to the collection
-            ' twice.
+            ' @p_r_id, @p_i_start and @p_i_ende. ClassTerminCollection.Add skips a termin_id
+            ' already read in the first pass, so an appointment linked to this resource in both
+            ' link tables is added only once.
             SelectCommand_new.CommandText = querytext_new_PR
             DBResult = SelectCommand_new.ExecuteReader(CommandBehavior.Default)  'Durchführen der Abfrage
             While DBResult.Read  'aus den gelesenen Datensätzen Collection füllen
@@ -193,7 +194,8 @@ Partial Module ModuleDatenbank
                     Try : ActTermin.PrivatPatient = Convert.ToBoolean(DBResult.GetInt32(DBResult.GetOrdinal("PrivatPat"))) : Catch ex As Exception : End Try
                     Try : ActTermin.OutlookID = DBResult.GetString(DBResult.GetOrdinal("OutlookID")) : Catch ex As Exception : End Try
                     Try : ActTermin.LastChange = DBResult.GetDateTime(DBResult.GetOrdinal("LastChange")) : Catch ex As Exception : End Try
-                    Try : ActTermin.txtPriRess = DBResult.GetString(DBResult.GetOrdinal("PriRessourcen")) : ActTermin.txtRess = DBResult.GetString(DBResult.GetOrdinal("Ressourcen")) : Catch ex As Exception : End Try
+                    Try : ActTermin.txtPriRess = DBResult.GetString(DBResult.GetOrdinal("PriRessourcen")) : Catch ex As Exception : End Try
+                    Try : ActTermin.txtRess = DBResult.GetString(DBResult.GetOrdinal("Ressourcen")) : Catch ex As Exception : End Try
                     Try : ActTermin.isWebTermin = DBResult.GetString(DBResult.GetOrdinal("isWebTermin")) : ActTermin.PatWebID = DBResult.GetString(DBResult.GetOrdinal("PatWebID")) : Catch ex As Exception : End Try
                     Try : ActTermin.WebID = DBResult.GetInt32(DBResult.GetOrdinal("WebID")) : Catch ex As Exception : End Try
                     Try : ActTermin.WebDeleted = DBResult.GetBoolean(DBResult.GetOrdinal("WebDeleted")) : Catch ex As Exception : End Try
@@ -226,7 +228,8 @@ Partial Module ModuleDatenbank
                     Try : ActSerieTermin.PrivatPatient = Convert.ToBoolean(DBResult.GetInt32(DBResult.GetOrdinal("PrivatPat"))) : Catch ex As Exception : End Try
                     Try : ActSerieTermin.OutlookID = DBResult.GetString(DBResult.GetOrdinal("OutlookID")) : Catch ex As Exception : End Try
                     Try : ActSerieTermin.LastChange = DBResult.GetDateTime(DBResult.GetOrdinal("LastChange")) : Catch ex As Exception : End Try
-                    Try : ActSerieTermin.txtPriRess = DBResult.GetString(DBResult.GetOrdinal("PriRessourcen")) : ActSerieTermin.txtRess = DBResult.GetString(DBResult.GetOrdinal("Ressourcen")) : Catch ex As Exception : End Try
+                    Try : ActSerieTermin.txtPriRess = DBResult.GetString(DBResult.GetOrdinal("PriRessourcen")) : Catch ex As Exception : End Try
+                    Try : ActSerieTermin.txtRess = DBResult.GetString(DBResult.GetOrdinal("Ressourcen")) : Catch ex As Exception : End Try
                     Try : ActSerieTermin.isWebTermin = DBResult.GetString(DBResult.GetOrdinal("isWebTermin")) : ActSerieTermin.PatWebID = DBResult.GetString(DBResult.GetOrdinal("PatWebID")) : Catch ex As Exception : End Try
                     Try : ActSerieTermin.WebID = DBResult.GetInt32(DBResult.GetOrdinal("WebID")) : Catch ex As Exception : End Try
                     Try : ActSerieTermin.WebDeleted = DBResult.GetBoolean(DBResult.GetOrdinal("WebDeleted")) : Catch ex As Exception : End Try
@@ -314,6 +317,9 @@ Partial Module ModuleDatenbank
                     DBResult.Close()
                 End If
             End If
+            If Not SelectCommand_new Is Nothing Then SelectCommand_new.Dispose()
+            If Not SelectCommand Is Nothing Then SelectCommand.Dispose()
+            If Not SelectCommandPR Is Nothing Then SelectCommandPR.Dispose()
         End Try
         Return ReturnColl
     End Function
