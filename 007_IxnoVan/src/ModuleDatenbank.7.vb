@@ -573,7 +573,7 @@ Partial Module ModuleDatenbank
     Public Function DBSetTermin(ByVal termin As ClassTermin, Optional ByVal SkipComplAppList As Boolean = False) As Boolean
 
         If TypeOf termin Is ClassSerienTermin Then
-            Return DBSetTermin(CType(termin, ClassSerienTermin))
+            Return DBSetTermin(CType(termin, ClassSerienTermin), SkipComplAppList)
         Else
             ' Each save appends another stamp. Saving twice adds two lines, each with the current
             ' culture's short date and "n" for ID 0 or "g" otherwise.
