@@ -43,9 +43,9 @@ Partial Module ModuleDatenbank
             "@p_dv,@p_db,@p_txt,@p_far,@p_erl,@p_erin,@p_erinZ,@p_wErinZ,@p_ser,@p_anz,@p_end,@p_mus,@p_arb,@p_wei,@p_tdm,@p_wot,@p_nrais,@p_pattxt,@p_PrivatPat,@p_OutlookID,@p_LastChange,@p_PriRess,@p_Ress)"
         sqlRel = "INSERT INTO Tbl_TermineRessourcen (termin_id, ressource_id) VALUES (@p_t_id,@p_r_id)"
         sqlPrimRel = "INSERT INTO Tbl_TerminePrimaryRessourcen (termin_id, ressource_id) VALUES (@p_t_id,@p_r_id)"
-        ' The new id is taken as the highest termin_id, so this query must run after the INSERT
-        ' and on the same transaction.
-        sqlTER = "SELECT max(termin_id) FROM Tbl_Termine"
+        ' The new id is the identity last generated on this connection, so this query must run
+        ' after the INSERT and on the same transaction.
+        sqlTER = "SELECT @@IDENTITY"
 
         Try
 
@@ -172,7 +172,7 @@ Partial Module ModuleDatenbank
             reader = cmdTER.ExecuteReader(CommandBehavior.Default)
             ' If no row comes back, GlobID stays 0.
             While reader.Read()
-                GlobID = reader.GetInt32(0)
+                GlobID = Convert.ToInt32(reader.GetValue(0))
             End While
 
             If Not reader Is Nothing AndAlso (Not reader.IsClosed) Then
@@ -235,7 +235,7 @@ Partial Module ModuleDatenbank
 
             rollex += "Ein Fehler ist beim Einfügen des Termins aufgetreten" & vbNewLine
             rollex += ex.Message & vbNewLine
-            MessageBox.Show(ex.Message, "Fehler in DBInsertTermin (Serie)", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            MessageBox.Show(rollex, "Fehler in DBInsertTermin (Serie)", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
         Finally
         End Try
 
