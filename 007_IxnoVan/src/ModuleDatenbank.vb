@@ -72,6 +72,7 @@ Partial Module ModuleDatenbank
         Dim sql As String = ""
         Dim reader As IDataReader = Nothing
 
+        Try
         ' wurde die Datenbank bereits archiviert und hat ein entsprechendes Tabellenblatt?
         If DBExistiertTabelle(TABLE_ARCHIV) = False Then
             Return ArchivDateum
@@ -83,7 +84,6 @@ Partial Module ModuleDatenbank
         sql &= "FROM Tbl_Archivierung) dieMaxNummer "
         sql &= "where t1.archiv_id = dieMaxNummer.maxnummer"
 
-        Try
             command = New OleDbCommand(sql)
             command.Connection = globaleConnection
             'Wird als Einzelzugriff ausgeführt. Das Ergebnis kann nicht in readertest 
@@ -108,12 +108,12 @@ Partial Module ModuleDatenbank
     Public Sub DBWriteArchivEintrag(ByVal datumVon As Date, ByVal datumBis As Date, ByVal dateiname As String)
 
         Dim cmd1 As New OleDbCommand
-        ' This assignment is outside the Try, so a connection that is not an OleDbConnection
-        ' raises the error to the caller instead of showing the dialog.
-        cmd1.Connection = globaleConnection
         Dim sql As String
 
         Try
+            ' This assignment is inside the Try, so a connection that is not an OleDbConnection
+            ' shows the dialog instead of raising the error to the caller.
+            cmd1.Connection = globaleConnection
             If DBExistiertTabelle(TABLE_ARCHIV) = False Then
                 ' Access SQL: AUTOINCREMENT, DATE and TEXT are Jet column types, so this statement
                 ' runs only against an Access database.
@@ -383,6 +383,7 @@ Partial Module ModuleDatenbank
         Else
             istLOKAL = Boolean.Parse(retString)
         End If
+        Return Not istLOKAL
     End Function
 
     Public Function istDatenbankOLE() As Boolean
@@ -482,9 +483,9 @@ Partial Module ModuleDatenbank
                     connString = "datasource=" & gibDatenbankpfad() & ";"
                     connString = connString & "database=" & archivDBName & ";"
                     connString = connString & "user id=" & gibDatenbankuser() & ";"
-                    ' There is no Port entry, so the connector's default port applies instead of
-                    ' the configured one.
-                    connString = connString & "password=" & gibDatenbankpasswort()
+                    ' The configured port is used, as in DBStart.
+                    connString = connString & "password=" & gibDatenbankpasswort() & ";"
+                    connString = connString & "Port=" & gibDatenbankServerPort()
                     archivConnection = New MySqlConnection(connString)
 
                 Case DBTYP_OLEDB
@@ -516,9 +517,12 @@ Partial Module ModuleDatenbank
     Public Sub DBStop()
         Try
 
-            ' Only globaleConnection is closed; after DBSwitchToArchiv that is the archive.
+            ' globaleConnection, quellConnection and archivConnection are closed.
             ' quellConnection and archivConnection keep their references, so a later switch can
             ' hand back a closed connection, and globaleConnection2 and 3 are not touched.
+            For Each conn As IDbConnection In New IDbConnection() {quellConnection, archivConnection}
+                If (Not conn Is Nothing) AndAlso conn.State = ConnectionState.Open Then conn.Close()
+            Next
             If (Not globaleConnection Is Nothing) Then
                 If globaleConnection.State = ConnectionState.Open Then
                     globaleConnection.Close()
@@ -567,8 +571,11 @@ Partial Module ModuleDatenbank
             dbPruefung = New DBCheck(getAppPath() & "TabDefs.xml", gibDatenbankprovider(), gibDatenbankpfad() & gibDatenbanknamen())
         End If
 
-        dbPruefung.checkAndUpdate(True)
-        dbPruefung.dispose()
+        Try
+            dbPruefung.checkAndUpdate(True)
+        Finally
+            dbPruefung.dispose()
+        End Try
 
 
         ' Instanz starten
@@ -634,7 +641,11 @@ Partial Module ModuleDatenbank
             command.ExecuteNonQuery()
 
             ' ID des neuen Datensatzes lesen
-            command.CommandText = "SELECT max(ressource_id) FROM Tbl_Ressourcen"
+            If istDatenbankMYSQL() Then
+                command.CommandText = "SELECT LAST_INSERT_ID()"
+            Else
+                command.CommandText = "SELECT @@IDENTITY"
+            End If
             reader = command.ExecuteReader(CommandBehavior.Default)
             While reader.Read()
                 PrimaryID = reader.GetInt32(0)
