@@ -68,7 +68,7 @@ Friend Module ModuleEingabeliste
         ' Dauer "15" and Farbe 255. LastIndexOf lets the text itself contain brackets.
         klammerAuf = myText.LastIndexOf("(")
         klammerZu = myText.LastIndexOf(")")
-        If klammerAuf < 0 Then
+        If klammerAuf < 0 OrElse klammerZu < klammerAuf Then
             'Kein Klammerausdruck vorhanden
             tmpDauer = "0"
             tmpText = myText.Trim()
