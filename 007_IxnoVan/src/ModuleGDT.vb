@@ -31,8 +31,10 @@ Friend Module ModuleGDT
 
         ' Field 3103 carries the birth date as ddMMyyyy; for example "01021980" becomes
         ' "01.02.1980" before conversion.
-        tmpWert = Left(tmpWert, 2) & "." & Mid(tmpWert, 3, 2) & "." & Right(tmpWert, 4)
-        tmpPatient.setGeburtsdatum(CType(tmpWert, DateTime))
+        If Len(tmpWert) > 0 Then
+            tmpWert = Left(tmpWert, 2) & "." & Mid(tmpWert, 3, 2) & "." & Right(tmpWert, 4)
+            tmpPatient.setGeburtsdatum(CType(tmpWert, DateTime))
+        End If
         tmpPatient.setPatientennummer(GDT_Datensatz.getValue(3000))
 
         tmpPatient.setGeschlecht(CType(GDT_Datensatz.getValue(3110), ClassPPPatient.Geschlecht))
@@ -56,10 +58,10 @@ Friend Module ModuleGDT
 
             'Straße ermitteln
             For i = 0 To tmpWert.Length - 1
-                If Char.IsLetter(tmpWert, i) = False Then Exit For
+                If Char.IsDigit(tmpWert, i) Then Exit For
                 tmpText = tmpText & tmpWert.Chars(i)
             Next
-            tmpPatient.setStrasse(tmpText)
+            tmpPatient.setStrasse(tmpText.Trim())
             tmpPatient.setHausnummer(tmpWert.Substring(i).Trim())
         End If
 
