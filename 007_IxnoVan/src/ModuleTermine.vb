@@ -262,7 +262,11 @@ Module ModuleTermine
                         searchEnd = True
                     Else
                         'get neues Upto
-                        testTermin.setDatumVon(DateAdd(DateInterval.Day, 1, DateTime.Parse(Format(testTermin.getDatumVon, "dd.MM.yyyy") & " " & startTime)))
+                        If SecondDiff > 0 Then
+                            testTermin.setDatumVon(DateTime.Parse(Format(testTermin.getDatumVon, "dd.MM.yyyy") & " " & startTime))
+                        Else
+                            testTermin.setDatumVon(DateAdd(DateInterval.Day, 1, DateTime.Parse(Format(testTermin.getDatumVon, "dd.MM.yyyy") & " " & startTime)))
+                        End If
                         testTermin.setDatumBis(DateAdd(DateInterval.Minute, aktIntervall, testTermin.getDatumVon))
                     End If
                 End If
