@@ -104,11 +104,17 @@ Partial Public Class SimpleTaskBar
     ''' <summary>
     ''' This is the height to return to when expanding. Field initializers run after the base
     ''' constructor and before InitializeComponent, so it starts with the height the base class
-    ''' left, not the designer's 168. Each collapse overwrites it with the current height. It only
+    ''' left, not the designer's 168. Each collapse that does not interrupt a Rising animation
+    ''' overwrites it with the current height. It only
     ''' ever receives values copied from Height, so the whole-pixel comparisons in the tick handler
     ''' can become exactly equal.
     ''' </summary>
     Dim OldHeight As Single = Me.Height
+
+    ''' <summary>
+    ''' This is True once a collapse has saved a height into OldHeight.
+    ''' </summary>
+    Dim HeightSaved As Boolean = False
 
 
     ''' <summary>
@@ -1125,16 +1131,19 @@ Public Property ButtonRotationType() As Text3D.eRotationType
         Select Case ExpandCollapseMode
             Case eExpandCollapseMode.Normal
                 OldHeight = Me.Height
+                HeightSaved = True
                 ' A Normal collapse leaves the panel one pixel shorter than the header. With the
                 ' 24-pixel header it becomes 23 high, while a Rising collapse stops at the full
                 ' 24.
                 Me.Height = Me.ButtonCtl.Height - 1
             Case eExpandCollapseMode.Rising
-                ' The timer is started before OldHeight is saved. This is harmless because a
-                ' Windows Forms timer ticks on the UI thread, so no tick can run until this
-                ' handler has returned.
+                ' OldHeight is only saved when no Rising animation is running, so an
+                ' interrupted animation does not leave a partial height behind.
+                If Not TimerCtl.Enabled Then
+                    OldHeight = Me.Height
+                    HeightSaved = True
+                End If
                 TimerCtl.Enabled = True
-                OldHeight = Me.Height
         End Select
 
         ' The event is raised at once. In Rising mode the panel is still at its old height when
@@ -1156,7 +1165,7 @@ Public Property ButtonRotationType() As Text3D.eRotationType
             Case eExpandCollapseMode.Normal
                 ' This restores the height saved by the last collapse. The conversion back to
                 ' Integer is exact because OldHeight only ever holds a value taken from Height.
-                Me.Height = OldHeight
+                If HeightSaved Then Me.Height = OldHeight
             Case eExpandCollapseMode.Rising
                 ' The timer grows the panel one pixel per tick until it reaches OldHeight.
                 TimerCtl.Enabled = True
@@ -1215,7 +1224,7 @@ Public Property ButtonRotationType() As Text3D.eRotationType
                     If Me.Height < OldHeight Then
                         Me.Height += 1
                     End If
-                    If Me.Height = OldHeight Then
+                    If Me.Height >= OldHeight Then
                         TimerCtl.Enabled = False
                     End If
 
@@ -1230,7 +1239,7 @@ Public Property ButtonRotationType() As Text3D.eRotationType
                     If Me.Height > Me.ButtonCtl.Height Then
                         Me.Height -= 1
                     End If
-                    If Me.Height = Me.ButtonCtl.Height Then
+                    If Me.Height <= Me.ButtonCtl.Height Then
                         TimerCtl.Enabled = False
                         Me.Height = Me.ButtonCtl.Height
 
