@@ -115,7 +115,7 @@ Public Class TaskBarButton
                 BackGradientColor = Color.White
                 BackGradientMainColor = Color.FromArgb(214, 223, 247)
             Case eButtonStyle.XPLightBlue4
-                BackGradientMode = Drawing2D.LinearGradientMode.Horizontal
+                BackGradientMode = Drawing2D.LinearGradientMode.ForwardDiagonal
                 BackGradientColor = Color.White
                 BackGradientMainColor = Color.FromArgb(214, 223, 247)
         End Select
@@ -293,16 +293,25 @@ Public Class TaskBarButton
         End Select
     End Sub
 
+    Private mKeyIsDown As Boolean = False
+
     Protected Overrides Sub OnKeyDown(ByVal e As System.Windows.Forms.KeyEventArgs)
         Focus()
 
         Me.DrawPictureByState()
-        Me.Swap3DColors()
+        If Not mKeyIsDown Then
+            mKeyIsDown = True
+            Me.Swap3DColors()
+        End If
+        MyBase.OnKeyDown(e)
     End Sub
 
     Protected Overrides Sub OnKeyUp(ByVal e As System.Windows.Forms.KeyEventArgs)
         Me.DrawPictureByState()
-        Me.Swap3DColors()
+        If mKeyIsDown Then
+            mKeyIsDown = False
+            Me.Swap3DColors()
+        End If
     End Sub
 
     Protected Overrides Sub OnMouseHover(ByVal e As System.EventArgs)
@@ -344,6 +353,7 @@ Public Class TaskBarButton
 
         ' Repaints so the enabled or disabled look shows even when no picture was assigned.
         Invalidate()
+        MyBase.OnEnabledChanged(e)
     End Sub
 
 
@@ -352,8 +362,8 @@ Public Class TaskBarButton
         Dim r As Rectangle
         If Focused And DrawFocusRectangle Then
             r = New Rectangle
-            r = e.ClipRectangle
-            ' The enum value is the inset in pixels. For example, FreeBorder4 on a 100x30 clip
+            r = ClientRectangle
+            ' The enum value is the inset in pixels. For example, FreeBorder4 on a 100x30 client
             ' area gives a 92x22 rectangle at (4,4).
             r.X += CInt(FocusRectStyle)
             r.Y += CInt(FocusRectStyle)
@@ -367,6 +377,7 @@ Public Class TaskBarButton
     Protected Overrides Sub OnLostFocus(ByVal e As System.EventArgs)
         ' Repaints so the focus rectangle, which is drawn only while Focused, is removed.
         Invalidate()
+        MyBase.OnLostFocus(e)
     End Sub
 
     Protected Overrides Sub OnMouseDown(ByVal e As System.Windows.Forms.MouseEventArgs)
@@ -374,11 +385,13 @@ Public Class TaskBarButton
         Focus()
         Me.DrawPictureByState()
         Me.Swap3DColors()
+        MyBase.OnMouseDown(e)
     End Sub
 
     Protected Overrides Sub OnMouseUp(ByVal e As System.Windows.Forms.MouseEventArgs)
         Me.DrawPictureByState()
         Me.Swap3DColors()
+        MyBase.OnMouseUp(e)
     End Sub
 
 
@@ -416,9 +429,10 @@ Public Class TaskBarButton
             RaiseEvent ButtonCollapsed()
         End If
         RaiseEvent ButtonStateChanged(Me, ButtonState)
+        MyBase.OnClick(e)
     End Sub
     ''' <summary>
-    ''' Toggles the state and raises the same events as a user click. OnClick does not read e.
+    ''' Toggles the state and raises the same events as a user click. OnClick only passes e on to Click handlers.
     ''' </summary>
     Public Sub ClickTheButton(e As System.EventArgs)
         OnClick(e)
