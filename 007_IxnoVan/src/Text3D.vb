@@ -484,8 +484,8 @@ System.ComponentModel.DefaultEvent("Click")> _
                 mActivePicture = Value
                 ' For a single-frame picture (PictureCount 0), only the field changes here:
                 ' nothing is repainted and no event is raised.
-                If PictureCount > 1 Then
-                    ' Picture is never Nothing when PictureCount > 1, because the Picture setter
+                If PictureCount > 0 Then
+                    ' Picture is never Nothing when PictureCount > 0, because the Picture setter
                     ' resets the count together with the image. The active frame lives in the
                     ' Bitmap itself, and DrawIcon copies Picture on every paint, so the frame
                     ' selected here is the one drawn next.
@@ -1418,7 +1418,7 @@ System.ComponentModel.DefaultEvent("Click")> _
         MyBase.OnPaint(e)
 
         Dim rBackStyle As RectangleF
-        Dim pGP As New System.Drawing.Drawing2D.GraphicsPath
+        Dim pGP As System.Drawing.Drawing2D.GraphicsPath = Nothing
 
         ' Affects the shapes and the path-based effect text drawn below.
         e.Graphics.SmoothingMode = SmoothingMode
@@ -1457,23 +1457,26 @@ System.ComponentModel.DefaultEvent("Click")> _
                 backGradBrush = New LinearGradientBrush(rBackStyle, Color.FromArgb(AlphaBlending, BackGradientMainColor), Color.FromArgb(AlphaBlending, BackGradientColor), BackGradientMode)
             End If
             e.Graphics.FillRectangle(backGradBrush, rBackStyle)
+            backGradBrush.Dispose()
         ElseIf BackStyle = eBackStyle.PathGradientColor Then
             If UseLinearGradientInExtendedMode Then
                 ' Called only for its ByRef result: pGP receives the shape outline, which is then
                 ' filled with the linear gradient. The returned PathGradientBrush is discarded.
-                GetGradientPath(BackPathGradient, rBackStyle, pGP)
-                e.Graphics.FillPath(GetLinearPath(rBackStyle), pGP)
+                Using pathBrush As PathGradientBrush = GetGradientPath(BackPathGradient, rBackStyle, pGP), linBrush As LinearGradientBrush = GetLinearPath(rBackStyle)
+                    e.Graphics.FillPath(linBrush, pGP)
+                End Using
             Else
                 ' Filling the whole rectangle still yields the shape, because a path gradient
                 ' brush paints only inside its own path. The same call also fills pGP for the
                 ' simple frame below.
-                e.Graphics.FillRectangle(GetGradientPath(BackPathGradient, rBackStyle, pGP), rBackStyle)
+                Using pathBrush As PathGradientBrush = GetGradientPath(BackPathGradient, rBackStyle, pGP)
+                    e.Graphics.FillRectangle(pathBrush, rBackStyle)
+                End Using
             End If
 
-            ' And binds tighter than Or, so this reads (DrawSimpleFrame And HasToDrawFrame) Or
-            ' DrawFrameInHotMode. DrawFrameInHotMode on its own therefore draws the simple frame
-            ' even when DrawSimpleFrame is off.
-            If DrawSimpleFrame And HasToDrawFrame Or DrawFrameInHotMode Then
+            ' DrawSimpleFrame switches the simple frame; within it, the frame flag or
+            ' DrawFrameInHotMode decides whether it is drawn.
+            If DrawSimpleFrame And (HasToDrawFrame Or DrawFrameInHotMode) Then
                 Select Case SimpleFrameStyle
                     Case eStyleSimpleFrame.Color
                         Dim pBrush As New SolidBrush(Color.FromArgb(SimpleFrameAlphaBlending, SimpleFrameColor))
@@ -1495,6 +1498,7 @@ System.ComponentModel.DefaultEvent("Click")> _
                         End If
                 End Select
             End If
+            pGP.Dispose()
         End If
 
 span:
@@ -1579,7 +1583,7 @@ span:
         Else
             If Width >= Me.Height Then
                 pText = New RectangleF(0 + FreeBorder, 0 + FreeBorder, Me.Width - 2 * FreeBorder, Me.Height - 2 * FreeBorder)
-                pShadowText = New RectangleF(0 + FreeBorder + mDisX, 0 + FreeBorder + mDisY, Me.Width - 2 * FreeBorder + mDisX, Me.Width - 2 * FreeBorder + mDisY)
+                pShadowText = New RectangleF(0 + FreeBorder + mDisX, 0 + FreeBorder + mDisY, Me.Width - 2 * FreeBorder + mDisX, Me.Height - 2 * FreeBorder + mDisY)
             ElseIf Me.Width < Height Then
                 pText = New RectangleF(0 + FreeBorder, 0 + FreeBorder, Me.Height - 2 * FreeBorder, Me.Height - 2 * FreeBorder)
                 pShadowText = New RectangleF(0 + FreeBorder + mDisX, 0 + FreeBorder + mDisY, Me.Height - 2 * FreeBorder + mDisX, Me.Height - 2 * FreeBorder + mDisY)
@@ -2557,6 +2561,8 @@ span:
 
             End Select
 
+            imgAttr.Dispose()
+            newP.Dispose()
             newP = Nothing
         End If
 
@@ -2754,6 +2760,7 @@ span:
                     grf.DrawImage(newP, CInt(centerW - centerPW), CInt(CInt(Me.Height) - 2 * CInt(centerPH) - CInt(FreeBorder)))
             End Select
 
+            newP.Dispose()
             newP = Nothing
         End If
 
@@ -2776,6 +2783,7 @@ span:
                 Case eFrameStyle.SimpleRectangle
                     Dim gPen As New Pen(Color.FromArgb(FrameAlphaBlending, FrameColor))
                     e.DrawRectangle(gPen, rFrame)
+                    gPen.Dispose()
 
                 Case eFrameStyle.Rectangle
                     Dim gPen As New Pen(Color.FromArgb(FrameAlphaBlending, FrameColor))
@@ -3386,10 +3394,11 @@ span:
 
     Protected Overrides Sub OnResize(ByVal e As System.EventArgs)
         Me.Invalidate()
+        MyBase.OnResize(e)
     End Sub
 
     Private Sub Text3D_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Resize
-        Me.Parent.Invalidate()
+        If Not Me.Parent Is Nothing Then Me.Parent.Invalidate()
         Me.Invalidate()
     End Sub
 
@@ -3419,6 +3428,7 @@ span:
     ''' </summary>
     Protected Overrides Sub OnMove(ByVal e As System.EventArgs)
         If Not Me.Parent Is Nothing Then Me.Parent.Invalidate()
+        MyBase.OnMove(e)
     End Sub
 
     ''' <summary>
