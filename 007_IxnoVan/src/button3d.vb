@@ -7,7 +7,7 @@ Partial Public Class Button3D
 
     ''' <summary>
     ''' The values are pixel insets that OnPaint applies to each side of the focus rectangle. Border
-    ''' draws the rectangle on the clip edge.
+    ''' draws the rectangle on the control edge.
     ''' </summary>
     Public Enum eFocusRectStyle
         Border = 0
@@ -50,6 +50,7 @@ Partial Public Class Button3D
     Private mClickChanges As eClickChanges = eClickChanges.FrameAndFont
     Private mFocusRectStyle As eFocusRectStyle = eFocusRectStyle.FreeBorder2
     Private mButtonStyle As eButtonStyle = eButtonStyle.Standard3D
+    Private mKeyPressed As Boolean = False
 
 #End Region
 
@@ -162,7 +163,7 @@ Partial Public Class Button3D
                 Me.BackGradientMainColor = Color.FromArgb(214, 223, 247)
 
             Case eButtonStyle.XPLightBlue4
-                Me.BackGradientMode = LinearGradientMode.Horizontal
+                Me.BackGradientMode = LinearGradientMode.ForwardDiagonal
                 Me.BackGradientColor = Color.White
                 Me.BackGradientMainColor = Color.FromArgb(214, 223, 247)
 
@@ -280,8 +281,8 @@ Partial Public Class Button3D
 #Region " OVERRIDE METHODS "
 
     ''' <summary>
-    ''' Each KeyDown swaps the colours once and each KeyUp swaps them back. The colours stay paired
-    ''' only while downs and ups alternate.
+    ''' The first KeyDown swaps the colours once and the next KeyUp swaps them back. Repeated
+    ''' KeyDown events before a KeyUp do not swap again.
     ''' </summary>
     Protected Overrides Sub OnKeyDown(ByVal e As System.Windows.Forms.KeyEventArgs)
 
@@ -289,7 +290,12 @@ Partial Public Class Button3D
 
         If DownPicture Is Nothing = False Then MyBase.Picture = DownPicture
 
-        Swap3DColors()
+        If Not mKeyPressed Then
+            mKeyPressed = True
+            Swap3DColors()
+        End If
+
+        MyBase.OnKeyDown(e)
 
     End Sub
 
@@ -298,7 +304,12 @@ Partial Public Class Button3D
         ' If UpPicture is Nothing, this clears the picture.
         MyBase.Picture = UpPicture
 
-        Swap3DColors()
+        If mKeyPressed Then
+            mKeyPressed = False
+            Swap3DColors()
+        End If
+
+        MyBase.OnKeyUp(e)
 
     End Sub
 
@@ -330,6 +341,8 @@ Partial Public Class Button3D
 
         Me.Invalidate()
 
+        MyBase.OnEnabledChanged(e)
+
     End Sub
 
     Protected Overrides Sub OnPaint(ByVal e As System.Windows.Forms.PaintEventArgs)
@@ -342,9 +355,9 @@ Partial Public Class Button3D
 
             Dim r As New Rectangle
 
-            ' The inset is taken from the clip rectangle, not from the whole control. On a full
+            ' The inset is taken from the whole control, not from the clip rectangle. On a full
             ' repaint of 144x96 with FreeBorder4, the rectangle is at (4,4) with size 136x88.
-            r = e.ClipRectangle
+            r = Me.ClientRectangle
 
             r.X += CType(Me.FocusRectStyle, Integer)
             r.Y += CType(Me.FocusRectStyle, Integer)
@@ -362,6 +375,7 @@ Partial Public Class Button3D
     ''' </summary>
     Protected Overrides Sub OnLostFocus(ByVal e As System.EventArgs)
         Me.Invalidate()
+        MyBase.OnLostFocus(e)
     End Sub
 
     Protected Overrides Sub OnMouseDown(ByVal e As System.Windows.Forms.MouseEventArgs)
