@@ -26,9 +26,14 @@ Public Class contrNotizContainer
     End Sub
 
     Public Sub refresh(Optional ByVal FromDB As Boolean = False, Optional ByVal AlleAnzeigen As Boolean = False)
+        Dim OldControls(flow_Notiz.Controls.Count - 1) As Control
+        flow_Notiz.Controls.CopyTo(OldControls, 0)
         flow_Notiz.Controls.Clear()
 
         If FromDB Then
+            For Each oldControl As Control In OldControls
+                oldControl.Dispose()
+            Next
             MyControls = DBPinboard_GetAllNotepads()
         End If
 
