@@ -90,6 +90,7 @@ Public Class contrNotizzettel
         If DBPinboard_DeleteNotepad(Me) Then
             ' Removed only after the database delete succeeds, and Parent must be set.
             Me.Parent.Controls.Remove(Me)
+            Me.Dispose()
             ' von Elternform entfernen, damit es nicht mehr angezeigt wird
         End If
     End Sub
