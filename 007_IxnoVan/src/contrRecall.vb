@@ -422,6 +422,9 @@ Public Class contrRecall
                 ' still saved below.
                 If Not lv_RecallItems.Items(tempLVIndex).BackColor = ColorG Then
                     Dim myitem As ClassRecallItem = CType(lv_RecallItems.Items(tempLVIndex).Tag, ClassRecallItem)
+                    ' A non-numeric value throws here, before the step is changed. The inner catch
+                    ' swallows it, and the save below still runs with the step left as it was.
+                    Dim newWert As Integer = CInt(Me.txt_TWMJ_Wert.Text)
                     If myitem.id = ItemID Then
                         ' The order matters. This first call, with True, runs on the old interval
                         ' before the fields are overwritten. The second call, with False, runs on
@@ -429,9 +432,7 @@ Public Class contrRecall
                         myitem.DatRecall = CalculateDateFromRecallEntry(myitem.DatRecall, myitem.TWMQJ_Wert, myitem.TWMQJ, True)
                     End If
                     myitem.Bez = Me.txt_ItemBez.Text
-                    ' A non-numeric value throws here. The inner catch swallows it, and the save
-                    ' below still runs with Bez already changed.
-                    myitem.TWMQJ_Wert = CInt(Me.txt_TWMJ_Wert.Text)
+                    myitem.TWMQJ_Wert = newWert
                     Select Case Me.ComboTMWJQ.Text
                         Case "Tag(e)"
                             myitem.TWMQJ = "t"
@@ -456,8 +457,10 @@ Public Class contrRecall
             End Try
 
             ' MyPatTemp is set when the edit panel opens and replaced by the patient picker.
-            ' SaveRecall takes PatID from it.
-            MyPat = MyPatTemp
+            ' SaveRecall takes PatID from it. A cancelled pick keeps the current patient.
+            If Not MyPatTemp Is Nothing Then
+                MyPat = MyPatTemp
+            End If
             Recall.Bez = txt_RecallBez.Text
             Call SaveRecall()
             Call SetRecallFormItems()
