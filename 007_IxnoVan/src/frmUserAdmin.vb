@@ -240,19 +240,19 @@ Public Class frmUserAdmin
         btnÜbernehmen.Enabled = False
     End Sub
     ''' <summary>
-    ''' Returns the number between the first "[" and the last "]" of the selected entry, e.g. "Admin
+    ''' Returns the number between the last "[" and the last "]" of the selected entry, e.g. "Admin
     ''' [12]" gives Substring(7, 2) = "12", converted to 12. With no selection the function falls
     ''' through and returns 0. An entry without brackets makes Substring throw.
     ''' </summary>
     Private Function getUserIDfromListBox() As Integer
         If ListBoxUser.SelectedIndex <> -1 Then
-            Return (ListBoxUser.SelectedItem.substring((ListBoxUser.SelectedItem.indexof("[") + 1), ListBoxUser.SelectedItem.LastIndexOf("]") - ListBoxUser.SelectedItem.IndexOf("[") - 1))
+            Return (ListBoxUser.SelectedItem.substring((ListBoxUser.SelectedItem.LastIndexOf("[") + 1), ListBoxUser.SelectedItem.LastIndexOf("]") - ListBoxUser.SelectedItem.LastIndexOf("[") - 1))
         End If
     End Function
 
     Private Function getGruppenIDfromListBox() As Integer
         If CListBoxGruppen.SelectedIndex <> -1 Then
-            Return (CListBoxGruppen.SelectedItem.substring((CListBoxGruppen.SelectedItem.indexof("[") + 1), CListBoxGruppen.SelectedItem.LastIndexOf("]") - CListBoxGruppen.SelectedItem.IndexOf("[") - 1))
+            Return (CListBoxGruppen.SelectedItem.substring((CListBoxGruppen.SelectedItem.LastIndexOf("[") + 1), CListBoxGruppen.SelectedItem.LastIndexOf("]") - CListBoxGruppen.SelectedItem.LastIndexOf("[") - 1))
         End If
     End Function
 
@@ -261,7 +261,7 @@ Public Class frmUserAdmin
     ''' must contain "[ID]".
     ''' </summary>
     Private Function getGruppenIDfromText(ByVal Text As String) As Integer
-        Return Text.Substring(Text.IndexOf("[") + 1, Text.LastIndexOf("]") - Text.IndexOf("[") - 1)
+        Return Text.Substring(Text.LastIndexOf("[") + 1, Text.LastIndexOf("]") - Text.LastIndexOf("[") - 1)
     End Function
 
     Private Sub btnBearbeiten_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
