@@ -178,10 +178,11 @@ Public Class FormTerminsuche : Inherits Qios.DevSuite.Components.Ribbon.QRibbonF
         If (Vorsch.ShowDialog(Me) = DialogResult.OK) Then
 
         End If
+        Vorsch.Dispose()
 
     End Sub
 
-    Private Sub pd_terminsuche_BeginPrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles pd_terminsuche.BeginPrint
+    Private Sub pd_terminsuche_BeginPrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles pd_terminsuche.BeginPrint, pd_Terminzettel.BeginPrint
         globalerZeilenCounter = 0
     End Sub
 
@@ -848,7 +849,7 @@ Public Class FormTerminsuche : Inherits Qios.DevSuite.Components.Ribbon.QRibbonF
 
             'Linie unter der Überschrift drucken
             y = yTop + myFont.GetHeight(ev.Graphics) + (myFont.GetHeight(ev.Graphics) / 2) 'Breiter Rahmen Top-Linie im ersten Block
-            ev.Graphics.DrawLine(New System.Drawing.Pen(System.Drawing.Color.Black), xLeft, y, BoxRect.Width, y)
+            ev.Graphics.DrawLine(System.Drawing.Pens.Black, xLeft, y, BoxRect.Width, y)
 
             'Zeilenanzahl für die Aufzählung um 2 verringern weil eine Linie und eine Leerzeile entstanden ist
             lines = lines - lineCount
@@ -1025,8 +1026,8 @@ Public Class FormTerminsuche : Inherits Qios.DevSuite.Components.Ribbon.QRibbonF
         While i < x
 
             If globalerZeilenCounter < Liste.Count Then
-                ' Ausgabe only marks whether appointments remained when the page filled. It
-                ' decides HasMorePages.
+                ' Ausgabe stays set when the page filled; with the row counter it decides
+                ' HasMorePages.
                 Ausgabe = Liste.Item(globalerZeilenCounter).gettext
                 ActTermin = Liste.Item(globalerZeilenCounter)
             Else
@@ -1045,7 +1046,7 @@ Public Class FormTerminsuche : Inherits Qios.DevSuite.Components.Ribbon.QRibbonF
 
         End While
 
-        If Not Ausgabe Is Nothing Then
+        If Not Ausgabe Is Nothing AndAlso globalerZeilenCounter < Liste.Count Then
             ' Each additional page asks for another form to be inserted before it is printed.
             MessageBox.Show("Bitte legen Sie ein weiteres Terminzettelformular ein.")
             ev.HasMorePages = True
@@ -1108,6 +1109,7 @@ Public Class FormTerminsuche : Inherits Qios.DevSuite.Components.Ribbon.QRibbonF
         If (Vorsch.ShowDialog(Me) = DialogResult.OK) Then
 
         End If
+        Vorsch.Dispose()
 
     End Sub
 
