@@ -350,7 +350,7 @@ Public Class FormTerminsuche_alt
             rectf.Width = ev.MarginBounds.Width + x
             ev.Graphics.DrawString(getPrintHeader(), myFont, Brushes.Black, rectf)
             yLen = top + myFont.GetHeight(ev.Graphics) + myFont.GetHeight(ev.Graphics) / 2
-            ev.Graphics.DrawLine(New Pen(Color.Black), x, yLen, rectf.Width, yLen)
+            ev.Graphics.DrawLine(Pens.Black, x, yLen, rectf.Width, yLen)
             ' The header and its rule use two row heights. Rows then start two lines lower, and
             ' the page holds two fewer rows.
             linesPerPage = linesPerPage - breitenKorrekturzeilen
@@ -659,6 +659,7 @@ Public Class FormTerminsuche_alt
             ' needs refreshing.
             clst_ergebnis.Items(index) = zuVeraenderndenTermin.getEintragListeKurz
         End If
+        frmTerminChange.Dispose()
         globalerTimerAkt.Enabled = mitAktualisierung
     End Sub
 
