@@ -96,6 +96,30 @@ Public Class RecallPinboardRightsTests
     End Sub
 
     <Fact>
+    Public Sub Benutzerrecht_ImZweitenFensterAngehaktWirdNurDortGespeichert()
+        Dim name As String = "u" & Guid.NewGuid().ToString("N").Substring(0, 8)
+        Assert.True(CBool(Rufe("ModuleDatenbank", "DBUser_UserName_Insert", name, "geheim", "Anna", "Schmidt")))
+        Dim userId As Integer = DatenbankFixture.Zahl("SELECT User_ID FROM tbl_user_user_name WHERE UserName = @p0", name)
+        Dim recht As Integer = DatenbankFixture.Zahl("SELECT Rechte_ID FROM tbl_user_rechte WHERE Bez = 'Notizzettel bearbeiten'")
+
+        ' FormUserRechte: the right is ticked as granted, then ticked as denied (the entry that is
+        ' already selected, so no selection changes); Save keeps it denied only.
+        Using rechte As New IxnoVan.FormUserRechte
+            rechte.User__ID = userId
+            rechte.Show()
+            Dim erlaubt As Windows.Forms.CheckedListBox = CType(DatenbankFixture.Teil(rechte, "clbZugewiesen"), Windows.Forms.CheckedListBox)
+            Dim verweigert As Windows.Forms.CheckedListBox = CType(DatenbankFixture.Teil(rechte, "clbVerweigert"), Windows.Forms.CheckedListBox)
+            Dim i As Integer = erlaubt.FindStringExact("Notizzettel bearbeiten [" & recht & "]")
+            Assert.True(i >= 0)
+            erlaubt.SetItemChecked(i, True)
+            verweigert.SetItemChecked(i, True)
+            CType(DatenbankFixture.Teil(rechte, "btnSpeichern"), Windows.Forms.Button).PerformClick()
+        End Using
+        Assert.Equal(0, DatenbankFixture.Zahl("SELECT count(*) FROM tbl_User_User_Erlaubte_Rechte WHERE User_ID = @p0", userId))
+        Assert.Equal(1, DatenbankFixture.Zahl("SELECT count(*) FROM tbl_User_User_Verweigerte_Rechte WHERE User_ID = @p0 AND Rechte_ID = @p1", userId, recht))
+    End Sub
+
+    <Fact>
     Public Sub Einstellung_WirdGespeichertUndGelesen()
         ' FormGridSettings' column limit goes to Kalender.ini, the last user name to tbl_Settings.
         Dim ini As String = CStr(Rufe("ModuleGlobal", "getAppPath")) & "Kalender.ini"

@@ -150,6 +150,37 @@ Public Class SearchAndPrintTests
     End Function
 
     <Fact>
+    Public Sub Terminsuche_DruckAusDerVorschauEnthaeltDieTreffer()
+        Dim wort As String = "Druck" & Guid.NewGuid().ToString("N").Substring(0, 6)
+        Dim tag As New Date(2031, 3, 17)
+        Termin("Kontrolle " & wort, tag.AddHours(9), 30, "-1")
+        Termin("Nachsorge " & wort, tag.AddHours(10), 30, "-1")
+
+        ' Search, then Vorschau; the preview's own print button prints the same document again
+        ' without any reset: both pages carry the two hits.
+        Using suche As New IxnoVan.FormTerminsuche
+            Dim art As BindingFlags = BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public
+            Dim typ As Type = GetType(IxnoVan.FormTerminsuche)
+            typ.GetMethod("initPnlResCheckBoxen", art).Invoke(suche, Nothing)
+            CType(DatenbankFixture.Teil(suche, "txt_suche1"), TextBox).Text = wort
+            CType(DatenbankFixture.Teil(suche, "dt_datumVon"), DateTimePicker).Value = tag
+            CType(DatenbankFixture.Teil(suche, "dt_datumBis"), DateTimePicker).Value = tag
+            DatenbankFixture.Rufe(suche, "btn_suche_Click", Nothing, EventArgs.Empty)
+            Assert.Equal(2, CType(DatenbankFixture.Teil(suche, "clst_ergebnis"), CheckedListBox).CheckedItems.Count)
+
+            Dim liste As PrintDocument = CType(DatenbankFixture.Teil(suche, "pd_terminsuche"), PrintDocument)
+            Dim vorschau As New PreviewPrintController
+            liste.PrintController = vorschau
+            liste.Print()
+            Dim imVorschaubild As Integer = DunklePunkte(vorschau)
+            Dim gedruckt As New PreviewPrintController
+            liste.PrintController = gedruckt
+            liste.Print()
+            Assert.Equal(imVorschaubild, DunklePunkte(gedruckt))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub Terminliste_VorschauDesKalendersZeigtDenGeklicktenTag()
         Dim tag As New Date(2031, 6, 9)
         Termin("Kontrolle Becker", tag.AddHours(10), 30, "-1")
