@@ -44,7 +44,7 @@ Public Class Form_WorkstationAdmin
             ' throws, the empty Catch swallows it, and only the list reload runs.
             Dim ws As Class_Workstation = DBWorkstation_GetWSfromID(CInt(Int(dgv_Workstations.SelectedRows(0).Cells(0).Value)))
             ws.isOnline = Not ws.isOnline
-            If Not DBWorkstation_Set(ws) Then
+            If DBWorkstation_Set(ws) = -1 Then
                 MessageBox.Show("Fehler beim aktualisieren...")
             End If
         Catch ex As Exception
