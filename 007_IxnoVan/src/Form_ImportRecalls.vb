@@ -32,7 +32,7 @@ Public Class Form_ImportRecalls
         Dim FileLines As Collection
         Dim fs As System.IO.FileStream = Nothing
         Try
-            fs = New System.IO.FileStream(Me.txt_SrcFile.Text, IO.FileMode.Open)
+            fs = New System.IO.FileStream(Me.txt_SrcFile.Text, IO.FileMode.Open, IO.FileAccess.Read)
         Catch ex As Exception
             MessageBox.Show("Fehler im Thread" & ex.Message)
             Exit Sub
