@@ -72,8 +72,8 @@ Public Class Form_ImportPatient
 
     ''' <summary>
     ''' Reads the export line by line on the worker thread. Each patient is collected between "8000"
-    ''' lines and written to lbox_Result as ten tab-separated fields. Any exception, including a
-    ''' line shorter than seven characters, ends the whole read and leaves btn_SaveFileLines
+    ''' lines and written to lbox_Result as ten tab-separated fields. A line shorter than seven
+    ''' characters is skipped. Any exception ends the whole read and leaves btn_SaveFileLines
     ''' disabled.
     ''' </summary>
     Private Sub StartWorker()
@@ -119,7 +119,11 @@ Public Class Form_ImportPatient
 
             aktLine = sr.ReadLine
             Do Until aktLine Is Nothing
-
+                ' A line shorter than seven characters holds no field code and is skipped.
+                If aktLine.Length < 7 Then
+                    aktLine = sr.ReadLine
+                    Continue Do
+                End If
 
                 Select Case GetFK(aktLine)
                     Case "8000"
