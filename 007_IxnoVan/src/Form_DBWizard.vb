@@ -261,6 +261,10 @@ Public Class Form_DBWizard
             Dim mCatalog As ADOX.Catalog = New ADOX.CatalogClass
             Try
                 mCatalog.Create("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & sDatenbankpfad)
+                If System.Runtime.InteropServices.Marshal.IsComObject(mCatalog) Then
+                    System.Runtime.InteropServices.Marshal.ReleaseComObject(mCatalog.ActiveConnection)
+                    System.Runtime.InteropServices.Marshal.ReleaseComObject(mCatalog)
+                End If
             Catch ex As Exception
                 MessageBox.Show(ex.Message)
                 btn_weiter.Enabled = False
