@@ -99,6 +99,29 @@ Public Class DatabaseAdminTests
     End Sub
 
     <Fact>
+    Public Sub AutoBackup_MitSchraegstrichImDatum()
+        Dim settings As IxnoVan.Class_Settings = Einstellungen()
+        Dim ordner As String = Path.Combine(Path.GetTempPath(), "ixnovan_bk_" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(ordner)
+        Dim kultur As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+        settings.MySQLAutoBackupFolder = ordner
+        settings.MySQLAutoBackupFile = "IxnoVan_Backup"
+        Try
+            ' A station whose short date reads "12/17/2026" still gets its dump in the backup folder.
+            Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-US")
+            Using admin As New IxnoVan.Form_MySQLAdmin
+                admin.StartAutoBackup(True)
+            End Using
+            Assert.Contains("CREATE TABLE", File.ReadAllText(Directory.GetFiles(ordner, "IxnoVan_Backup_*.sql").Single()))
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = kultur
+            settings.MySQLAutoBackupFolder = ""
+            settings.MySQLAutoBackupFile = ""
+            Directory.Delete(ordner, True)
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub Datenbankwahl_SchreibtKalenderIni()
         Dim ini As String = DatenbankFixture.Rufe("ModuleGlobal", "getAppPath").ToString() & "Kalender.ini"
         Dim vorher As String = File.ReadAllText(ini)

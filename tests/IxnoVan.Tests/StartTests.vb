@@ -172,4 +172,36 @@ Public Class StartTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub DBWizard_ManualPathWithoutSavedChoiceDoesNotFinish()
+        Dim ini As String = DatenbankFixture.Rufe("ModuleGlobal", "getAppPath").ToString() & "Kalender.ini"
+        Dim vorher As String = File.ReadAllText(ini)
+        ' The manual path opens Form_SelectDatabase modally; the user closes it without saving.
+        Dim schliessen As New Timer With {.Interval = 200}
+        AddHandler schliessen.Tick, Sub()
+                                        For Each wahl As IxnoVan.Form_SelectDatabase In Application.OpenForms.OfType(Of IxnoVan.Form_SelectDatabase)().ToList()
+                                            schliessen.Stop()
+                                            wahl.Close()
+                                        Next
+                                    End Sub
+        Try
+            Using wizard As New IxnoVan.Form_DBWizard
+                wizard.Show()
+                CType(wizard.Controls.Find("rbtn_manuell", True)(0), RadioButton).Checked = True
+                schliessen.Start()
+                Dim weiter As Button = CType(wizard.Controls.Find("btn_weiter", True)(0), Button)
+                weiter.PerformClick()
+                ' Kalender.ini still holds the "n.a." type, so the wizard must not finish with ok.
+                Assert.False(weiter.Enabled)
+                weiter.PerformClick()
+                weiter.PerformClick()
+                Assert.False(wizard.ok)
+            End Using
+        Finally
+            schliessen.Dispose()
+            File.WriteAllText(ini, vorher)
+            DatenbankFixture.Rufe("ModuleDatenbank", "refreshDatenbanktyp")
+        End Try
+    End Sub
+
 End Class
