@@ -348,15 +348,18 @@ Partial Module ModuleDatenbank
                 trans.Commit()
 
                 'PatternID holen
-                sql_select = "SELECT max(rpi_id) FROM Tbl_RecallPatternItem"
-                ' Stays -1 if the query returns no row. The new item's ID is taken as the largest
-                ' rpi_id, read after the commit, so it matches only while no other insert comes in
-                ' between.
+                If gibDatenbanktyp() = ModuleDatenbank.DBTYP_MYSQL Then
+                    sql_select = "SELECT LAST_INSERT_ID()"
+                Else
+                    sql_select = "SELECT @@IDENTITY"
+                End If
+                ' Stays -1 if the query returns no row. The new item's ID is the identity that the
+                ' insert above generated on this connection.
                 RecallPItemId = -1
                 usercmd = DBSetSQLCommand(sql_select, globaleConnection)
                 datareader = usercmd.ExecuteReader()
                 While datareader.Read
-                    RecallPItemId = datareader.GetInt32(0)
+                    RecallPItemId = CInt(datareader.GetValue(0))
                 End While
                 datareader.Close()
 
@@ -473,14 +476,18 @@ Partial Module ModuleDatenbank
                 insertIdCmd.Transaction = trans
                 insertIdCmd.ExecuteNonQuery()
                 trans.Commit()
-                ' Read after the commit, so the largest pbi_id is the new note's only while no
-                ' other insert comes in between.
-                sql_select = "SELECT max(pbi_id) FROM Tbl_PinboardItems"
+                ' The new note's ID is the identity that the insert above generated on this
+                ' connection.
+                If gibDatenbanktyp() = ModuleDatenbank.DBTYP_MYSQL Then
+                    sql_select = "SELECT LAST_INSERT_ID()"
+                Else
+                    sql_select = "SELECT @@IDENTITY"
+                End If
                 Dim PinboardItemID As Integer = -1
                 usercmd = DBSetSQLCommand(sql_select, globaleConnection)
                 datareader = usercmd.ExecuteReader()
                 While datareader.Read
-                    PinboardItemID = datareader.GetInt32(0)
+                    PinboardItemID = CInt(datareader.GetValue(0))
                 End While
                 datareader.Close()
                 returnID = PinboardItemID
