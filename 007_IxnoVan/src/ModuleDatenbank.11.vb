@@ -373,14 +373,17 @@ Partial Module ModuleDatenbank
     Public Function DBUser_UserVerweigerteRechte_Update(ByVal RechteVerweigert As Collection, ByVal UserID As Integer) As Boolean
         Dim ok As Boolean = False
         Dim sqlDelete As String = "DELETE FROM tbl_User_User_Verweigerte_Rechte WHERE User_ID = @p1"
+        Dim tx As IDbTransaction = Nothing
         Try
             Dim dbtyp As String = gibDatenbanktyp()
             Dim cmd As IDbCommand
             Dim da As IDbDataAdapter
+            tx = globaleConnection.BeginTransaction()
             If dbtyp = DBTYP_MYSQL Then
                 sqlDelete = sqlDelete.Replace("@", "?")
                 cmd = New MySql.Data.MySqlClient.MySqlCommand(sqlDelete)
                 cmd.Connection = globaleConnection
+                cmd.Transaction = tx
                 cmd.Parameters.Clear()
                 cmd.Parameters.Add(New MySql.Data.MySqlClient.MySqlParameter("?p1", UserID))
                 da = New MySql.Data.MySqlClient.MySqlDataAdapter
@@ -391,6 +394,7 @@ Partial Module ModuleDatenbank
                 For Each r As Integer In RechteVerweigert
                     cmd = New MySql.Data.MySqlClient.MySqlCommand(sqlUpdate)
                     cmd.Connection = globaleConnection
+                    cmd.Transaction = tx
                     cmd.Parameters.Clear()
                     cmd.Parameters.Add(New MySql.Data.MySqlClient.MySqlParameter("?p1", UserID))
                     cmd.Parameters.Add(New MySql.Data.MySqlClient.MySqlParameter("?p2", r))
@@ -400,6 +404,7 @@ Partial Module ModuleDatenbank
             ElseIf dbtyp = DBTYP_OLEDB Then
                 cmd = New OleDbCommand(sqlDelete)
                 cmd.Connection = globaleConnection
+                cmd.Transaction = tx
                 cmd.Parameters.Clear()
                 cmd.Parameters.Add(New OleDbParameter("@p1", UserID))
                 da = New OleDbDataAdapter
@@ -409,6 +414,7 @@ Partial Module ModuleDatenbank
                 For Each r As Integer In RechteVerweigert
                     cmd = New OleDbCommand(sqlUpdate)
                     cmd.Connection = globaleConnection
+                    cmd.Transaction = tx
                     cmd.Parameters.Clear()
                     cmd.Parameters.Add(New OleDbParameter("@p1", UserID))
                     cmd.Parameters.Add(New OleDbParameter("@p2", r))
@@ -416,8 +422,15 @@ Partial Module ModuleDatenbank
                     cmd.ExecuteNonQuery()
                 Next
             End If
+            tx.Commit()
             ok = True
         Catch ex As Exception
+            If tx IsNot Nothing Then
+                Try
+                    tx.Rollback()
+                Catch
+                End Try
+            End If
             MessageBox.Show(ex.Message, "Fehler bei UpdateVerweigerte Rechte")
         End Try
         Return ok
