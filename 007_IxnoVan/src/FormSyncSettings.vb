@@ -49,6 +49,11 @@ Public Class FormSyncSettings
         For Each folder As Outlook.MAPIFolder In olCalendar.Folders
             Combo_OutlookKal.Items.Add(folder.Name)
         Next
+        If Runtime.InteropServices.Marshal.IsComObject(OutlookApp) Then
+            Runtime.InteropServices.Marshal.ReleaseComObject(olCalendar)
+            Runtime.InteropServices.Marshal.ReleaseComObject(OutlookNameSpace)
+            Runtime.InteropServices.Marshal.ReleaseComObject(OutlookApp)
+        End If
 
         'Soll noch ausgewählte Option bei einem Neustart wiederhergestellt werden
         If SelectedKalender <> "" Then
