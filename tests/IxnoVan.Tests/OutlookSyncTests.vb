@@ -85,6 +85,47 @@ Public Class OutlookSyncTests
         End Try
     End Sub
 
+    ' With a subfolder of the default calendar chosen in FormSyncSettings, the appointment goes into
+    ' that folder and stays in the calendar.
+    <Fact>
+    Public Sub SyncIntoASubfolder_KeepsTheAppointment()
+        Dim daten As String = Path.Combine(Path.GetTempPath(), "outlook_" & Guid.NewGuid().ToString("N"))
+        Environment.SetEnvironmentVariable("XDG_DATA_HOME", daten)
+        Directory.CreateDirectory(Path.Combine(daten, "Outlook"))
+        File.WriteAllText(Path.Combine(daten, "Outlook", "Kalender.xml"), "<Folder Name=""Kalender""><Folder Name=""Praxis"" /></Folder>")
+        Assert.True(CBool(DatenbankFixture.Rufe("ModuleDatenbank", "DBStart", False, "")))
+        Setze("lic", New SolvaNex.Class_Licence(""))
+        Dim text As String = "Outlook-Praxis " & Guid.NewGuid().ToString("N").Substring(0, 6)
+        Dim termin As New IxnoVan.ClassTermin
+        termin.setDatumVon(Date.Today.AddHours(14))
+        termin.setDatumBis(Date.Today.AddHours(14.5))
+        termin.setText(text)
+        termin.addPrimaryRessource(1)
+        termin.addRessource(1)
+        Programm.GetType("IxnoVan.ModuleDatenbank", True).GetMethod("DBSetTermin", New Type() {GetType(IxnoVan.ClassTermin), GetType(Boolean)}).Invoke(Nothing, New Object() {termin, False})
+
+        Setze("SyncAktiv", True)
+        Setze("SyncRessource", "Nicht zugeordnete Termine")
+        Setze("SyncKalender", "Praxis")
+        Setze("SyncZeitZ", "1 Woche")
+        Setze("SyncZeitV", "1 Woche")
+        Setze("SyncQMedPat", False)
+        Try
+            Synchronisieren()
+            Assert.Equal(1, TermineImKalender(text))
+            Dim imOrdner As Integer = 0
+            For Each ordner As Outlook.MAPIFolder In New Outlook.Application().GetNamespace("MAPI").GetDefaultFolder(Outlook.OlDefaultFolders.olFolderCalendar).Folders
+                For Each item As Outlook.AppointmentItem In ordner.Items
+                    If item.Subject = text Then imOrdner += 1
+                Next
+            Next
+            Assert.Equal(1, imOrdner)
+        Finally
+            Setze("SyncAktiv", False)
+            Setze("SyncKalender", "Standardkalender")
+        End Try
+    End Sub
+
     ' With Sync aktiv the calendar shows btn_OutlookSync, whose click starts the sync with pb_Sync and
     ' txt_SyncStatus inside it: it sits in the calendar's visible side panel, not in the hidden tool bar.
     <Fact>
