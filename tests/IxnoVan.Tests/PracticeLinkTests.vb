@@ -164,6 +164,22 @@ Public Class PracticeLinkTests
     End Sub
 
     <Fact>
+    Public Sub GDT_StrasseAusMehrerenWoertern_OhneGeburtsdatum()
+        ' A street name of several words stays whole and only the number goes to Hausnummer; a record
+        ' without field 3103 is read all the same.
+        Dim ordner As String = NeuerOrdner()
+        Dim ein As String = Path.Combine(ordner, "PRAX_KAL.GDT")
+        GDTDatei(ein, "80006301", "30004711", "3101Müller", "3102Anna", "310612345 Musterstadt", "3107Am alten Markt 12", "31102")
+
+        Dim pat As IxnoVan.ClassPPPatient = CType(Rufe("ModuleGDT", "GDT_lesen", ein), IxnoVan.ClassPPPatient)
+        Assert.Equal("Müller", pat.getNachname())
+        Assert.Equal("4711", pat.getPatientennummer())
+        Assert.Equal("Am alten Markt", pat.getStrasse())
+        Assert.Equal("12", pat.getHausnummer())
+        Directory.Delete(ordner, True)
+    End Sub
+
+    <Fact>
     Public Sub GDT_KuerzereAntwortErsetztDieVorige()
         ' The answer file is not removed in between: the second, shorter answer must hold only its own records.
         Dim ordner As String = NeuerOrdner()
