@@ -174,7 +174,7 @@ Module ModuleDatenbank
                     readerMaxID.Close()
                 End If
             End If
-            ' The object keeps this id even if a later step fails and the insert is rolled back.
+            ' If a later step fails and the insert is rolled back, the Catch sets the id back to 0.
             termin.setID(insertMaxID)
 
             'pruefen: termin richtig eingefügt ??
@@ -217,6 +217,7 @@ Module ModuleDatenbank
 
         Catch ex As Exception
             result = False
+            termin.setID(0)
             Dim tmp As String = ""
             Try
                 ' If BeginTransaction itself failed, transact is Nothing and Rollback throws. The
