@@ -335,6 +335,7 @@ Partial Module ModuleDatenbank
                     lTermin.setErledigt(lReaderTermine.GetInt32(lReaderTermine.GetOrdinal("erledigt")))
                     lTermin.setErinnern(lReaderTermine.GetInt32(lReaderTermine.GetOrdinal("erinnern")))
                     lTermin.setErinnernZeit(lReaderTermine.GetInt32(lReaderTermine.GetOrdinal("erinnernZeit")))
+                    lTermin.setWiederErinnernZeit(lReaderTermine.GetInt32(lReaderTermine.GetOrdinal("wiederErinnernZeit")))
 
                     lTermin.addRessource(idxAktREs)
 
