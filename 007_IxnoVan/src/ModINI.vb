@@ -19,7 +19,7 @@ Module ModINI
     Private Declare Function WritePrivateProfileString Lib "kernel32" Alias _
     "WritePrivateProfileStringA" (<System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.LPStr)> ByVal lpApplicationName As String, _
     <System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.LPStr)> ByVal lpKeyName As String, <System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.LPStr)> ByVal lpString As String, _
-    ByVal lpFileName As String) As Long
+    ByVal lpFileName As String) As Int32
 
     Public Function IniWriteString(ByVal Sektion As String, ByVal Titel As String, ByVal Inhalt As String, ByVal Datei As String) As Long
         ' Geben Sie hier den Sektionsnamen, den Titel und
