@@ -147,19 +147,22 @@ Public Class SELREZO
         Dim lineText As String
 
         s = New IO.StreamReader(fileName)
-        lineText = s.ReadLine
-        While Not lineText Is Nothing
-            If lineText.Trim.Length > 0 Then
-                lineText = convertFromTM(lineText)
-                id = Mid(lineText, 4, 4)
-                value = Mid(lineText, 8)
-                setValue(id, value)
-            End If
+        Try
             lineText = s.ReadLine
-        End While
-        If Not s Is Nothing Then
-            s.Close()
-        End If
+            While Not lineText Is Nothing
+                If lineText.Trim.Length > 0 Then
+                    lineText = convertFromTM(lineText)
+                    id = Mid(lineText, 4, 4)
+                    value = Mid(lineText, 8)
+                    setValue(id, value)
+                End If
+                lineText = s.ReadLine
+            End While
+        Finally
+            If Not s Is Nothing Then
+                s.Close()
+            End If
+        End Try
     End Sub
 
     Private Sub readANSI(ByVal fileName As String)
@@ -168,29 +171,31 @@ Public Class SELREZO
         Dim s As IO.FileStream
         s = IO.File.OpenRead(fileName)
 
-        Dim zeilenText As String
+        Dim zeilenText As String = ""
         Dim mychar As Integer
-        mychar = s.ReadByte
-        While mychar <> -1
-            If Chr(mychar) = vbLf Then
-                'Do nothing here
-            ElseIf Chr(mychar) = vbCr Then
-                If zeilenText.Trim.Length > 0 Then
-                    zeilenText = convertFromTM(zeilenText)
-                    id = Mid(zeilenText, 4, 4)
-                    value = Mid(zeilenText, 8)
-                    setValue(id, value)
-                    zeilenText = ""
-                End If
-            Else
-                zeilenText &= Chr(mychar)
-            End If
+        Try
             mychar = s.ReadByte
-        End While
-
-        If Not s Is Nothing Then
-            s.Close()
-        End If
+            While mychar <> -1
+                If Chr(mychar) = vbLf Then
+                    'Do nothing here
+                ElseIf Chr(mychar) = vbCr Then
+                    If zeilenText.Trim.Length > 0 Then
+                        zeilenText = convertFromTM(zeilenText)
+                        id = Mid(zeilenText, 4, 4)
+                        value = Mid(zeilenText, 8)
+                        setValue(id, value)
+                        zeilenText = ""
+                    End If
+                Else
+                    zeilenText &= Chr(mychar)
+                End If
+                mychar = s.ReadByte
+            End While
+        Finally
+            If Not s Is Nothing Then
+                s.Close()
+            End If
+        End Try
 
     End Sub
 
@@ -213,7 +218,7 @@ Public Class SELREZO
         inhalt = GDT_Konstanten.Version & "02.10"
         a.Add(getLengthAsString(inhalt, totalLaenge) & inhalt)
         For Each key In myHashtable.Keys
-            If key = GDT_Konstanten.EmpfaengerID Or key = GDT_Konstanten.SenderID Or key = GDT_Konstanten.Version Then
+            If key = GDT_Konstanten.EmpfaengerID Or key = GDT_Konstanten.SenderID Or key = GDT_Konstanten.Version Or key = GDT_Konstanten.Satzart Or key = GDT_Konstanten.Dateilaenge Then
                 'Do nothing
             Else
                 inhalt = key.ToString & getValue(key)
