@@ -74,6 +74,20 @@ Public Class ArchivierungTests
     End Sub
 
     <Fact>
+    Public Sub Laden_ohne_beschreibbares_Protokoll_legt_die_Archivdatei_an()
+        ' protokoll.log cannot be opened for writing (here a folder holds its name), so StartLog fails.
+        Directory.CreateDirectory(programmOrdner & "protokoll.log")
+        Try
+            FormularOeffnen()
+
+            Assert.True(File.Exists(ArchivDatei("001")))
+            Assert.Equal("Datenbank erzeugt: " & ArchivDatei("001"), Status())
+        Finally
+            Directory.Delete(programmOrdner & "protokoll.log")
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub Ende_heute_wird_abgewiesen()
         FormularOeffnen()
         Dim vorher As String = Status()

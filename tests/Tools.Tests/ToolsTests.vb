@@ -45,6 +45,41 @@ Public Class ToolsTests
     End Sub
 
     <Fact>
+    Public Sub DBReorganisation_BacksUpUnderALocaleWithSlashesAndAMPM()
+        Dim ordner As String = NeuerOrdner()
+        Dim inhalt As Byte() = {1, 2, 3, 4, 5}
+        File.WriteAllBytes(Path.Combine(ordner, "praxis.mdb"), inhalt)
+        Dim vorher As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-US")
+        ' A failing run shows its error box; it is answered so that the test ends.
+        Dim antworter As New System.Windows.Forms.Timer With {.Interval = 100}
+        AddHandler antworter.Tick, Sub()
+                                       For Each f As System.Windows.Forms.Form In System.Windows.Forms.Application.OpenForms.Cast(Of System.Windows.Forms.Form)().ToList()
+                                           If f.Modal Then f.DialogResult = System.Windows.Forms.DialogResult.OK
+                                       Next
+                                   End Sub
+        antworter.Start()
+        Try
+            Dim form As New DBReorganisation.FormStart()
+            Dim felder As BindingFlags = BindingFlags.Instance Or BindingFlags.NonPublic
+            GetType(DBReorganisation.FormStart).GetField("DB_Pfad", felder).SetValue(form, ordner)
+            GetType(DBReorganisation.FormStart).GetField("DB_Datei", felder).SetValue(form, "praxis.mdb")
+            form.CheckBox_Sicherung.Checked = True
+
+            Dim ok As Boolean = CBool(GetType(DBReorganisation.FormStart).GetMethod("DBReorg", felder).Invoke(form, Nothing))
+
+            Assert.True(ok)
+            Assert.Equal(inhalt, File.ReadAllBytes(Path.Combine(ordner, "praxis.mdb")))
+            Dim sicherungen As String() = Directory.GetFiles(ordner, "Sicherung*.mdb")
+            Assert.Single(sicherungen)
+            Assert.Equal(inhalt, File.ReadAllBytes(sicherungen(0)))
+        Finally
+            antworter.Dispose()
+            Threading.Thread.CurrentThread.CurrentCulture = vorher
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub UpdateFromServer_CopiesTheFilesListedForTheServerVersion()
         Dim server As String = NeuerOrdner()
         Dim bin As String = Path.Combine(server, "bin")
