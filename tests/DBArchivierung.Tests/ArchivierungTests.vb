@@ -77,6 +77,8 @@ Public Class ArchivierungTests
     Public Sub Laden_ohne_beschreibbares_Protokoll_legt_die_Archivdatei_an()
         ' protokoll.log cannot be opened for writing (here a folder holds its name), so StartLog fails.
         Directory.CreateDirectory(programmOrdner & "protokoll.log")
+        ' As at a program start, no log is open yet (earlier tests leave their closed one behind).
+        GetType(DBArchivierung.Form1).Assembly.GetType("DBArchivierung.ModuleProtokoll", True).GetField("logDatei", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).SetValue(Nothing, Nothing)
         Try
             FormularOeffnen()
 
