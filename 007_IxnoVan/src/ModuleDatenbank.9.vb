@@ -11,8 +11,8 @@ Partial Module ModuleDatenbank
 
     ''' <summary>
     ''' Inserts a series appointment and its resource and primary-resource rows in one transaction.
-    ''' On success termin gets the new id and True is returned. On any failure the user sees a
-    ''' message and False is returned.
+    ''' On success termin gets the new id and True is returned. On any failure before the commit the user
+    ''' sees a message and False is returned.
     ''' </summary>
     Private Function DBInsertTermin(ByVal termin As ClassSerienTermin) As Boolean
         Dim cmd As IDbCommand
@@ -213,14 +213,18 @@ Partial Module ModuleDatenbank
             'Transaction Commit
             trnsact.Commit()
 
-            'Globalen TerminChange Listeneintrag
-            DBGlobTermList_AddChange(GlobID)
+            Try
+                'Globalen TerminChange Listeneintrag
+                DBGlobTermList_AddChange(GlobID)
 
-            'EINTRAG in ComplAppList -------------------------
-            If GlobaleTerminListe = True Then
-                'Termin in
-                ComplAppList_AddAppointment(DBGetTerminZuID(GlobID, Nothing, False))
-            End If
+                'EINTRAG in ComplAppList -------------------------
+                If GlobaleTerminListe = True Then
+                    'Termin in
+                    ComplAppList_AddAppointment(DBGetTerminZuID(GlobID, Nothing, False))
+                End If
+            Catch exNachCommit As Exception
+                MessageBox.Show(exNachCommit.Message, "Fehler in DBInsertTermin (Serie)", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            End Try
         Catch ex As Exception
             succInsTerm = False
             Dim rollex As String = ""
