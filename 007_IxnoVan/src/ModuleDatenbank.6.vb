@@ -283,9 +283,9 @@ Partial Module ModuleDatenbank
                         ' only primary resource.
                         If ActTermin.txtPriRess = "" Then ActTermin.txtPriRess = resID
                         Try
-                            ' The list is semicolon separated, e.g. "3;7" adds 3 and 7. Val turns
-                            ' an empty or non-numeric part into 0, so "3;" also adds resource 0.
-                            tmpArray = ActTermin.txtPriRess.Split(";")
+                            ' The list is semicolon separated, e.g. "3;7" adds 3 and 7. Empty parts
+                            ' are skipped; Val turns a non-numeric part into 0.
+                            tmpArray = ActTermin.txtPriRess.Split(New Char() {";"c}, StringSplitOptions.RemoveEmptyEntries)
                             For j = 0 To tmpArray.Length - 1
                                 ' Each entry is added without checking for duplicates or for
                                 ' entries already present.
@@ -297,7 +297,7 @@ Partial Module ModuleDatenbank
                             ' If txtRess was never set, Split throws and the appointment gets no
                             ' additional resources. The loop still continues with the next
                             ' appointment.
-                            tmpArray = ActTermin.txtRess.Split(";")
+                            tmpArray = ActTermin.txtRess.Split(New Char() {";"c}, StringSplitOptions.RemoveEmptyEntries)
                             For j = 0 To tmpArray.Length - 1
                                 ActTermin.addRessource(Val(tmpArray(j)))
                             Next
