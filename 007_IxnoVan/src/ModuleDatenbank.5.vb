@@ -340,9 +340,9 @@ Partial Module ModuleDatenbank
                                 terminDaten.txtPriRess = resID
                             End If
 
-                            ' Val turns each piece into a number and yields 0 for an empty piece.
-                            ' So "3;5;" adds 3, 5 and 0, and "12x" adds 12.
-                            Dim einzelneRess() As String = terminDaten.txtPriRess.Split(";")
+                            ' Empty pieces are skipped and Val turns each other piece into a number.
+                            ' So "3;5;" adds 3 and 5, and "12x" adds 12.
+                            Dim einzelneRess() As String = terminDaten.txtPriRess.Split(New Char() {";"c}, StringSplitOptions.RemoveEmptyEntries)
                             For ressCount As Integer = 0 To einzelneRess.Length - 1
                                 terminDaten.addPrimaryRessource(Val(einzelneRess(ressCount)))
                             Next
@@ -356,7 +356,7 @@ Partial Module ModuleDatenbank
                             ' If txtRess is Nothing, Split throws. The catch leaves this
                             ' appointment without resources while its primary resources stay
                             ' filled.
-                            Dim einzelneRess() As String = terminDaten.txtRess.Split(";")
+                            Dim einzelneRess() As String = terminDaten.txtRess.Split(New Char() {";"c}, StringSplitOptions.RemoveEmptyEntries)
                             For ressCount As Integer = 0 To einzelneRess.Length - 1
                                 terminDaten.addRessource(Val(einzelneRess(ressCount)))
                             Next
