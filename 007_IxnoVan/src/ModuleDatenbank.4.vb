@@ -187,10 +187,12 @@ Partial Module ModuleDatenbank
                     Catch ex As Exception
 
                     End Try
-                    ' Both columns share one Try. If PriRessourcen fails, Ressourcen is not read
-                    ' either.
                     Try
                         TempSerie.txtPriRess = nReader.GetString(nReader.GetOrdinal("PriRessourcen"))
+                    Catch ex As Exception
+
+                    End Try
+                    Try
                         TempSerie.txtRess = nReader.GetString(nReader.GetOrdinal("Ressourcen"))
                     Catch ex As Exception
 
