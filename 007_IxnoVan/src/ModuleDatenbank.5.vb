@@ -181,9 +181,21 @@ Partial Module ModuleDatenbank
                             SerientermineDaten.setSchrittweite(reader.GetInt32(reader.GetOrdinal("schrittweite")))
                             SerientermineDaten.setTagDesMonats(reader.GetInt32(reader.GetOrdinal("tagDesMonats")))
                             SerientermineDaten.setWochentage(reader.GetInt32(reader.GetOrdinal("wochentage")))
-                            SerientermineDaten.Pat_NR_AIS = reader.GetString(reader.GetOrdinal("pat_nr_ais"))
-                            SerientermineDaten.PatName_text = reader.GetString(reader.GetOrdinal("pat_name_text"))
-                            SerientermineDaten.PrivatPatient = Convert.ToBoolean(reader.GetInt32(reader.GetOrdinal("PrivatPat")))
+                            Try
+                                SerientermineDaten.Pat_NR_AIS = reader.GetString(reader.GetOrdinal("pat_nr_ais"))
+                            Catch ex As Exception
+                                SerientermineDaten.Pat_NR_AIS = -1
+                            End Try
+                            Try
+                                SerientermineDaten.PatName_text = reader.GetString(reader.GetOrdinal("pat_name_text"))
+                            Catch ex As Exception
+                                SerientermineDaten.PatName_text = ""
+                            End Try
+                            Try
+                                SerientermineDaten.PrivatPatient = Convert.ToBoolean(reader.GetInt32(reader.GetOrdinal("PrivatPat")))
+                            Catch ex As Exception
+                                SerientermineDaten.PrivatPatient = False
+                            End Try
                             Try
                                 SerientermineDaten.OutlookID = reader.GetString(reader.GetOrdinal("OutlookID"))
                             Catch ex As Exception
@@ -233,9 +245,21 @@ Partial Module ModuleDatenbank
                         terminDaten.setErinnern(reader.GetInt32(reader.GetOrdinal("erinnern")))
                         terminDaten.setErinnernZeit(reader.GetInt32(reader.GetOrdinal("erinnernZeit")))
                         terminDaten.setWiederErinnernZeit(reader.GetInt32(reader.GetOrdinal("wiederErinnernZeit")))
-                        terminDaten.Pat_NR_AIS = reader.GetString(reader.GetOrdinal("pat_nr_ais"))
-                        terminDaten.PatName_text = reader.GetString(reader.GetOrdinal("pat_name_text"))
-                        terminDaten.PrivatPatient = Convert.ToBoolean(reader.GetInt32(reader.GetOrdinal("PrivatPat")))
+                        Try
+                            terminDaten.Pat_NR_AIS = reader.GetString(reader.GetOrdinal("pat_nr_ais"))
+                        Catch ex As Exception
+                            terminDaten.Pat_NR_AIS = -1
+                        End Try
+                        Try
+                            terminDaten.PatName_text = reader.GetString(reader.GetOrdinal("pat_name_text"))
+                        Catch ex As Exception
+                            terminDaten.PatName_text = ""
+                        End Try
+                        Try
+                            terminDaten.PrivatPatient = Convert.ToBoolean(reader.GetInt32(reader.GetOrdinal("PrivatPat")))
+                        Catch ex As Exception
+                            terminDaten.PrivatPatient = False
+                        End Try
                         Try
                             terminDaten.OutlookID = reader.GetString(reader.GetOrdinal("OutlookID"))
                         Catch ex As Exception
@@ -273,8 +297,16 @@ Partial Module ModuleDatenbank
                         SerientermineDaten.setSchrittweite(reader.GetInt32(reader.GetOrdinal("schrittweite")))
                         SerientermineDaten.setTagDesMonats(reader.GetInt32(reader.GetOrdinal("tagDesMonats")))
                         SerientermineDaten.setWochentage(reader.GetInt32(reader.GetOrdinal("wochentage")))
-                        SerientermineDaten.Pat_NR_AIS = reader.GetString(reader.GetOrdinal("pat_nr_ais"))
-                        SerientermineDaten.PatName_text = reader.GetString(reader.GetOrdinal("pat_name_text"))
+                        Try
+                            SerientermineDaten.Pat_NR_AIS = reader.GetString(reader.GetOrdinal("pat_nr_ais"))
+                        Catch ex As Exception
+                            SerientermineDaten.Pat_NR_AIS = -1
+                        End Try
+                        Try
+                            SerientermineDaten.PatName_text = reader.GetString(reader.GetOrdinal("pat_name_text"))
+                        Catch ex As Exception
+                            SerientermineDaten.PatName_text = ""
+                        End Try
                         Try
                             SerientermineDaten.PrivatPatient = Convert.ToBoolean(reader.GetInt32(reader.GetOrdinal("PrivatPat")))
                         Catch ex As Exception
