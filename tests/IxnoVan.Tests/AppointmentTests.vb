@@ -152,6 +152,23 @@ Public Class AppointmentTests
         Assert.False(geladen.achherrje(dienstag.AddDays(1)))
     End Sub
 
+    ' A series saved before the patient columns were added has NULL there (pat_nr_ais, pat_name_text,
+    ' PrivatPat): it is read like any other and can be deleted.
+    <Fact>
+    Public Sub Serie_OhnePatientendatenWirdGelesenUndGeloescht()
+        Dim s As ClassSerienTermin = Serie()
+        Assert.True(CBool(Rufe("ModuleDatenbank", "DBSetTermin", s, False)))
+        DatenbankFixture.Zahl("UPDATE Tbl_Termine SET pat_nr_ais = NULL, pat_name_text = NULL, PrivatPat = NULL WHERE termin_id = @p0; SELECT 0", s.getID)
+
+        Dim geladen As ClassTermin = CType(Rufe("ModuleDatenbank", "DBGetTerminZuID", s.getID, Nothing, False), ClassTermin)
+        Assert.IsType(Of ClassSerienTermin)(geladen)
+        Assert.Equal("T9 Serie", geladen.getText)
+        Assert.Equal(1, geladen.countRessourcen)
+
+        Assert.True(CBool(Rufe("ModuleDatenbank", "DBDeleteTermin", s.getID)))
+        Assert.Equal(0, DatenbankFixture.Zahl("SELECT count(*) FROM Tbl_Termine WHERE termin_id = @p0", s.getID))
+    End Sub
+
     <Fact>
     Public Sub Serienende_NachAnzahlUndNachDatum()
         Dim woechentlich As ClassSerienTermin = Serie()
