@@ -192,6 +192,17 @@ Public Class CalendarViewTests
         Assert.Equal(tag.AddDays(1).AddHours(8), NaechsterFreier(r.getID, tag, tag.AddDays(1), 30))
     End Sub
 
+    ' A booking that runs until midnight leaves the next day free: the search goes on at 08:00 that day.
+    <Fact>
+    Public Sub NextFreeSlot_BookingUntilMidnightLeavesTheNextDayFree()
+        Assert.True(CBool(Rufe("ModuleDatenbank", "DBStart", False, "")))
+        Dim r As ClassRessource = NeueRessource("Dr. Nacht " & Guid.NewGuid().ToString("N").Substring(0, 6), 30)
+        Dim tag As New Date(2031, 3, 25)
+        NeuerTermin("bis Mitternacht", tag.AddHours(8), 16 * 60, r.getID)
+
+        Assert.Equal(tag.AddDays(1).AddHours(8), NaechsterFreier(r.getID, tag, tag.AddDays(2), 30))
+    End Sub
+
     ' A slot longer than a day's search hours (08:00-16:00) fits nowhere: DateTime.MinValue.
     <Fact>
     Public Sub NextFreeSlot_NoneInTheWindow()
