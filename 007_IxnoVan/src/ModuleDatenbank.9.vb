@@ -344,16 +344,20 @@ Partial Module ModuleDatenbank
             'CommitTransaction
             trnsact.Commit()
 
-            'Globalen TerminChange Listeneintrag
-            DBGlobTermList_AddChange(termin.getID)
+            Try
+                'Globalen TerminChange Listeneintrag
+                DBGlobTermList_AddChange(termin.getID)
 
-            'EINTRAG in ComplAppList
-            If GlobaleTerminListe = True AndAlso SkipComplAppList = False Then
-                'Termin raus
-                ComplAppList_DelAppointment(termin)
-                'Termin in
-                ComplAppList_AddAppointment(DBGetTerminZuID(termin.getID, Nothing, False))
-            End If
+                'EINTRAG in ComplAppList
+                If GlobaleTerminListe = True AndAlso SkipComplAppList = False Then
+                    'Termin raus
+                    ComplAppList_DelAppointment(termin)
+                    'Termin in
+                    ComplAppList_AddAppointment(DBGetTerminZuID(termin.getID, Nothing, False))
+                End If
+            Catch exNachCommit As Exception
+                MessageBox.Show(exNachCommit.Message, "Fehler in DBUpdateTermin", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            End Try
         Catch ex As Exception
             succInsTerm = False
 
