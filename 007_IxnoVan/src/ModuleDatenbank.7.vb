@@ -390,15 +390,19 @@ Partial Module ModuleDatenbank
 
             ' The in-memory lists are only updated after Commit, so a failed delete leaves them
             ' unchanged.
-            DBGlobTermList_AddChange(chgTremin.getID)
-            If GlobaleTerminListe = True Then
-                ComplAppList_DelAppointment(chgTremin)
-            End If
+            Try
+                DBGlobTermList_AddChange(chgTremin.getID)
+                If GlobaleTerminListe = True Then
+                    ComplAppList_DelAppointment(chgTremin)
+                End If
 
-            'Synchronsiation
-            If SyncAktiv = True And OlID <> "" Then
-                Call DBSync_DeleteTerminAddToList(OlID, Date.Now)
-            End If
+                'Synchronsiation
+                If SyncAktiv = True And OlID <> "" Then
+                    Call DBSync_DeleteTerminAddToList(OlID, Date.Now)
+                End If
+            Catch exNachCommit As Exception
+                MessageBox.Show(exNachCommit.Message, "Fehler in DBDeleteTermin", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            End Try
         Catch ex As Exception
             Dim msg As String = ""
             ergebnis = False
