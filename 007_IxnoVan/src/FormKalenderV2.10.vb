@@ -343,7 +343,7 @@ Partial Public Class FormKalenderV2
             'Linie anhängen
             xcoord = oberenRand + myFont.GetHeight(ev.Graphics) + myFont.GetHeight(ev.Graphics) / 2.0F
             ' The rule lies half a row below the header text, inside the two reserved rows.
-            ev.Graphics.DrawLine(New Pen(Drawing.Color.Black), linkerRand, xcoord, rectf.Width, xcoord)
+            ev.Graphics.DrawLine(Pens.Black, linkerRand, xcoord, rectf.Width, xcoord)
             'Anzahl Zeilen um die Kopfzeilen reduzieren
             absatz = absatz - anzahlFixzeilen
         Else
@@ -393,7 +393,7 @@ Partial Public Class FormKalenderV2
                 'bei einer Trennlinie wird für die ganze Spalte die Trennlinie durchgezogen;  sonst wird für jede Spalte ein Trennstrich gesetzt.
                 If zeileIstTrennlinie And linienGesetzt Then
                     containerbreite = rectf.Y + rectf.Height / 2.0F
-                    ev.Graphics.DrawLine(New Pen(Drawing.Color.Black), rectf.X, containerbreite, rectf.X + rectf.Width, containerbreite)
+                    ev.Graphics.DrawLine(Pens.Black, rectf.X, containerbreite, rectf.X + rectf.Width, containerbreite)
                 Else
                     Select Case SpaltenCounter
                         Case 2
@@ -414,8 +414,8 @@ Partial Public Class FormKalenderV2
                                         MyXString(SpaltenCounter) = MyXString(SpaltenCounter).Substring(0, MyXString(SpaltenCounter).Length - 1)
                                     Loop
                                     If SpaltenCounter > 0 And linienGesetzt Then
-                                        ev.Graphics.DrawLine(New Pen(Drawing.Color.Black), rectf.X, rectf.Y, rectf.X, rectf.Y + rectf.Height)
-                                        ev.Graphics.DrawLine(New Pen(Drawing.Color.Black), rectf.X + rectf.Width, rectf.Y, rectf.X + rectf.Width, rectf.Y + rectf.Height)
+                                        ev.Graphics.DrawLine(Pens.Black, rectf.X, rectf.Y, rectf.X, rectf.Y + rectf.Height)
+                                        ev.Graphics.DrawLine(Pens.Black, rectf.X + rectf.Width, rectf.Y, rectf.X + rectf.Width, rectf.Y + rectf.Height)
                                         'Trennstrich der zweiten Spalte auch in den Folgezeilen setzen
                                         Dim gesichertesRect As RectangleF = rectf
                                         ' rectf is saved and restored so the separator before
@@ -425,7 +425,7 @@ Partial Public Class FormKalenderV2
                                         rectf.Y = gesichertesRect.Y
                                         rectf.Height = myFont.GetHeight(ev.Graphics)
                                         rectf.Width = BreitenArr(1)
-                                        ev.Graphics.DrawLine(New Pen(Drawing.Color.Black), rectf.X, rectf.Y, rectf.X, rectf.Y + rectf.Height)
+                                        ev.Graphics.DrawLine(Pens.Black, rectf.X, rectf.Y, rectf.X, rectf.Y + rectf.Height)
                                         rectf = gesichertesRect
                                     End If
 
