@@ -480,6 +480,8 @@ Partial Public Class FormKalenderV2
                                 End If
                             End If
                         Next
+                        m_graphics.Dispose()
+                        bmp_new.Dispose()
                         CanContinue = True
                     Catch ex As Exception
                         MessageBox.Show("Fehler beim aktualisieren thr_RefreshAllGridsByDate:" + vbCrLf + ex.Message)
