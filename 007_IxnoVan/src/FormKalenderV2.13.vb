@@ -568,7 +568,9 @@ Partial Public Class FormKalenderV2
             PicBox_Kalender.Image = CType(BMP.Clone, Bitmap)
         End SyncLock
 
-        ' Only this working copy is disposed; the stored and shown images are separate clones.
+        ' Only this working copy and its Graphics are disposed; the stored and shown images are
+        ' separate clones.
+        Grafik.Dispose()
         BMP.Dispose()
 
     End Sub
@@ -629,7 +631,7 @@ Partial Public Class FormKalenderV2
 
                     Fertig = True
                 Catch ex As Exception
-                    Fertig = False
+                    Fertig = True
                 End Try
             Loop Until Fertig = True
 
