@@ -540,9 +540,8 @@ Partial Public Class contrTerminGrid
 
     Private Sub Timer_Uhrzeit_AddOn_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles Timer_Uhrzeit_AddOn.Tick
 
-        ' Starts a new thread on each tick, every 50 ms while the pointer is over the grid.
-        ThreadUhrzeit = New Thread(AddressOf Uhrzeit_AddOn)
-        ThreadUhrzeit.Start()
+        ' Runs on the UI thread on each tick, every 50 ms while the pointer is over the grid.
+        Uhrzeit_AddOn()
 
     End Sub
 
