@@ -51,4 +51,44 @@ Public Class SettingsTests
             Next
         End Using
     End Sub
+
+    <Fact>
+    Public Sub Kalenderzeiten_KernzeitBleibtNachDemWechselZuSonstigenGespeichert()
+        Dim r As New ClassRessource
+        r.setName("Kernzeit Test")
+        r.setKat_ID(1)
+        r.setLevel(1)
+        r.setReihenfolge(1)
+        r.setIntervall(15)
+        DatenbankFixture.Rufe("ModuleDatenbank", "DBInsertRessource", r)
+        DatenbankFixture.Rufe("ModuleRessourcen", "initRessourcen")
+        ' Save confirms with a message box; it is closed as soon as it shows.
+        Dim meldungen As New System.Windows.Forms.Timer With {.Interval = 200}
+        AddHandler meldungen.Tick, Sub()
+                                       For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+                                           If f.Modal Then f.Close()
+                                       Next
+                                   End Sub
+        Try
+            Using form As New FormHintergrund
+                form.Show()
+                Dim ressourcen As ComboBox = CType(DatenbankFixture.Teil(form, "cmb_Ressourcen"), ComboBox)
+                ressourcen.SelectedIndex = ressourcen.Items.IndexOf("Kernzeit Test")
+                ' One core-time cell (Monday 08:00) is painted, then the user switches to the other
+                ' periods and saves.
+                Dim zeilen As ArrayList = CType(DatenbankFixture.Teil(form, "meineLabels"), ArrayList)
+                Dim zelle As Object = CType(zeilen(32), ArrayList)(0)
+                DatenbankFixture.Rufe(form, "labels_MouseDown", zelle, New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
+                DatenbankFixture.Rufe(form, "labels_MouseUp", zelle, New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
+                CType(DatenbankFixture.Teil(form, "rb_sonstige"), RadioButton).Checked = True
+                meldungen.Start()
+                DatenbankFixture.Rufe(form, "btn_save_Click", Nothing, EventArgs.Empty)
+            End Using
+            Assert.Equal(1, DatenbankFixture.Zahl("SELECT count(*) FROM Hintergrund WHERE ressource = @p0 AND status = 'kz' AND StartZeit = '08:00'", r.getID))
+            Assert.Equal(0, DatenbankFixture.Zahl("SELECT count(*) FROM Hintergrund WHERE ressource = @p0 AND status = 'rz'", r.getID))
+        Finally
+            meldungen.Dispose()
+            DatenbankFixture.Zahl("DELETE FROM Hintergrund WHERE ressource = @p0; DELETE FROM Tbl_Ressourcen WHERE ressource_id = @p0; SELECT 0", r.getID)
+        End Try
+    End Sub
 End Class
