@@ -213,6 +213,24 @@ Public Class CalendarViewTests
         Assert.Equal(Date.MinValue, NaechsterFreier(r.getID, tag, tag.AddDays(7), 9 * 60))
     End Sub
 
+    ' The search settings (FormFreierTermin) offer 00:00 to 23:55; the last time, once saved, is
+    ' selected again when the dialog reopens and kept by OK.
+    <Fact>
+    Public Sub NextFreeSlot_SettingsKeepTheLastTimeOfTheDay()
+        Dim ini As String = CStr(Rufe("ModuleGlobal", "getAppPath")) & "Kalender.ini"
+        Rufe("ModuleINI", "setSetting", ini, "Suche", "Endezeit", "23:55")
+        Try
+            Using form As New FormFreierTermin
+                form.Show()
+                Assert.Equal("23:55", CStr(CType(DatenbankFixture.Teil(form, "cmb_ende"), Windows.Forms.ComboBox).SelectedItem))
+                DatenbankFixture.Rufe(form, "btn_ok_Click", Nothing, EventArgs.Empty)
+            End Using
+            Assert.Equal("23:55", CStr(Rufe("ModuleINI", "getSetting", ini, "Suche", "Endezeit")))
+        Finally
+            Rufe("ModuleINI", "setSetting", ini, "Suche", "Endezeit", "")
+        End Try
+    End Sub
+
     ' Quick search F3 (Form_QuickSearch.StartSuche): the text is searched without regard to case in
     ' the complete appointment list, hits sorted by start; "Nur Termine ab heute" drops earlier ones.
     <Fact>
