@@ -168,14 +168,18 @@ Partial Module ModuleDatenbank
             ' The change is recorded in the global change list and in the in-memory list only
             ' after Commit. A rolled-back update leaves both untouched.
             aTransaction.Commit()
-            Call DBGlobTermList_AddChange(termin.getID())
+            Try
+                Call DBGlobTermList_AddChange(termin.getID())
 
-            If GlobaleTerminListe Then
-                Call ComplAppList_DelAppointment(termin)
-                ' The entry is read back from the database instead of reusing termin, so the
-                ' in-memory list holds the stored values.
-                Call ComplAppList_AddAppointment(DBGetTerminZuID(termin.getID(), Nothing, False))
-            End If
+                If GlobaleTerminListe AndAlso SkipComplAppList = False Then
+                    Call ComplAppList_DelAppointment(termin)
+                    ' The entry is read back from the database instead of reusing termin, so the
+                    ' in-memory list holds the stored values.
+                    Call ComplAppList_AddAppointment(DBGetTerminZuID(termin.getID(), Nothing, False))
+                End If
+            Catch exNachCommit As Exception
+                MessageBox.Show(exNachCommit.Message, "Fehler in DBUpdateTermin (serie)", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            End Try
 
         Catch ex As Exception
             success = False
