@@ -273,6 +273,10 @@ Public Class DBCheck
                             ' A failed create is swallowed; the check below then reports its own
                             ' error.
                             c.Create("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & strDBPfad)
+                            If System.Runtime.InteropServices.Marshal.IsComObject(c) Then
+                                System.Runtime.InteropServices.Marshal.ReleaseComObject(c.ActiveConnection)
+                                System.Runtime.InteropServices.Marshal.ReleaseComObject(c)
+                            End If
                         Catch ex2
                         End Try
                         Dim ccheck2 As DBCheck
