@@ -47,6 +47,7 @@ Partial Module ModuleDatenbank
       ' query fails.
       Dim letztesDatum As Date = CDate("01.01.1900")
       sql = ""
+      Try
       If Not DBExistiertTabelle(TABLE_ARCHIV) Then
          Return letztesDatum
       End If
@@ -57,7 +58,6 @@ Partial Module ModuleDatenbank
       sql = "SELECT datumBis FROM Tbl_Archivierung t1, (SELECT max(archiv_id) as maxnummer "
       sql = sql & "FROM Tbl_Archivierung) dieMaxNummer "
       sql = sql & "where t1.archiv_id = dieMaxNummer.maxnummer"
-      Try
          cmd = New OleDbCommand(sql)
          cmd.Connection = globaleConnection
          lDR = cmd.ExecuteReader(CommandBehavior.Default)
@@ -80,8 +80,8 @@ Partial Module ModuleDatenbank
    Public Sub DBWriteArchivEintrag(ByVal datumVon As Date, ByVal datumBis As Date, ByVal dateiname As String)
       Dim sql As String = ""
       Dim cmd As New OleDbCommand()
-      cmd.Connection = globaleConnection
       Try
+         cmd.Connection = globaleConnection
          ' The log table is created on first use with Access DDL (AUTOINCREMENT). Errors are only
          ' shown, so the caller cannot tell whether the entry was written.
          If Not DBExistiertTabelle(TABLE_ARCHIV) Then
