@@ -765,11 +765,13 @@ Public Class ClassTermin
     End Function
     ''' <summary>
     ''' Two appointments overlap unless one lies wholly after or wholly before the other. Subclasses
-    ''' that override isAfter or isBefore change this result as well.
+    ''' that override isAfter or isBefore change this result as well. A series reference that occurs on
+    ''' neither the start nor the end day of this appointment does not overlap it.
     ''' </summary>
     Public Overridable Function isOverlapping(ByVal Referenztermin As ClassTermin, ByVal Referenzdatum As Date) As Boolean
         If Me.isAfter(Referenztermin, Referenzdatum) Then Return False
         If Me.isBefore(Referenztermin, Referenzdatum) Then Return False
+        If Referenztermin.istSerie AndAlso Not CType(Referenztermin, ClassSerienTermin).achherrje(Me.getDatumVon.Date) AndAlso Not CType(Referenztermin, ClassSerienTermin).achherrje(Me.getDatumBis.Date) Then Return False
 
         Return True
     End Function
