@@ -190,6 +190,35 @@ Public Class AppointmentTests
     End Sub
 
     <Fact>
+    Public Sub Serie_MonatlichUndJaehrlichAnIhrenTagen()
+        ' Monthly on the 31st: the short months in between must not move the day.
+        Dim monatlich As New ClassSerienTermin
+        monatlich.setDatumVon(New Date(2027, 1, 31, 9, 0, 0))
+        monatlich.setDatumBis(New Date(9998, 12, 31, 9, 30, 0))
+        monatlich.setMuster(ClassSerienTermin.musterwerte.monatlich)
+        monatlich.setSchrittweite(1)
+        monatlich.setTagDesMonats(31)
+        monatlich.setEnde(ClassSerienTermin.endewerte.kein)
+        Assert.True(monatlich.achherrje(New Date(2027, 1, 31)))
+        Assert.True(monatlich.achherrje(New Date(2027, 3, 31)))
+        Assert.True(monatlich.achherrje(New Date(2027, 5, 31)))
+        Assert.False(monatlich.achherrje(New Date(2027, 4, 30)))
+
+        ' Yearly on 24 December (the step holds the month), starting on that very day.
+        Dim jaehrlich As New ClassSerienTermin
+        jaehrlich.setDatumVon(New Date(2026, 12, 24, 9, 0, 0))
+        jaehrlich.setDatumBis(New Date(9998, 12, 31, 9, 30, 0))
+        jaehrlich.setMuster(ClassSerienTermin.musterwerte.jaehrlich)
+        jaehrlich.setSchrittweite(12)
+        jaehrlich.setTagDesMonats(24)
+        jaehrlich.setEnde(ClassSerienTermin.endewerte.anzahl)
+        jaehrlich.setAnzahl(2)
+        Assert.True(jaehrlich.achherrje(New Date(2026, 12, 24)))
+        Assert.True(jaehrlich.achherrje(New Date(2027, 12, 24)))
+        Assert.False(jaehrlich.achherrje(New Date(2028, 12, 24)))
+    End Sub
+
+    <Fact>
     Public Sub Kombitermin_AddRechnetDenStartUndMerktDieWerte()
         Dim benutzer As New ClassUser
         Assert.True(benutzer.Anmelden("admin", "admin"))
@@ -297,6 +326,31 @@ Public Class AppointmentTests
         Assert.False(CBool(Rufe("ModuleGlobal", "isAppointmentOverlapping", Termin(tag.AddHours(11), 30, "neu"), 1)))
         ' Stored series are not compared.
         Assert.False(CBool(Rufe("ModuleGlobal", "isAppointmentOverlapping", Termin(tag.AddHours(12.25), 15, "neu"), 1)))
+    End Sub
+
+    <Fact>
+    Public Sub Ueberschneidung_EinerNeuenSerieNurAnIhrenTagen()
+        Dim montag As Date = Date.Today.AddDays(43)
+        While montag.DayOfWeek <> DayOfWeek.Monday
+            montag = montag.AddDays(1)
+        End While
+        Assert.True(Speichern(Termin(montag.AddDays(2).AddHours(10.25), 30, "T9 Mittwoch")))
+        Dim serie As New ClassSerienTermin
+        serie.setDatumVon(montag.AddHours(10))
+        serie.setDatumBis(montag.AddDays(13).AddHours(11))
+        serie.setText("neu")
+        serie.setMuster(ClassSerienTermin.musterwerte.woechentlich)
+        serie.setSchrittweite(1)
+        serie.setzeMontag()
+        serie.setEnde(ClassSerienTermin.endewerte.datum)
+        serie.addPrimaryRessource(1)
+        serie.addRessource(1)
+
+        ' FormTermin's StartCheck asks this for a series too: a Monday series does not meet a
+        ' Wednesday appointment at the same time, but it meets one on a Monday.
+        Assert.False(CBool(Rufe("ModuleGlobal", "isAppointmentOverlapping", serie, 1)))
+        Assert.True(Speichern(Termin(montag.AddDays(7).AddHours(10.25), 30, "T9 Montag")))
+        Assert.True(CBool(Rufe("ModuleGlobal", "isAppointmentOverlapping", serie, 1)))
     End Sub
 
     <Fact>
