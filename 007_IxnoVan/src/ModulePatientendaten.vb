@@ -146,9 +146,8 @@ Module ModulePatientendaten
             Case "GDT"
                 Dim GDTOutFile As String
                 GDTOutFile = getSetting(getAppPath() & "Kalender.ini", "Patientendaten", "Output-Datei")
-                ' Formatting and parsing back drops the time of day. CDate parses with the current
-                ' culture, which must read dd.MM.yyyy.
-                GDT_schreiben(GDTOutFile, myPatient, CDate(Format(myTermin.getDatumVon(), "dd.MM.yyyy")), myTermin.getEintragKartei(), myTermin.getID())
+                ' Only the day is passed; the time of day is dropped.
+                GDT_schreiben(GDTOutFile, myPatient, myTermin.getDatumVon().Date, myTermin.getEintragKartei(), myTermin.getID())
 
             Case "Request"
                 Dim strRequestOrderDatei As String
