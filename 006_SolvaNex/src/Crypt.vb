@@ -188,6 +188,7 @@ Public Class Crypt
     Private Shared Function calcModInverse(ByVal n As Integer) As Integer
         Dim i As Integer
         Dim u As Decimal
+        If n Mod CHAR_COUNT = 0 Then Throw New ArgumentException("The multiplier password contains a character without a modular inverse.")
         Do
             i = i + 1
             u = (i * n) Mod CHAR_COUNT
