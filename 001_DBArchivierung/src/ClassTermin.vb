@@ -456,8 +456,8 @@ Public Class ClassTermin
     End Function
 
     Overridable Function isValidAt(ByVal zeitpunkt As Date) As Boolean
-        ' Formatting to dd.MM.yyyy and back drops the time, so whole days are compared
-        ' inclusively. For example, 01.03 14:00 to 02.03 08:00 is valid at 02.03 23:59.
-        If (CDate(Format(Me.getDatumVon, "dd.MM.yyyy")) <= CDate(Format(zeitpunkt, "dd.MM.yyyy"))) And (CDate(Format(zeitpunkt, "dd.MM.yyyy")) <= CDate(Format(Me.getDatumBis, "dd.MM.yyyy"))) Then Return True Else Return False
+        ' Only the calendar days are compared, inclusively. For example, 01.03 14:00 to 02.03 08:00
+        ' is valid at 02.03 23:59.
+        If Me.getDatumVon.Date <= zeitpunkt.Date And zeitpunkt.Date <= Me.getDatumBis.Date Then Return True Else Return False
     End Function
 End Class
