@@ -148,20 +148,20 @@ Public Class SELREZO
 
         s = New IO.StreamReader(fileName)
         Try
-            lineText = s.ReadLine
-            While Not lineText Is Nothing
-                If lineText.Trim.Length > 0 Then
-                    lineText = convertFromTM(lineText)
-                    id = Mid(lineText, 4, 4)
-                    value = Mid(lineText, 8)
-                    setValue(id, value)
-                End If
-                lineText = s.ReadLine
-            End While
-        Finally
-            If Not s Is Nothing Then
-                s.Close()
+        lineText = s.ReadLine
+        While Not lineText Is Nothing
+            If lineText.Trim.Length > 0 Then
+                lineText = convertFromTM(lineText)
+                id = Mid(lineText, 4, 4)
+                value = Mid(lineText, 8)
+                setValue(id, value)
             End If
+            lineText = s.ReadLine
+        End While
+        Finally
+        If Not s Is Nothing Then
+            s.Close()
+        End If
         End Try
     End Sub
 
@@ -174,27 +174,27 @@ Public Class SELREZO
         Dim zeilenText As String = ""
         Dim mychar As Integer
         Try
-            mychar = s.ReadByte
-            While mychar <> -1
-                If Chr(mychar) = vbLf Then
-                    'Do nothing here
-                ElseIf Chr(mychar) = vbCr Then
-                    If zeilenText.Trim.Length > 0 Then
-                        zeilenText = convertFromTM(zeilenText)
-                        id = Mid(zeilenText, 4, 4)
-                        value = Mid(zeilenText, 8)
-                        setValue(id, value)
-                        zeilenText = ""
-                    End If
-                Else
-                    zeilenText &= Chr(mychar)
+        mychar = s.ReadByte
+        While mychar <> -1
+            If Chr(mychar) = vbLf Then
+                'Do nothing here
+            ElseIf Chr(mychar) = vbCr Then
+                If zeilenText.Trim.Length > 0 Then
+                    zeilenText = convertFromTM(zeilenText)
+                    id = Mid(zeilenText, 4, 4)
+                    value = Mid(zeilenText, 8)
+                    setValue(id, value)
+                    zeilenText = ""
                 End If
-                mychar = s.ReadByte
-            End While
-        Finally
-            If Not s Is Nothing Then
-                s.Close()
+            Else
+                zeilenText &= Chr(mychar)
             End If
+            mychar = s.ReadByte
+        End While
+        Finally
+        If Not s Is Nothing Then
+            s.Close()
+        End If
         End Try
 
     End Sub
