@@ -173,8 +173,8 @@ Partial Module ModuleDatenbank
             ' The reader must be closed before the next command runs on the same connection.
             If Not drTemp Is Nothing AndAlso Not drTemp.IsClosed Then drTemp.Close()
 
-            ' The caller's object gets the ID before the commit, and it keeps that ID even if a
-            ' later step fails.
+            ' The caller's object gets the ID before the commit; if a later step fails, the Catch
+            ' sets it back to 0.
             termin.setID(neueTerminID)
 
             ' The row is read back within the open transaction so the uncommitted row is visible.
@@ -226,6 +226,7 @@ Partial Module ModuleDatenbank
             ' Any exception before the commit, including a failed value check above, makes the
             ' function return False.
             erfolg = False
+            termin.setID(0)
             ' vorsichtshalber RollBack:
             Dim stringBuilder As String = ""
             Try

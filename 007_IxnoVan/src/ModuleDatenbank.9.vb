@@ -178,8 +178,8 @@ Partial Module ModuleDatenbank
             If Not reader Is Nothing AndAlso (Not reader.IsClosed) Then
                 reader.Close()
             End If
-            ' The id is set on termin before the checks, so termin keeps it even if the
-            ' transaction is later rolled back.
+            ' The id is set on termin before the checks; if the transaction is later rolled back,
+            ' the Catch sets it back to 0.
             termin.setID(GlobID)
 
             'EINFÜGEN============================
@@ -227,6 +227,7 @@ Partial Module ModuleDatenbank
             End Try
         Catch ex As Exception
             succInsTerm = False
+            termin.setID(0)
             Dim rollex As String = ""
             Try
                 ' If the failure happened before BeginTransaction, trnsact is Nothing; the
