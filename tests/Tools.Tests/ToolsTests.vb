@@ -22,35 +22,16 @@ Public Class ToolsTests
         Assert.Equal("", UpdateFromServer.ModINI.IniReadString("Main", "Pfad", Path.Combine(datei, "fehlt.ini")))
     End Sub
 
-    <Fact>
-    Public Sub DBReorganisation_BacksUpAndCompactsTheDatabase()
-        Dim ordner As String = NeuerOrdner()
-        Dim inhalt As Byte() = {1, 2, 3, 4, 5}
-        File.WriteAllBytes(Path.Combine(ordner, "praxis.mdb"), inhalt)
-        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("de-DE")
-        Dim form As New DBReorganisation.FormStart()
-        Dim felder As BindingFlags = BindingFlags.Instance Or BindingFlags.NonPublic
-        GetType(DBReorganisation.FormStart).GetField("DB_Pfad", felder).SetValue(form, ordner)
-        GetType(DBReorganisation.FormStart).GetField("DB_Datei", felder).SetValue(form, "praxis.mdb")
-        form.CheckBox_Sicherung.Checked = True
-
-        Dim ok As Boolean = CBool(GetType(DBReorganisation.FormStart).GetMethod("DBReorg", felder).Invoke(form, Nothing))
-
-        Assert.True(ok)
-        Assert.Equal(inhalt, File.ReadAllBytes(Path.Combine(ordner, "praxis.mdb")))
-        Assert.False(File.Exists(Path.Combine(ordner, "ReorgTemp.mdb")))
-        Dim sicherungen As String() = Directory.GetFiles(ordner, "Sicherung*.mdb")
-        Assert.Single(sicherungen)
-        Assert.Equal(inhalt, File.ReadAllBytes(sicherungen(0)))
-    End Sub
-
-    <Fact>
-    Public Sub DBReorganisation_BacksUpUnderALocaleWithSlashesAndAMPM()
+    ' en-US: the short date holds slashes and the short time AM/PM, which a backup name must not carry.
+    <Theory>
+    <InlineData("de-DE")>
+    <InlineData("en-US")>
+    Public Sub DBReorganisation_BacksUpAndCompactsTheDatabase(ByVal kultur As String)
         Dim ordner As String = NeuerOrdner()
         Dim inhalt As Byte() = {1, 2, 3, 4, 5}
         File.WriteAllBytes(Path.Combine(ordner, "praxis.mdb"), inhalt)
         Dim vorher As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
-        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-US")
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo(kultur)
         ' A failing run shows its error box; it is answered so that the test ends.
         Dim antworter As New System.Windows.Forms.Timer With {.Interval = 100}
         AddHandler antworter.Tick, Sub()
@@ -70,6 +51,7 @@ Public Class ToolsTests
 
             Assert.True(ok)
             Assert.Equal(inhalt, File.ReadAllBytes(Path.Combine(ordner, "praxis.mdb")))
+            Assert.False(File.Exists(Path.Combine(ordner, "ReorgTemp.mdb")))
             Dim sicherungen As String() = Directory.GetFiles(ordner, "Sicherung*.mdb")
             Assert.Single(sicherungen)
             Assert.Equal(inhalt, File.ReadAllBytes(sicherungen(0)))
