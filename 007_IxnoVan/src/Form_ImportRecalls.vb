@@ -170,12 +170,9 @@ Public Class Form_ImportRecalls
         GetLen = str.Substring(0, 3)
     End Function
 
-    Private Delegate Sub StringDelegate(ByVal text As String)
-    Private Delegate Sub IntegerDelegate(ByVal value As Integer)
-
     Private Sub AddResultLine(ByVal line As String)
         If Me.InvokeRequired Then
-            Me.Invoke(New StringDelegate(AddressOf AddResultLine), line)
+            Me.Invoke(New Action(Of String)(AddressOf AddResultLine), line)
         Else
             Me.lbox_Result.Items.Add(line)
         End If
@@ -183,7 +180,7 @@ Public Class Form_ImportRecalls
 
     Private Sub SetProgress(ByVal value As Integer)
         If Me.InvokeRequired Then
-            Me.Invoke(New IntegerDelegate(AddressOf SetProgress), value)
+            Me.Invoke(New Action(Of Integer)(AddressOf SetProgress), value)
         Else
             Me.ProgressBar1.Value = value
         End If
