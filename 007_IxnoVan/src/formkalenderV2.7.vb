@@ -46,6 +46,7 @@ Partial Public Class FormKalenderV2
                     PicBox_Kalender.Height = b.Height
                     PicBox_Kalender.Width = b.Width
                 End SyncLock
+                b.Dispose()
 
                 SyncLock PicBox_Ueberschrift
                     PicBox_Ueberschrift.Image = Nothing
@@ -109,8 +110,11 @@ Partial Public Class FormKalenderV2
                     .Draw(grUhr, Color.Green, True)
 
                 End With
+                grUhr.Dispose()
 
+                Dim altUhr As Image = picbox_Uhrzeit.BackgroundImage
                 picbox_Uhrzeit.BackgroundImage = bmpuhr
+                If altUhr IsNot Nothing Then altUhr.Dispose()
 
 
                 ' When this is checked, days are the outer loop and each day's resources sit next
@@ -357,14 +361,16 @@ Partial Public Class FormKalenderV2
                                 If LastGrid <> -1 Then arrayGrid_BMP(LastGrid).BlauerRand = True
                             Next
                         Catch ex As Exception
+                            ErfolgreichAbgeschlossen = False
+                            Exit Do
                         End Try
                     Loop Until ErfolgreichAbgeschlossen = True
                 End If
                 grCont.Dispose()
                 grContU.Dispose()
                 grContUD.Dispose()
-                ' The flag is set True here, so the output step runs even if drawing stopped
-                ' partway, and a partial bitmap is shown or stored.
+                ' If drawing stopped partway, the outer Catch ends it and nothing is shown or stored.
+                If Not ErfolgreichAbgeschlossen Then Throw New InvalidOperationException("Kalender wurde nicht vollständig gezeichnet.")
                 ErfolgreichAbgeschlossen = True
                 If SofortAusgeben = True Then
                     Do
@@ -401,14 +407,15 @@ Partial Public Class FormKalenderV2
                             ErfolgreichAbgeschlossen = True
                         Catch ex As Exception
                             ErfolgreichAbgeschlossen = False
+                            Throw
                         End Try
                     Loop Until ErfolgreichAbgeschlossen = True
                 Else
 
                     'drucken und vorschau
                     ErfolgreichAbgeschlossen = True
-                    ' Any exception sets the flag to False and the whole block runs again, so a
-                    ' failure that recurs on every pass keeps this loop running.
+                    ' Any exception sets the flag to False and ends the drawing in the outer Catch,
+                    ' so the block runs once.
                     Do
                         Try
                             ' A Counter of 999999999 sends the output to the BMP_Print_Kal fields
@@ -448,12 +455,17 @@ Partial Public Class FormKalenderV2
                             ErfolgreichAbgeschlossen = True
                         Catch ex As Exception
                             ErfolgreichAbgeschlossen = False
+                            Throw
                         End Try
                     Loop Until ErfolgreichAbgeschlossen = True
                 End If
+                BMPCont.Dispose()
+                BMPContU.Dispose()
+                BMPContUD.Dispose()
             End If ' noch keine Ressourcen gewählte
             ToolStripProgressBar1.Visible = False
         Catch ex As Exception
+            ToolStripProgressBar1.Visible = False
         End Try
         Return Nothing
     End Function
@@ -522,12 +534,17 @@ Partial Public Class FormKalenderV2
 
         Dim Br As New Drawing2D.LinearGradientBrush(rectDatum, Farbe, Farbe, 0, True)
         grCont.FillRectangle(Br, rectDatum)
+        Br.Dispose()
 
-        grCont.DrawString(Txt, New Font("Tahoma", 13, FontStyle.Regular, GraphicsUnit.Pixel), Brushes.Black, rectDatum, stFormatCenter)
+        Using fnt As New Font("Tahoma", 13, FontStyle.Regular, GraphicsUnit.Pixel)
+            grCont.DrawString(Txt, fnt, Brushes.Black, rectDatum, stFormatCenter)
+        End Using
 
         ' The 5 px pen is centred on posx + b - 1, so with posx 0 and b 120 the line covers x 117
         ' to 121 and runs 2 px into the next strip.
-        grCont.DrawLine(New Pen(Color.Black, 5), posx + b - 1, 0, posx + b - 1, LineHoch)
+        Using stift As New Pen(Color.Black, 5)
+            grCont.DrawLine(stift, posx + b - 1, 0, posx + b - 1, LineHoch)
+        End Using
 
     End Sub
 
@@ -565,11 +582,11 @@ Partial Public Class FormKalenderV2
     Private Sub SplitContainer1_SplitterMoved(ByVal sender As Object, ByVal e As SplitterEventArgs) Handles SplitContainer1.SplitterMoved
 
         If TStripMenuItem_KalenderRechtsZeigen.Checked Then
-            ' The right panel is kept at 245 px. When it is hidden, the splitter is pushed to the
-            ' full width.
+            ' The right panel is kept at 245 px. When it is hidden, the splitter is pushed as far
+            ' right as allowed.
             SplitContainer1.SplitterDistance = SplitContainer1.Width - 245
         Else
-            SplitContainer1.SplitterDistance = SplitContainer1.Width
+            SplitContainer1.SplitterDistance = SplitContainer1.Width - SplitContainer1.Panel2MinSize - SplitContainer1.SplitterWidth
         End If
     End Sub
 
