@@ -65,7 +65,7 @@ Partial Class frmEingabeBehandlungsdaten
         Me.Controls.Add(Me.btn_Ok)
         Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
         Me.Name = "frmEingabeBehandlungsdaten"
-        Me.Text = "Behandlungsdateneintrag"
+        MyBase.Text = "Behandlungsdateneintrag"
         Me.ResumeLayout(False)
         Me.PerformLayout()
 
