@@ -108,8 +108,9 @@ Public Class frmNewRecall
     End Sub
 
     Private Sub btn_EditRecallPattern_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_EditRecallPattern.Click
-        Dim myForm As New frmEditRecallPattern
-        myForm.ShowDialog()
+        Using myForm As New frmEditRecallPattern
+            myForm.ShowDialog()
+        End Using
 
         ' The list is reloaded so that changes made in the edit dialog show up here.
         RefreshPatternListview()
