@@ -99,16 +99,21 @@ Public Class frmRecallPattern
     Private Sub btn_AddRecallItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_AddRecallItem.Click
         ' Clearing the id forces an insert, so the selected item is not overwritten.
         txt_id.Text = ""
-        Dim id As Integer = SaveRecallPatternItem()
-        Dim rpitems() As strucRecallPatternItem = DBRecall_GetRecallPatternItem(id)
+        btn_SaveItem.Enabled = False
+        Try
+            Dim id As Integer = SaveRecallPatternItem()
+            Dim rpitems() As strucRecallPatternItem = DBRecall_GetRecallPatternItem(id)
 
 
-        If Not rpitems Is Nothing Then
-            Dim lvitem As New ListViewItem
-            lvitem.Text = rpitems(0).Bez & " (" & rpitems(0).Wert.ToString.Trim & " " & rpitems(0).TWMJQ.Trim & ")"
-            lvitem.Tag = rpitems(0)
-            Me.lv_RecallPatternItems.Items.Add(lvitem)
-        End If
+            If Not rpitems Is Nothing Then
+                Dim lvitem As New ListViewItem
+                lvitem.Text = rpitems(0).Bez & " (" & rpitems(0).Wert.ToString.Trim & " " & rpitems(0).TWMJQ.Trim & ")"
+                lvitem.Tag = rpitems(0)
+                Me.lv_RecallPatternItems.Items.Add(lvitem)
+            End If
+        Catch ex As Exception
+            MessageBox.Show("Fehler: " & ex.Message)
+        End Try
 
     End Sub
 
@@ -142,6 +147,7 @@ Public Class frmRecallPattern
             Dim count As Integer = 0
             RecallPattern.Bez = txt_Bezeichnung.Text
             RecallPattern.Sort = 0
+            ReDim RecallPattern.Items(-1)
             Dim lvitem As ListViewItem
             For Each lvitem In Me.lv_RecallPatternItems.Items
                 ' The array grows by one slot per list row, so it keeps the list order.

@@ -56,6 +56,32 @@ Public Class RecallPinboardRightsTests
     End Sub
 
     <Fact>
+    Public Sub RecallVorlage_OhneIhreSchritteGespeichertBehaeltKeinen()
+        Dim bez As String = "Vorlage " & Guid.NewGuid().ToString("N").Substring(0, 8)
+        ' A new pattern with one step (6 months), as frmRecallPattern builds it.
+        Using neu As New IxnoVan.frmRecallPattern
+            neu.Show()
+            CType(DatenbankFixture.Teil(neu, "txt_Bezeichnung"), System.Windows.Forms.TextBox).Text = bez
+            CType(DatenbankFixture.Teil(neu, "txtBezeichnung"), System.Windows.Forms.TextBox).Text = "Kontrolle"
+            CType(DatenbankFixture.Teil(neu, "txtTWMJQ_Wert"), System.Windows.Forms.TextBox).Text = "6"
+            CType(DatenbankFixture.Teil(neu, "ComboTMWJQ"), System.Windows.Forms.ComboBox).Text = "Monat(e)"
+            DatenbankFixture.Rufe(neu, "btn_AddRecallItem_Click", Nothing, EventArgs.Empty)
+            DatenbankFixture.Rufe(neu, "btn_save_Click", Nothing, EventArgs.Empty)
+        End Using
+        Dim id As Integer = DatenbankFixture.Zahl("SELECT rp_id FROM Tbl_RecallPattern WHERE rp_Bez = @p0", bez)
+        Assert.Equal(1, DatenbankFixture.Zahl("SELECT count(*) FROM Tbl_RecallPatternRelation WHERE rpr_rpId = @p0", id))
+
+        ' Edited again: its only step is removed from the list, then the pattern is saved.
+        Using bearbeiten As New IxnoVan.frmRecallPattern With {.isNew = False, .RecallPatternID = id}
+            bearbeiten.Show()
+            CType(DatenbankFixture.Teil(bearbeiten, "lv_RecallPatternItems"), System.Windows.Forms.ListView).Items(0).Selected = True
+            DatenbankFixture.Rufe(bearbeiten, "btn_delItem_Click", Nothing, EventArgs.Empty)
+            DatenbankFixture.Rufe(bearbeiten, "btn_save_Click", Nothing, EventArgs.Empty)
+        End Using
+        Assert.Equal(0, DatenbankFixture.Zahl("SELECT count(*) FROM Tbl_RecallPatternRelation WHERE rpr_rpId = @p0", id))
+    End Sub
+
+    <Fact>
     Public Sub Pinboard_NotizWirdGespeichertUndWiederGeladen()
         Dim text As String = "Labor anrufen " & Guid.NewGuid().ToString("N").Substring(0, 8)
         Dim notiz As New IxnoVan.contrNotizzettel
