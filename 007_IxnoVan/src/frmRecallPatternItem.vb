@@ -34,8 +34,14 @@ Public Class frmRecallPatternItem
         subitem = New strucRecallPatternItem
 
         subitem.Bez = txtBezeichnung.Text
-        ' Empty or non-numeric text makes CInt throw, and nothing is saved.
-        subitem.Wert = CInt(txtTWMJQ_Wert.Text)
+        ' Empty or non-numeric text makes CInt throw: a message asks for a valid value and nothing
+        ' is saved.
+        Try
+            subitem.Wert = CInt(txtTWMJQ_Wert.Text)
+        Catch ex As Exception When TypeOf ex Is InvalidCastException OrElse TypeOf ex Is OverflowException
+            MessageBox.Show("Es muss ein gültiger Wert eingegeben werden!")
+            Return
+        End Try
         subitem.Sort = 0
 
         ' These captions must match the combo items and the reverse mapping in the selection
