@@ -126,6 +126,7 @@ Public Class frmUserAdmin
     End Sub
 
     Private Sub btnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOK.Click
+        If btnÜbernehmen.Enabled Then btnÜbernehmen_Click(sender, e)
         Me.Close()
     End Sub
 
@@ -205,6 +206,7 @@ Public Class frmUserAdmin
     End Sub
 
     Private Sub btnGruppeRechte_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnGruppeRechte.Click
+        If CListBoxGruppen.SelectedIndex = -1 Then Exit Sub
         Dim f As FormGruppenRechte = New FormGruppenRechte
         f.Gruppen__ID = getGruppenIDfromListBox()
         f.ShowDialog()
@@ -290,6 +292,7 @@ Public Class frmUserAdmin
     End Sub
 
     Private Sub btn_UserBearbeiten_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_UserBearbeiten.Click
+        If ListBoxUser.SelectedIndex = -1 Then Exit Sub
         Dim neu As FormUserBearbeiten
         neu = New FormUserBearbeiten
         neu.User_ID = getUserIDfromListBox()
@@ -302,6 +305,7 @@ Public Class frmUserAdmin
     End Sub
 
     Private Sub btn_UserLöschen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_UserLöschen.Click
+        If ListBoxUser.SelectedIndex = -1 Then Exit Sub
         ' The lists are reloaded whether or not the delete succeeded.
         If Not DBUser_UserName_Delete(getUserIDfromListBox) Then
             MessageBox.Show(i18n("UiUijui... something wrong at delete user"))
@@ -320,6 +324,7 @@ Public Class frmUserAdmin
     End Sub
 
     Private Sub btn_GruppeLöschen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_GruppeLöschen.Click
+        If CListBoxGruppen.SelectedIndex = -1 Then Exit Sub
         Call DBUser_UserGruppe_Delete(getGruppenIDfromListBox)
         Form_füllen()
         btnÜbernehmen.Enabled = False
