@@ -60,6 +60,8 @@ Partial Public Class contrTerminGrid
 
     Private MySettingsTabPage As Integer = 1
 
+    Private FontTerminGrid As New System.Drawing.Font("Arial", 10, FontStyle.Regular, GraphicsUnit.Pixel)
+
     ''' <summary>
     ''' Draws on the UI thread during Load, so Ressource and StartDatum must be set before the
     ''' control loads.
@@ -202,6 +204,7 @@ Partial Public Class contrTerminGrid
                 ContMen_RM_Grid.Items(CM_SEP_UNTEN).Visible = True
                 ContMen_RM_Grid.Items(CM_TERMIN_LOE).Visible = True
                 ContMen_RM_Grid.Items(CM_EINSTELLUNGEN).Visible = False
+                ContMen_RM_Grid.Items(CM_TERMINLISTE).Visible = False
                 ContMen_RM_Grid.Items(CM_SEP_GANZUNTEN).Visible = False
                 ContMen_RM_Grid.Items(CM_WOCHENANZEIGE).Visible = False
 
@@ -293,12 +296,11 @@ Partial Public Class contrTerminGrid
     End Sub
 
     Private Sub DrawKalender()
-        Dim newThread As New System.Threading.Thread(AddressOf DrawKalenderThread)
-        newThread.Start()
+        DrawKalenderThread()
     End Sub
 
     ''' <summary>
-    ''' Called directly on the UI thread from Load, and on a new thread from DrawKalender. Ressource
+    ''' Called directly on the UI thread from Load and from DrawKalender. Ressource
     ''' and StartDatum must be set. tg is reused across calls, so properties not assigned here keep
     ''' their values from the previous draw.
     ''' </summary>
@@ -338,7 +340,7 @@ Partial Public Class contrTerminGrid
             .StartUhrAnzeige = 6
             .EndeUhrAnzeige = 20
             .ErledigtAnzeigen = True
-            .FontTermin = New System.Drawing.Font("Arial", 10, FontStyle.Regular, GraphicsUnit.Pixel)
+            .FontTermin = FontTerminGrid
             .FeiertageAnzeigen = True
         End With
 
@@ -366,10 +368,12 @@ Partial Public Class contrTerminGrid
         ' Must run before the sort. DateIsFeiertag appends holiday entries to TcAllowedList so
         ' they are sorted and drawn with the rest.
         If tg.FeiertageAnzeigen AndAlso DateIsFeiertag(tg.Datum, Ressource, TcAllowedList) = True Then
-            ' Assigned only on holidays and never reset here. Since tg outlives the draw, the
-            ' value stays for later days.
+            ' Assigned from the setting on holidays and reset to False on other days, since tg
+            ' outlives the draw.
             tg.HintergrundDeaktivieren = Grid_HintergrundDeaktivieren
 
+        Else
+            tg.HintergrundDeaktivieren = False
         End If
 
         TcAllowedList.Sort(tc)
@@ -384,6 +388,12 @@ Partial Public Class contrTerminGrid
         Me.panel_Kalender.BackgroundImage = CType(bmpKal.Clone, Image)
         Me.panel_Ueb.BackgroundImage = CType(bmpUeb.Clone, Image)
         Me.panel_UebDat.BackgroundImage = CType(bmpUebDat.Clone, Image)
+        grKal.Dispose()
+        grUeb.Dispose()
+        grUebDat.Dispose()
+        bmpKal.Dispose()
+        bmpUeb.Dispose()
+        bmpUebDat.Dispose()
 
     End Sub
 
@@ -517,9 +527,14 @@ Partial Public Class contrTerminGrid
         br = New LinearGradientBrush(rcl, Farbe, Farbe, 0, True)
 
         grCont.FillRectangle(br, rcl)
-        grCont.DrawString(Txt, New System.Drawing.Font("Tahoma", 13, FontStyle.Regular, GraphicsUnit.Pixel), Brushes.Black, rcl, stdc)
+        Using fnt As New System.Drawing.Font("Tahoma", 13, FontStyle.Regular, GraphicsUnit.Pixel)
+            grCont.DrawString(Txt, fnt, Brushes.Black, rcl, stdc)
+        End Using
 
-        grCont.DrawLine(New Pen(Color.Black, 5), posx + b - 1, 0, posx + b - 1, iHoehe)
+        Using pn As New Pen(Color.Black, 5)
+            grCont.DrawLine(pn, posx + b - 1, 0, posx + b - 1, iHoehe)
+        End Using
+        br.Dispose()
 
     End Sub
 
@@ -817,6 +832,7 @@ Partial Public Class contrTerminGrid
             End With
 
             .setTermin(NT)
+            .ShowDialog()
 
             DrawKalender()
             .Dispose()

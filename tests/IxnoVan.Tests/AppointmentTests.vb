@@ -140,6 +140,34 @@ Public Class AppointmentTests
     End Sub
 
     <Fact>
+    Public Sub Wochenanzeige_FolgeterminWirdGespeichert()
+        Dim tag As Date = Date.Today.AddDays(42)
+        Dim original As ClassTermin = Termin(tag.AddHours(9), 30, "T9 Folge")
+        Assert.True(Speichern(original))
+        Rufe("Mod_HintergrundOptik", "Update_Liste_HintergrundOptik") ' as the calendar's start loads it for the grids
+
+        ' The week view's day grid: its menu's Folgetermin opens the appointment dialog at the
+        ' clicked appointment's end, which is confirmed as soon as it shows.
+        Using wochen As New FormWochenanzeige, bestaetigen As New Timer With {.Interval = 200}
+            AddHandler bestaetigen.Tick, Sub()
+                                             For Each f As FormTermin In Application.OpenForms.OfType(Of FormTermin)().ToList()
+                                                 bestaetigen.Stop()
+                                                 Klick(f, "btn_ok_Click")
+                                             Next
+                                         End Sub
+            wochen.MyRessource = CType(Rufe("ModuleRessourcen", "getRessourceZuID", 1), ClassRessource)
+            wochen.MyTageAnzeigen = 1
+            wochen.Show()
+            Dim gitter As contrTerminGrid = wochen.Controls.Find("flow_Kalender", True)(0).Controls.OfType(Of contrTerminGrid)().First()
+            gitter.GetType.GetField("ClickedTermin", Alle).SetValue(gitter, original)
+            gitter.GetType.GetField("ClickedRess", Alle).SetValue(gitter, wochen.MyRessource)
+            bestaetigen.Start()
+            Klick(gitter, "FolgeterminToolStripMenuItem_Click")
+        End Using
+        Assert.Equal(1, DatenbankFixture.Zahl("SELECT count(*) FROM Tbl_Termine WHERE inhalt = 'T9 Folge' AND datumVon = @p0", tag.AddHours(9.5)))
+    End Sub
+
+    <Fact>
     Public Sub Serie_WirdMitIhrenRessourcenGeladenUndAnIhrenTagenGezeigt()
         Assert.True(CBool(Rufe("ModuleDatenbank", "DBSetTermin", Serie(), False)))
 
