@@ -121,7 +121,7 @@ Partial Class FormKombiTerminSettings
         'dt_Start
         '
         Me.dt_Start.CalendarFont = New System.Drawing.Font("Microsoft Sans Serif", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.dt_Start.CustomFormat = "dd'.'MM'.'yyyy hh':'mm tt"
+        Me.dt_Start.CustomFormat = "dd'.'MM'.'yyyy HH':'mm"
         Me.dt_Start.Format = System.Windows.Forms.DateTimePickerFormat.Custom
         Me.dt_Start.Location = New System.Drawing.Point(228, 8)
         Me.dt_Start.Name = "dt_Start"

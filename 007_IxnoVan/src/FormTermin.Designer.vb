@@ -477,7 +477,7 @@ Partial Class FormTermin
         'dtPick_StartDatum
         '
         Me.dtPick_StartDatum.CalendarFont = New System.Drawing.Font("Microsoft Sans Serif", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.dtPick_StartDatum.CustomFormat = "dd'.'MM'.'yyyy hh':'mm tt"
+        Me.dtPick_StartDatum.CustomFormat = "dd'.'MM'.'yyyy HH':'mm"
         Me.dtPick_StartDatum.Format = System.Windows.Forms.DateTimePickerFormat.Custom
         Me.dtPick_StartDatum.Location = New System.Drawing.Point(9, 47)
         Me.dtPick_StartDatum.Name = "dtPick_StartDatum"
