@@ -92,8 +92,12 @@ Public Class frmRecallPattern
     End Sub
 
     Private Sub btn_SaveItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_SaveItem.Click
-        SaveRecallPatternItem()
-        RefreshRecallItems()
+        Try
+            SaveRecallPatternItem()
+            RefreshRecallItems()
+        Catch ex As Exception
+            MessageBox.Show("Fehler: " & ex.Message)
+        End Try
     End Sub
 
     Private Sub btn_AddRecallItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_AddRecallItem.Click
