@@ -192,6 +192,7 @@ Public Class frmUserAdmin
     End Sub
 
     Private Sub btnUserRechte_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnUserRechte.Click
+        If ListBoxUser.SelectedIndex = -1 Then Exit Sub
         Dim f As FormUserRechte = New FormUserRechte
         f.User__ID = getUserIDfromListBox()
         f.ShowDialog()
@@ -271,6 +272,7 @@ Public Class frmUserAdmin
     End Sub
 
     Private Sub btn_Ressourcen_zuweisen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_Ressourcen_zuweisen.Click
+        If ListBoxUser.SelectedIndex = -1 Then Exit Sub
         Dim dialog As FormRessourcenZuweisen = New FormRessourcenZuweisen
         dialog.User_ID = getUserIDfromListBox()
         dialog.ShowDialog()
