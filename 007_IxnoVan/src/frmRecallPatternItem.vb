@@ -38,7 +38,7 @@ Public Class frmRecallPatternItem
         ' is saved.
         Try
             subitem.Wert = CInt(txtTWMJQ_Wert.Text)
-        Catch ex As Exception When TypeOf ex Is InvalidCastException OrElse TypeOf ex Is OverflowException
+        Catch ex As Exception
             MessageBox.Show("Es muss ein gültiger Wert eingegeben werden!")
             Return
         End Try
