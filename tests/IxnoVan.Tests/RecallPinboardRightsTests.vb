@@ -1,3 +1,4 @@
+Imports System.Windows.Forms
 Imports MySql.Data.MySqlClient
 Imports Xunit
 
@@ -61,10 +62,10 @@ Public Class RecallPinboardRightsTests
         ' A new pattern with one step (6 months), as frmRecallPattern builds it.
         Using neu As New IxnoVan.frmRecallPattern
             neu.Show()
-            CType(DatenbankFixture.Teil(neu, "txt_Bezeichnung"), System.Windows.Forms.TextBox).Text = bez
-            CType(DatenbankFixture.Teil(neu, "txtBezeichnung"), System.Windows.Forms.TextBox).Text = "Kontrolle"
-            CType(DatenbankFixture.Teil(neu, "txtTWMJQ_Wert"), System.Windows.Forms.TextBox).Text = "6"
-            CType(DatenbankFixture.Teil(neu, "ComboTMWJQ"), System.Windows.Forms.ComboBox).Text = "Monat(e)"
+            CType(DatenbankFixture.Teil(neu, "txt_Bezeichnung"), TextBox).Text = bez
+            CType(DatenbankFixture.Teil(neu, "txtBezeichnung"), TextBox).Text = "Kontrolle"
+            CType(DatenbankFixture.Teil(neu, "txtTWMJQ_Wert"), TextBox).Text = "6"
+            CType(DatenbankFixture.Teil(neu, "ComboTMWJQ"), ComboBox).Text = "Monat(e)"
             DatenbankFixture.Rufe(neu, "btn_AddRecallItem_Click", Nothing, EventArgs.Empty)
             DatenbankFixture.Rufe(neu, "btn_save_Click", Nothing, EventArgs.Empty)
         End Using
@@ -74,7 +75,7 @@ Public Class RecallPinboardRightsTests
         ' Edited again: its only step is removed from the list, then the pattern is saved.
         Using bearbeiten As New IxnoVan.frmRecallPattern With {.isNew = False, .RecallPatternID = id}
             bearbeiten.Show()
-            CType(DatenbankFixture.Teil(bearbeiten, "lv_RecallPatternItems"), System.Windows.Forms.ListView).Items(0).Selected = True
+            CType(DatenbankFixture.Teil(bearbeiten, "lv_RecallPatternItems"), ListView).Items(0).Selected = True
             DatenbankFixture.Rufe(bearbeiten, "btn_delItem_Click", Nothing, EventArgs.Empty)
             DatenbankFixture.Rufe(bearbeiten, "btn_save_Click", Nothing, EventArgs.Empty)
         End Using
