@@ -64,7 +64,7 @@ Public Class CalendarViewTests
         Return GetType(FormKalenderV2).GetMethod(methode, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).Invoke(form, Nothing)
     End Function
 
-    ' Views day, week, month (K7/K8 buttons -> BMP_Vorbereiten): the first day shown.
+    ' Views day, week, month (buttons -> BMP_Vorbereiten): the first day shown.
     <Fact>
     Public Sub Views_StartOnTodayTheMondayOrTheFirstOfTheMonth()
         Using kal As New FormKalenderV2
@@ -82,7 +82,7 @@ Public Class CalendarViewTests
         End Using
     End Sub
 
-    ' Forward / back (K8 BMP_Count_Akt_s +-1 -> BMP_NeueArrayPos): the page one step on, shown in
+    ' Forward / back (BMP_Count_Akt_s +-1 -> BMP_NeueArrayPos): the page one step on, shown in
     ' the side calendar.
     <Fact>
     Public Sub Navigation_StepShowsThePageOneStepOn()
@@ -98,7 +98,7 @@ Public Class CalendarViewTests
         End Using
     End Sub
 
-    ' Side calendar (K14 MonthCalendar1_DateSelected) and the date pop-ups of the appointment dialog:
+    ' Side calendar (MonthCalendar1_DateSelected) and the date pop-ups of the appointment dialog:
     ' Mono gives a row of days the height of the calendar's font (Font.Height) and draws no day
     ' number whose line is taller than that. A picker's pop-up takes the picker's own Font whenever
     ' that is set, so its CalendarFont must come after it.
@@ -115,7 +115,7 @@ Public Class CalendarViewTests
         End Using
     End Sub
 
-    ' Save, select and delete of a named view (K16 ToolStrip_Filter): the list of names in [_Main_]
+    ' Save, select and delete of a named view (ToolStrip_Filter): the list of names in [_Main_]
     ' ListItems, a view's section deleted with IniDeleteSektion (a Nothing key), a key with
     ' IniDeleteString (a Nothing value).
     <Fact>
@@ -138,7 +138,7 @@ Public Class CalendarViewTests
         End Try
     End Sub
 
-    ' Resources ticked and applied (K14): the list offers the resources the user is granted.
+    ' Resources ticked and applied: the list offers the resources the user is granted.
     <Fact>
     Public Sub Resources_UserSeesTheGrantedOnesOnly()
         Assert.True(CBool(Rufe("ModuleDatenbank", "DBStart", False, "")))
@@ -155,7 +155,7 @@ Public Class CalendarViewTests
         Assert.False(benutzer.IstBerechtigtRess(gesperrt.getID))
     End Sub
 
-    ' Week view of one resource from the grid's menu (K9 ShowWeekForm): it starts on the Monday of
+    ' Week view of one resource from the grid's menu (ShowWeekForm): it starts on the Monday of
     ' the clicked day's week; a Sunday belongs to the week before.
     <Fact>
     Public Sub WeekViewOfOneResource_StartsOnTheMondayOfTheClickedWeek()
@@ -169,7 +169,7 @@ Public Class CalendarViewTests
         End Using
     End Sub
 
-    ' Next free slot (K9 "Suche nach freiem Termin ab akt. Datum" -> searchFreeDate -> searchDate).
+    ' Next free slot ("Suche nach freiem Termin ab akt. Datum" -> searchFreeDate -> searchDate).
     <Fact>
     Public Sub NextFreeSlot_FollowsTheBookedOnes()
         Assert.True(CBool(Rufe("ModuleDatenbank", "DBStart", False, "")))
