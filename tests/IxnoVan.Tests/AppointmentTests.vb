@@ -83,7 +83,7 @@ Public Class AppointmentTests
         Dim s As New ClassSerienTermin
         s.setDatumVon(New Date(2026, 12, 14, 13, 30, 0))
         s.setDatumBis(New Date(9998, 12, 31, 14, 0, 0))
-        s.setText("T9 Serie")
+        s.setText("Test Serie")
         s.setMuster(ClassSerienTermin.musterwerte.woechentlich)
         s.setSchrittweite(1)
         s.setzeMontag()
@@ -98,10 +98,10 @@ Public Class AppointmentTests
     <Fact>
     Public Sub NeuerTermin_WirdGespeichertUndSofortNeuGezeichnet()
         Dim tag As Date = Date.Today.AddDays(40)
-        Assert.True(Speichern(Termin(tag.AddHours(9), 30, "T9 Neu")))
+        Assert.True(Speichern(Termin(tag.AddHours(9), 30, "Test Neu")))
         Assert.Equal(1, DatenbankFixture.Zahl("SELECT count(*) FROM Tbl_Termine t JOIN Tbl_TermineRessourcen r ON r.termin_id = t.termin_id " &
-                             "JOIN Tbl_TerminePrimaryRessourcen p ON p.termin_id = t.termin_id WHERE t.inhalt = 'T9 Neu' AND r.ressource_id = 1 AND p.ressource_id = 1"))
-        Assert.NotNull(Mit(ImGrid(tag), "T9 Neu"))
+                             "JOIN Tbl_TerminePrimaryRessourcen p ON p.termin_id = t.termin_id WHERE t.inhalt = 'Test Neu' AND r.ressource_id = 1 AND p.ressource_id = 1"))
+        Assert.NotNull(Mit(ImGrid(tag), "Test Neu"))
 
         ' After OK the calendar queues its current page for the redraw.
         Using kalender As FormKalenderV2 = New FormKalenderV2
@@ -113,7 +113,7 @@ Public Class AppointmentTests
     <Fact>
     Public Sub Gridmenue_KopierenEinfuegenUndErledigt()
         Dim tag As Date = Date.Today.AddDays(41)
-        Dim original As ClassTermin = Termin(tag.AddHours(10), 45, "T9 Kopie")
+        Dim original As ClassTermin = Termin(tag.AddHours(10), 45, "Test Kopie")
         Assert.True(Speichern(original))
 
         Using kalender As FormKalenderV2 = New FormKalenderV2
@@ -128,7 +128,7 @@ Public Class AppointmentTests
             Klick(kalender, "TerminEinfügenToolStripMenuItem_Click")
             Dim eingefuegt As ClassTermin = Nothing
             For Each t As ClassTermin In ImGrid(tag)
-                If t.getText = "T9 Kopie" AndAlso t.getID <> original.getID Then eingefuegt = t
+                If t.getText = "Test Kopie" AndAlso t.getID <> original.getID Then eingefuegt = t
             Next
             Assert.Equal(tag.AddHours(14), eingefuegt.getDatumVon)
             Assert.Equal(tag.AddHours(14.75), eingefuegt.getDatumBis)
@@ -142,7 +142,7 @@ Public Class AppointmentTests
     <Fact>
     Public Sub Wochenanzeige_FolgeterminWirdGespeichert()
         Dim tag As Date = Date.Today.AddDays(42)
-        Dim original As ClassTermin = Termin(tag.AddHours(9), 30, "T9 Folge")
+        Dim original As ClassTermin = Termin(tag.AddHours(9), 30, "Test Folge")
         Assert.True(Speichern(original))
         Rufe("Mod_HintergrundOptik", "Update_Liste_HintergrundOptik") ' as the calendar's start loads it for the grids
 
@@ -164,7 +164,7 @@ Public Class AppointmentTests
             bestaetigen.Start()
             Klick(gitter, "FolgeterminToolStripMenuItem_Click")
         End Using
-        Assert.Equal(1, DatenbankFixture.Zahl("SELECT count(*) FROM Tbl_Termine WHERE inhalt = 'T9 Folge' AND datumVon = @p0", tag.AddHours(9.5)))
+        Assert.Equal(1, DatenbankFixture.Zahl("SELECT count(*) FROM Tbl_Termine WHERE inhalt = 'Test Folge' AND datumVon = @p0", tag.AddHours(9.5)))
     End Sub
 
     <Fact>
@@ -172,7 +172,7 @@ Public Class AppointmentTests
         Assert.True(CBool(Rufe("ModuleDatenbank", "DBSetTermin", Serie(), False)))
 
         Dim dienstag As Date = New Date(2026, 12, 22)
-        Dim geladen As ClassSerienTermin = CType(Mit(ImGrid(dienstag), "T9 Serie"), ClassSerienTermin)
+        Dim geladen As ClassSerienTermin = CType(Mit(ImGrid(dienstag), "Test Serie"), ClassSerienTermin)
         ' The grid draws a series in the colour of its resource, so it needs its resources.
         Assert.Equal(1, geladen.countRessourcen)
         Assert.True(geladen.isPrimary)
@@ -190,7 +190,7 @@ Public Class AppointmentTests
 
         Dim geladen As ClassTermin = CType(Rufe("ModuleDatenbank", "DBGetTerminZuID", s.getID, Nothing, False), ClassTermin)
         Assert.IsType(Of ClassSerienTermin)(geladen)
-        Assert.Equal("T9 Serie", geladen.getText)
+        Assert.Equal("Test Serie", geladen.getText)
         Assert.Equal(1, geladen.countRessourcen)
 
         Assert.True(CBool(Rufe("ModuleDatenbank", "DBDeleteTermin", s.getID)))
@@ -304,8 +304,8 @@ Public Class AppointmentTests
         Dim jetzt As Date = Date.Now
         jetzt = New Date(jetzt.Year, jetzt.Month, jetzt.Day, jetzt.Hour, jetzt.Minute, 0) ' the database keeps whole seconds
         If jetzt.AddMinutes(35).Date <> jetzt.Date Then Return ' the reminder list holds today's appointments only
-        Dim bald As ClassTermin = Termin(jetzt.AddMinutes(10), 15, "T9 Erinnern bald")
-        Dim spaeter As ClassTermin = Termin(jetzt.AddMinutes(30), 15, "T9 Erinnern später")
+        Dim bald As ClassTermin = Termin(jetzt.AddMinutes(10), 15, "Test Erinnern bald")
+        Dim spaeter As ClassTermin = Termin(jetzt.AddMinutes(30), 15, "Test Erinnern später")
         For Each t As ClassTermin In {bald, spaeter}
             t.setReminder(True)
             t.setErinnernZeit(15)
@@ -337,11 +337,11 @@ Public Class AppointmentTests
     <Fact>
     Public Sub Ueberschneidung_MitDenGespeichertenTerminenDerRessource()
         Dim tag As Date = Date.Today.AddDays(42)
-        Assert.True(Speichern(Termin(tag.AddHours(10), 60, "T9 Block")))
+        Assert.True(Speichern(Termin(tag.AddHours(10), 60, "Test Block")))
         Dim taeglich As New ClassSerienTermin
         taeglich.setDatumVon(tag.AddDays(-1).AddHours(12))
         taeglich.setDatumBis(tag.AddDays(5).AddHours(13))
-        taeglich.setText("T9 Mittag")
+        taeglich.setText("Test Mittag")
         taeglich.setMuster(ClassSerienTermin.musterwerte.taeglich)
         taeglich.setSchrittweite(1)
         taeglich.setEnde(ClassSerienTermin.endewerte.datum)
@@ -362,7 +362,7 @@ Public Class AppointmentTests
         While montag.DayOfWeek <> DayOfWeek.Monday
             montag = montag.AddDays(1)
         End While
-        Assert.True(Speichern(Termin(montag.AddDays(2).AddHours(10.25), 30, "T9 Mittwoch")))
+        Assert.True(Speichern(Termin(montag.AddDays(2).AddHours(10.25), 30, "Test Mittwoch")))
         Dim serie As New ClassSerienTermin
         serie.setDatumVon(montag.AddHours(10))
         serie.setDatumBis(montag.AddDays(13).AddHours(11))
@@ -377,7 +377,7 @@ Public Class AppointmentTests
         ' FormTermin's StartCheck asks this for a series too: a Monday series does not meet a
         ' Wednesday appointment at the same time, but it meets one on a Monday.
         Assert.False(CBool(Rufe("ModuleGlobal", "isAppointmentOverlapping", serie, 1)))
-        Assert.True(Speichern(Termin(montag.AddDays(7).AddHours(10.25), 30, "T9 Montag")))
+        Assert.True(Speichern(Termin(montag.AddDays(7).AddHours(10.25), 30, "Test Montag")))
         Assert.True(CBool(Rufe("ModuleGlobal", "isAppointmentOverlapping", serie, 1)))
     End Sub
 
@@ -393,13 +393,13 @@ Public Class AppointmentTests
         Dim fehlend As Integer = grenze - 1 - DatenbankFixture.Zahl("SELECT count(*) FROM Tbl_Termine")
         Dim werte As New List(Of String)
         For i As Integer = 1 To fehlend
-            werte.Add("('2030-01-01 08:00:00', '2030-01-01 08:15:00', 'T9 Demo', -1, 0, 0, 0, 0, 0, -1, '', 0)")
+            werte.Add("('2030-01-01 08:00:00', '2030-01-01 08:15:00', 'Test Demo', -1, 0, 0, 0, 0, 0, -1, '', 0)")
         Next
         If werte.Count > 0 Then
             DatenbankFixture.Zahl("INSERT INTO Tbl_Termine (datumVon, datumBis, inhalt, farbe, erledigt, erinnern, erinnernZeit, wiederErinnernZeit, serie, pat_nr_ais, pat_name_text, PrivatPat) VALUES " &
                  String.Join(", ", werte) & "; SELECT 0")
         End If
-        Assert.True(Speichern(Termin(New Date(2030, 1, 2, 9, 0, 0), 15, "T9 Letzter")))
+        Assert.True(Speichern(Termin(New Date(2030, 1, 2, 9, 0, 0), 15, "Test Letzter")))
         Assert.Equal(grenze, CInt(Rufe("ModuleDatenbank", "DBGetAnzahlTermine", New Object() {Nothing})))
     End Sub
 
