@@ -17,7 +17,7 @@ Public Class PracticeLinkTests
     End Function
 
     Private Shared Function NeuerOrdner() As String
-        Dim ordner As String = Path.Combine(Path.GetTempPath(), "i11_" & Guid.NewGuid().ToString("N"))
+        Dim ordner As String = Path.Combine(Path.GetTempPath(), "ixnovan_praxis_" & Guid.NewGuid().ToString("N"))
         Directory.CreateDirectory(ordner)
         Return ordner
     End Function
