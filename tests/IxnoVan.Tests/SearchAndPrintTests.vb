@@ -231,8 +231,8 @@ Public Class SearchAndPrintTests
             wochen.MyRessource = CType(Rufe("ModuleRessourcen", "getRessourceZuID", 1), IxnoVan.ClassRessource)
             wochen.MyTageAnzeigen = 1
             wochen.Show()
-            Dim tag As IxnoVan.contrTerminGrid = wochen.Controls.Find("flow_Kalender", True)(0).Controls.OfType(Of IxnoVan.contrTerminGrid)().First()
-            Assert.False(CType(GetType(IxnoVan.contrTerminGrid).GetProperty("DruckenToolStripMenuItem2", art).GetValue(tag), ToolStripMenuItem).Available)
+            Dim gitter As IxnoVan.contrTerminGrid = wochen.Controls.Find("flow_Kalender", True)(0).Controls.OfType(Of IxnoVan.contrTerminGrid)().First()
+            Assert.False(CType(GetType(IxnoVan.contrTerminGrid).GetProperty("DruckenToolStripMenuItem2", art).GetValue(gitter), ToolStripMenuItem).Available)
         End Using
     End Sub
 
