@@ -130,15 +130,15 @@ Public Class Form_ReorgEldevik
                 ' Patients are anonymized first, on the UI thread, so that when StartWork rebuilds
                 ' PatName_text from the patient records, it already reads the demo names.
                 Patientendaten_anonymisieren()
-                Start2()
+                WorkerStarten()
             End If
         Else
-            Start2()
+            WorkerStarten()
         End If
 
     End Sub
 
-    Private Sub Start2()
+    Private Sub WorkerStarten()
         ' Disabling the button keeps a second worker from being started while one is running.
         Me.btn_start.Enabled = False
         worker = New System.Threading.Thread(AddressOf StartWork)
