@@ -1,4 +1,0 @@
-Partial Public Class FormKalenderV2
-    Inherits Qios.DevSuite.Components.Ribbon.QRibbonForm
-
-End Class
