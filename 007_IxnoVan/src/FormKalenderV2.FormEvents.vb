@@ -136,7 +136,7 @@ Partial Public Class FormKalenderV2
             ' and written back. Val gives 0 for text that is not a number, so such text also ends
             ' at -30. Example: "7" becomes -30, while "-14" is kept.
             If ComplAppList_DaysBackActual > -1 Then
-                ComplAppList_DaysBackActual = CInt(-30)
+                ComplAppList_DaysBackActual = -30
                 ModuleINI.setSetting(ModuleGlobal.getAppPath & "Kalender.ini", "Allgemein", "GlobTerminListe_DaysBack", "-30")
             End If
         Catch ex As Exception
@@ -241,7 +241,7 @@ Partial Public Class FormKalenderV2
         If ModuleGlobal.GlobaleTerminListe Then
             BMP_PicCount = 1
         Else
-            BMP_PicCount = CInt(GetPicCache())
+            BMP_PicCount = GetPicCache()
         End If
 
         ' ReDim(n) creates n + 1 elements with indices 0 to n. With BMP_PicCount = 3, each array

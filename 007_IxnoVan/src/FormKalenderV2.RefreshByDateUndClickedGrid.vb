@@ -512,7 +512,7 @@ Partial Public Class FormKalenderV2
         Next
 
         For counter = 0 To TerminGridArray.Length - 1
-            TerminGridArray(counter) = CType(OldTerminGridArray(counter).CloneMeTo(), Class_Termin_Grid)
+            TerminGridArray(counter) = OldTerminGridArray(counter).CloneMeTo()
         Next
 
         Fertig = True
@@ -522,7 +522,7 @@ Partial Public Class FormKalenderV2
             Do
                 Try
                     Dim _TerminGrid2 As Class_Termin_Grid
-                    _TerminGrid2 = CType(TerminGridArray(counter).CloneMeTo(), Class_Termin_Grid)
+                    _TerminGrid2 = TerminGridArray(counter).CloneMeTo()
 
                     If _TerminGrid2.Ressource = ClickedGrid.Ressource And _TerminGrid2.Datum = ClickedGrid.Datum Then
 
@@ -543,7 +543,7 @@ Partial Public Class FormKalenderV2
                         _TerminGrid2.Draw(Grafik, Panel_Kalender.BackColor, False)
 
                         SyncLock TerminGridArray(counter)
-                            TerminGridArray(counter) = CType(_TerminGrid2.CloneMeTo(), Class_Termin_Grid)
+                            TerminGridArray(counter) = _TerminGrid2.CloneMeTo()
                         End SyncLock
 
                     End If
@@ -599,7 +599,7 @@ Partial Public Class FormKalenderV2
         Next
 
         For counter = 0 To TerminGridArray.Length - 1
-            TerminGridArray(counter) = CType(OldTerminGridArray(counter).CloneMeTo(), Class_Termin_Grid)
+            TerminGridArray(counter) = OldTerminGridArray(counter).CloneMeTo()
         Next
 
         For counter = 0 To TerminGridArray.Length - 1
