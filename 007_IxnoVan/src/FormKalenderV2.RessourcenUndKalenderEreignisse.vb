@@ -89,68 +89,68 @@ Partial Public Class FormKalenderV2
         Dim KernzeitBeachten As Boolean
 
         Dim StartDate As Date
-        Dim dummy As String
+        Dim einstellung As String
         ' With fromAkt the Start setting is ignored. Otherwise a numeric Start shifts today by
         ' that many months, e.g. 2 gives today plus two months, and anything else means today.
         If fromAkt = True Then
             StartDate = FromDate
         Else
-            dummy = getSetting(getAppPath() & "Kalender.ini", "Suche", "Start")
-            If dummy = "" Then
+            einstellung = getSetting(getAppPath() & "Kalender.ini", "Suche", "Start")
+            If einstellung = "" Then
                 StartDate = Today
-            ElseIf IsNumeric(dummy) Then
-                StartDate = DateAdd(DateInterval.Month, Integer.Parse(dummy), Today)
+            ElseIf IsNumeric(einstellung) Then
+                StartDate = DateAdd(DateInterval.Month, Integer.Parse(einstellung), Today)
             Else
                 StartDate = Today
             End If
         End If
 
         'Suchintervall  
-        dummy = getSetting(getAppPath() & "Kalender.ini", "Suche", "Suchintervall")
-        If dummy = "" Then
+        einstellung = getSetting(getAppPath() & "Kalender.ini", "Suche", "Suchintervall")
+        If einstellung = "" Then
             myEndDate = DateAdd(DateInterval.Month, 1, StartDate)
         Else
             ' A non-empty Suchintervall is parsed without a numeric check, so text throws. With
             ' Start 1 and Suchintervall 3, the search runs from today plus one month to today plus
             ' four months.
-            myEndDate = DateAdd(DateInterval.Month, Integer.Parse(dummy), StartDate)
+            myEndDate = DateAdd(DateInterval.Month, Integer.Parse(einstellung), StartDate)
         End If
 
         'Start Zeit für alle Termine mit Kernzeit==FALSE
-        dummy = getSetting(getAppPath() & "Kalender.ini", "Suche", "Startzeit")
-        If dummy = "" Then
+        einstellung = getSetting(getAppPath() & "Kalender.ini", "Suche", "Startzeit")
+        If einstellung = "" Then
             StartTime = "08:00"
         Else
             ' Start and end times are passed on as read, without validation.
-            StartTime = dummy
+            StartTime = einstellung
         End If
 
         'End Zeit für alle Termine mit Kernzeit==FALSE
-        dummy = getSetting(getAppPath() & "Kalender.ini", "Suche", "Endezeit")
-        If dummy = "" Then
+        einstellung = getSetting(getAppPath() & "Kalender.ini", "Suche", "Endezeit")
+        If einstellung = "" Then
             EndTime = "16:00"
         Else
-            EndTime = dummy
+            EndTime = einstellung
         End If
 
         'Das Intervall in dem die Termine untereinanderstehen
-        dummy = getSetting(getAppPath() & "Kalender.ini", "Suche", "Terminintervall")
+        einstellung = getSetting(getAppPath() & "Kalender.ini", "Suche", "Terminintervall")
         ' An empty or non-numeric Terminintervall falls back to the resource's own interval.
-        If dummy = "" Then
+        If einstellung = "" Then
             Intervall = getRessourceZuID(myResID).getIntervall
-        ElseIf IsNumeric(dummy) Then
-            Intervall = Integer.Parse(dummy)
+        ElseIf IsNumeric(einstellung) Then
+            Intervall = Integer.Parse(einstellung)
         Else
             Intervall = getRessourceZuID(myResID).getIntervall
         End If
 
         'ob Kernzeit standartmäßig an ist
-        dummy = getSetting(getAppPath() & "Kalender.ini", "Suche", "Kernzeit")
-        If dummy = "" Then
+        einstellung = getSetting(getAppPath() & "Kalender.ini", "Suche", "Kernzeit")
+        If einstellung = "" Then
             KernzeitBeachten = True
         Else
             ' Boolean.Parse accepts only True or False, in any letter case. Other text throws.
-            KernzeitBeachten = Boolean.Parse(dummy)
+            KernzeitBeachten = Boolean.Parse(einstellung)
         End If
         searchFreeDate = searchDate(myResID, StartDate, myEndDate, StartTime, EndTime, Intervall, KernzeitBeachten)
     End Function
