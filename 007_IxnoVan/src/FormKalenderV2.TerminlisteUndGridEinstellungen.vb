@@ -177,7 +177,7 @@ Partial Public Class FormKalenderV2
     ''' job runs. The appointment list is read from the database again on every page.
     ''' </summary>
     Private Sub pd_PrintPage(ByVal sender As Object, ByVal ev As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
-        Dim xcoord As Single = 0
+        Dim kopflinieY As Single = 0
         Dim i As Integer = 0
         Dim AliasList As ArrayList
 
@@ -341,9 +341,9 @@ Partial Public Class FormKalenderV2
 
             ev.Graphics.DrawString(getPrintHeader, myFont, Brushes.Black, rectf)
             'Linie anhängen
-            xcoord = oberenRand + myFont.GetHeight(ev.Graphics) + myFont.GetHeight(ev.Graphics) / 2.0F
+            kopflinieY = oberenRand + myFont.GetHeight(ev.Graphics) + myFont.GetHeight(ev.Graphics) / 2.0F
             ' The rule lies half a row below the header text, inside the two reserved rows.
-            ev.Graphics.DrawLine(Pens.Black, linkerRand, xcoord, rectf.Width, xcoord)
+            ev.Graphics.DrawLine(Pens.Black, linkerRand, kopflinieY, rectf.Width, kopflinieY)
             'Anzahl Zeilen um die Kopfzeilen reduzieren
             absatz = absatz - anzahlFixzeilen
         Else
@@ -351,7 +351,7 @@ Partial Public Class FormKalenderV2
             anzahlFixzeilen = 0
         End If
         'bei jedem durchlauf der do-schleife = einen neuen absatz machen
-        Dim containerbreite As Single
+        Dim trennlinieY As Single
 
         '########################
         ' Drucken pro Zeile
@@ -392,8 +392,8 @@ Partial Public Class FormKalenderV2
 
                 'bei einer Trennlinie wird für die ganze Spalte die Trennlinie durchgezogen;  sonst wird für jede Spalte ein Trennstrich gesetzt.
                 If zeileIstTrennlinie And linienGesetzt Then
-                    containerbreite = rectf.Y + rectf.Height / 2.0F
-                    ev.Graphics.DrawLine(Pens.Black, rectf.X, containerbreite, rectf.X + rectf.Width, containerbreite)
+                    trennlinieY = rectf.Y + rectf.Height / 2.0F
+                    ev.Graphics.DrawLine(Pens.Black, rectf.X, trennlinieY, rectf.X + rectf.Width, trennlinieY)
                 Else
                     Select Case SpaltenCounter
                         Case 2
