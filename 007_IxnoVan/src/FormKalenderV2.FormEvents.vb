@@ -317,20 +317,20 @@ Partial Public Class FormKalenderV2
         PicBox_Ueberschrift.ContextMenuStrip = searchContextMenuStrip
 
         PicBox_Kalender.ContextMenuStrip = ContMen_RM_Grid
-        ContMen_RM_Grid.Items(0).Visible = False
-        ContMen_RM_Grid.Items(1).Visible = False
-        ContMen_RM_Grid.Items(2).Visible = False
-        ContMen_RM_Grid.Items(3).Visible = False
-        ContMen_RM_Grid.Items(4).Visible = False
-        ContMen_RM_Grid.Items(6).Visible = False
-        ContMen_RM_Grid.Items(7).Visible = False
-        ContMen_RM_Grid.Items(8).Visible = False
-        ContMen_RM_Grid.Items(9).Visible = False
+        ContMen_RM_Grid.Items(CM_NEUER_TERMIN).Visible = False
+        ContMen_RM_Grid.Items(CM_TERMIN_OEFFNEN).Visible = False
+        ContMen_RM_Grid.Items(CM_TERMIN_EINF).Visible = False
+        ContMen_RM_Grid.Items(CM_SEP_OBEN).Visible = False
+        ContMen_RM_Grid.Items(CM_ZU_DATUM).Visible = False
+        ContMen_RM_Grid.Items(CM_UMSCHALTEN).Visible = False
+        ContMen_RM_Grid.Items(CM_AUSSCHNEIDEN).Visible = False
+        ContMen_RM_Grid.Items(CM_KOPIEREN).Visible = False
+        ContMen_RM_Grid.Items(CM_FOLGETERMIN).Visible = False
         ContMen_RM_Grid.Items(CM_SEP_UNTEN).Visible = False
         ContMen_RM_Grid.Items(CM_TERMIN_LOE).Visible = False
         ContMen_RM_Grid.Items(CM_EINSTELLUNGEN).Visible = False
         ContMen_RM_Grid.Items(CM_PATIENT_AUFRUFEN).Visible = False
-        ContMen_RM_Grid.Items(5).Visible = False
+        ContMen_RM_Grid.Items(CM_TERMINLISTE).Visible = False
         ContMen_RM_Grid.Items(CM_SEP_GANZUNTEN).Visible = False
         ContMen_RM_Grid.Items(CM_WOCHENANZEIGE).Visible = False
         INILoadViewList()

@@ -187,38 +187,38 @@ Partial Public Class FormKalenderV2
 
                     '##############################################################################
                     'Es wurde auf keine ZelleBelegt => Kontextmenu is null => else
-                    ContMen_RM_Grid.Items(0).Visible = True
-                    ContMen_RM_Grid.Items(1).Visible = False
-                    ContMen_RM_Grid.Items(2).Visible = True
-                    ContMen_RM_Grid.Items(3).Visible = True
-                    ContMen_RM_Grid.Items(4).Visible = False '###external###
-                    ContMen_RM_Grid.Items(6).Visible = False
-                    ContMen_RM_Grid.Items(7).Visible = False
-                    ContMen_RM_Grid.Items(8).Visible = False
-                    ContMen_RM_Grid.Items(9).Visible = False
+                    ContMen_RM_Grid.Items(CM_NEUER_TERMIN).Visible = True
+                    ContMen_RM_Grid.Items(CM_TERMIN_OEFFNEN).Visible = False
+                    ContMen_RM_Grid.Items(CM_TERMIN_EINF).Visible = True
+                    ContMen_RM_Grid.Items(CM_SEP_OBEN).Visible = True
+                    ContMen_RM_Grid.Items(CM_ZU_DATUM).Visible = False '###external###
+                    ContMen_RM_Grid.Items(CM_UMSCHALTEN).Visible = False
+                    ContMen_RM_Grid.Items(CM_AUSSCHNEIDEN).Visible = False
+                    ContMen_RM_Grid.Items(CM_KOPIEREN).Visible = False
+                    ContMen_RM_Grid.Items(CM_FOLGETERMIN).Visible = False
                     ContMen_RM_Grid.Items(CM_SEP_UNTEN).Visible = False
                     ContMen_RM_Grid.Items(CM_TERMIN_LOE).Visible = False
                     ContMen_RM_Grid.Items(CM_EINSTELLUNGEN).Visible = True 'Einstellungen-Hintergrund
                     ContMen_RM_Grid.Items(CM_PATIENT_AUFRUFEN).Visible = False
 
-                    ContMen_RM_Grid.Items(5).Visible = True 'Task visible
+                    ContMen_RM_Grid.Items(CM_TERMINLISTE).Visible = True 'Task visible
                     ContMen_RM_Grid.Items(CM_SEP_GANZUNTEN).Visible = True
                     ContMen_RM_Grid.Items(CM_WOCHENANZEIGE).Visible = True
 
-                    ContMen_RM_Grid.Items(0).Enabled = True
+                    ContMen_RM_Grid.Items(CM_NEUER_TERMIN).Enabled = True
                     If CopiedTermin.getText = "NNNIXXX" Then
-                        ContMen_RM_Grid.Items(2).Enabled = False 'Einfügen kann nicht manuell aktiviert werden.. er implodiert! 
+                        ContMen_RM_Grid.Items(CM_TERMIN_EINF).Enabled = False 'Einfügen kann nicht manuell aktiviert werden.. er implodiert! 
                     Else
-                        ContMen_RM_Grid.Items(2).Enabled = True
+                        ContMen_RM_Grid.Items(CM_TERMIN_EINF).Enabled = True
                     End If
 
-                    ContMen_RM_Grid.Items(4).Enabled = False
+                    ContMen_RM_Grid.Items(CM_ZU_DATUM).Enabled = False
                     ' These permission lines must stay after the defaults above, because they
                     ' overwrite Visible for the same items.
                     ContMen_RM_Grid.Items(CM_EINSTELLUNGEN).Visible = MyUser.IstBerechtigt("Einstellungen.Hintergrund")
-                    ContMen_RM_Grid.Items(3).Visible = MyUser.IstBerechtigt("Einstellungen.Hintergrund")
-                    ContMen_RM_Grid.Items(2).Visible = MyUser.IstBerechtigt("Termine erstellen")
-                    ContMen_RM_Grid.Items(0).Visible = MyUser.IstBerechtigt("Termine erstellen")
+                    ContMen_RM_Grid.Items(CM_SEP_OBEN).Visible = MyUser.IstBerechtigt("Einstellungen.Hintergrund")
+                    ContMen_RM_Grid.Items(CM_TERMIN_EINF).Visible = MyUser.IstBerechtigt("Termine erstellen")
+                    ContMen_RM_Grid.Items(CM_NEUER_TERMIN).Visible = MyUser.IstBerechtigt("Termine erstellen")
 
                     Select Case AnbindungAIS
                         Case "Q-Med"
@@ -243,19 +243,19 @@ Partial Public Class FormKalenderV2
 
                 ElseIf CellTyp = ClassTerminType.GetType.ToString Then
                     '###    TERMIN Kontext Menu
-                    ContMen_RM_Grid.Items(0).Visible = False 'einfügen
-                    ContMen_RM_Grid.Items(1).Visible = True 'Termin Bearbeiten
-                    ContMen_RM_Grid.Items(2).Visible = False 'Termin Kopieren
-                    ContMen_RM_Grid.Items(3).Visible = False 'Hintergrundfarbe zurücksetzen
-                    ContMen_RM_Grid.Items(4).Visible = False '###external###
-                    ContMen_RM_Grid.Items(6).Visible = True 'PatAkte
-                    ContMen_RM_Grid.Items(7).Visible = True 'PatTermin
-                    ContMen_RM_Grid.Items(8).Visible = True 'PatTermin
-                    ContMen_RM_Grid.Items(9).Visible = True 'PatTermin
+                    ContMen_RM_Grid.Items(CM_NEUER_TERMIN).Visible = False 'einfügen
+                    ContMen_RM_Grid.Items(CM_TERMIN_OEFFNEN).Visible = True 'Termin Bearbeiten
+                    ContMen_RM_Grid.Items(CM_TERMIN_EINF).Visible = False 'Termin Kopieren
+                    ContMen_RM_Grid.Items(CM_SEP_OBEN).Visible = False 'Hintergrundfarbe zurücksetzen
+                    ContMen_RM_Grid.Items(CM_ZU_DATUM).Visible = False '###external###
+                    ContMen_RM_Grid.Items(CM_UMSCHALTEN).Visible = True 'PatAkte
+                    ContMen_RM_Grid.Items(CM_AUSSCHNEIDEN).Visible = True 'PatTermin
+                    ContMen_RM_Grid.Items(CM_KOPIEREN).Visible = True 'PatTermin
+                    ContMen_RM_Grid.Items(CM_FOLGETERMIN).Visible = True 'PatTermin
                     ContMen_RM_Grid.Items(CM_SEP_UNTEN).Visible = True
                     ContMen_RM_Grid.Items(CM_TERMIN_LOE).Visible = True 'Termin Löschen
                     ContMen_RM_Grid.Items(CM_EINSTELLUNGEN).Visible = False 'Einstellungen
-                    ContMen_RM_Grid.Items(5).Visible = False 'Task visible
+                    ContMen_RM_Grid.Items(CM_TERMINLISTE).Visible = False 'Task visible
                     ContMen_RM_Grid.Items(CM_SEP_GANZUNTEN).Visible = False
                     ContMen_RM_Grid.Items(CM_WOCHENANZEIGE).Visible = False
 
@@ -280,19 +280,19 @@ Partial Public Class FormKalenderV2
                             ContMen_RM_Grid.Items(CM_PATIENT_AUFRUFEN).Visible = False
                     End Select
 
-                    ContMen_RM_Grid.Items(1).Enabled = True
-                    ContMen_RM_Grid.Items(6).Enabled = True
-                    ContMen_RM_Grid.Items(7).Enabled = True
-                    ContMen_RM_Grid.Items(8).Enabled = True
-                    ContMen_RM_Grid.Items(9).Enabled = True
+                    ContMen_RM_Grid.Items(CM_TERMIN_OEFFNEN).Enabled = True
+                    ContMen_RM_Grid.Items(CM_UMSCHALTEN).Enabled = True
+                    ContMen_RM_Grid.Items(CM_AUSSCHNEIDEN).Enabled = True
+                    ContMen_RM_Grid.Items(CM_KOPIEREN).Enabled = True
+                    ContMen_RM_Grid.Items(CM_FOLGETERMIN).Enabled = True
 
                     ContMen_RM_Grid.Items(CM_TERMIN_LOE).Enabled = True
                     ' This overrides the unconditional Enabled = True above. Item 7 is also tied
                     ' to the delete permission.
                     ContMen_RM_Grid.Items(CM_TERMIN_LOE).Enabled = MyUser.IstBerechtigt("Termine löschen")
-                    ContMen_RM_Grid.Items(7).Enabled = MyUser.IstBerechtigt("Termine löschen")
-                    ContMen_RM_Grid.Items(1).Visible = MyUser.IstBerechtigt("Termine bearbeiten")
-                    ContMen_RM_Grid.Items(9).Visible = MyUser.IstBerechtigt("Termine erstellen")
+                    ContMen_RM_Grid.Items(CM_AUSSCHNEIDEN).Enabled = MyUser.IstBerechtigt("Termine löschen")
+                    ContMen_RM_Grid.Items(CM_TERMIN_OEFFNEN).Visible = MyUser.IstBerechtigt("Termine bearbeiten")
+                    ContMen_RM_Grid.Items(CM_FOLGETERMIN).Visible = MyUser.IstBerechtigt("Termine erstellen")
 
                     ClickedDate = Nothing
                     ClickedRess = CType(CurTermReservGrid.Tag, ClassRessource)
@@ -304,15 +304,15 @@ Partial Public Class FormKalenderV2
                     'Seriendatensatz
                 ElseIf CellTyp = CurrSerienTermin.GetType.ToString Then
 
-                    ContMen_RM_Grid.Items(0).Visible = False
-                    ContMen_RM_Grid.Items(1).Visible = True
-                    ContMen_RM_Grid.Items(2).Visible = False
-                    ContMen_RM_Grid.Items(3).Visible = False
-                    ContMen_RM_Grid.Items(4).Visible = False '###external###
-                    ContMen_RM_Grid.Items(6).Visible = True
-                    ContMen_RM_Grid.Items(7).Visible = True
-                    ContMen_RM_Grid.Items(8).Visible = True
-                    ContMen_RM_Grid.Items(9).Visible = True
+                    ContMen_RM_Grid.Items(CM_NEUER_TERMIN).Visible = False
+                    ContMen_RM_Grid.Items(CM_TERMIN_OEFFNEN).Visible = True
+                    ContMen_RM_Grid.Items(CM_TERMIN_EINF).Visible = False
+                    ContMen_RM_Grid.Items(CM_SEP_OBEN).Visible = False
+                    ContMen_RM_Grid.Items(CM_ZU_DATUM).Visible = False '###external###
+                    ContMen_RM_Grid.Items(CM_UMSCHALTEN).Visible = True
+                    ContMen_RM_Grid.Items(CM_AUSSCHNEIDEN).Visible = True
+                    ContMen_RM_Grid.Items(CM_KOPIEREN).Visible = True
+                    ContMen_RM_Grid.Items(CM_FOLGETERMIN).Visible = True
                     ContMen_RM_Grid.Items(CM_SEP_UNTEN).Visible = True
                     ContMen_RM_Grid.Items(CM_TERMIN_LOE).Visible = True
                     ContMen_RM_Grid.Items(CM_EINSTELLUNGEN).Visible = False 'Einstellungen-Hintergrund
@@ -344,18 +344,18 @@ Partial Public Class FormKalenderV2
                     End Select
 
 
-                    ContMen_RM_Grid.Items(1).Enabled = True
-                    ContMen_RM_Grid.Items(6).Enabled = True
-                    ContMen_RM_Grid.Items(7).Enabled = True
-                    ContMen_RM_Grid.Items(8).Enabled = True
-                    ContMen_RM_Grid.Items(9).Enabled = True
+                    ContMen_RM_Grid.Items(CM_TERMIN_OEFFNEN).Enabled = True
+                    ContMen_RM_Grid.Items(CM_UMSCHALTEN).Enabled = True
+                    ContMen_RM_Grid.Items(CM_AUSSCHNEIDEN).Enabled = True
+                    ContMen_RM_Grid.Items(CM_KOPIEREN).Enabled = True
+                    ContMen_RM_Grid.Items(CM_FOLGETERMIN).Enabled = True
 
 
                     ContMen_RM_Grid.Items(CM_TERMIN_LOE).Enabled = True
                     ContMen_RM_Grid.Items(CM_TERMIN_LOE).Enabled = MyUser.IstBerechtigt("Termine löschen")
-                    ContMen_RM_Grid.Items(7).Enabled = MyUser.IstBerechtigt("Termine löschen")
-                    ContMen_RM_Grid.Items(1).Visible = MyUser.IstBerechtigt("Termine bearbeiten")
-                    ContMen_RM_Grid.Items(9).Visible = MyUser.IstBerechtigt("Termine erstellen")
+                    ContMen_RM_Grid.Items(CM_AUSSCHNEIDEN).Enabled = MyUser.IstBerechtigt("Termine löschen")
+                    ContMen_RM_Grid.Items(CM_TERMIN_OEFFNEN).Visible = MyUser.IstBerechtigt("Termine bearbeiten")
+                    ContMen_RM_Grid.Items(CM_FOLGETERMIN).Visible = MyUser.IstBerechtigt("Termine erstellen")
 
                     ClickedDate = Nothing
                     ClickedRess = CType(CurTermReservGrid.Tag, ClassRessource)
