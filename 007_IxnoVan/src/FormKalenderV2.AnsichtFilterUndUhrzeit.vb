@@ -403,7 +403,7 @@ Partial Public Class FormKalenderV2
             TimerAkt.Enabled = True
 
             If GlobaleTerminListe Then
-                TimerAkt.Interval = intervall * 1000 * CM_PATIENT_AUFRUFEN
+                TimerAkt.Interval = intervall * 1000 * 10
             Else
                 ' intervall is in minutes here, e.g. 5 gives 300000 ms. Int32 arithmetic overflows
                 ' above 35791 minutes. A negative intervall leaves an interval that Timer rejects.
@@ -579,7 +579,7 @@ Partial Public Class FormKalenderV2
 
             ' AutoScrollPosition is zero or negative while the calendar is scrolled. Adding it
             ' turns content coordinates into panel coordinates.
-            Me.MoveObjectCool(lbl_Uhrzeit_AddOn, New Point(AMPx_K + Panel_Kalender.AutoScrollPosition.X + CM_WOCHENANZEIGE, AMPy_K + Panel_Kalender.AutoScrollPosition.Y + CM_WOCHENANZEIGE))
+            Me.MoveObjectCool(lbl_Uhrzeit_AddOn, New Point(AMPx_K + Panel_Kalender.AutoScrollPosition.X + 15, AMPy_K + Panel_Kalender.AutoScrollPosition.Y + 15))
 
             Panel_LineMousePos_Uhr.Location = New Point(0, AMPy_K + Panel_Kalender.AutoScrollPosition.Y)
 
@@ -598,10 +598,10 @@ Partial Public Class FormKalenderV2
         Dim offset_y As Int32 = 0
         Dim offset_x As Int32 = 0
 
-        Dim BreiteTextbereich As Int32 = CM_PATIENT_AUFRUFEN
-        Dim HoeheTextbereich As Int32 = CM_PATIENT_AUFRUFEN
+        Dim BreiteTextbereich As Int32 = 10
+        Dim HoeheTextbereich As Int32 = 10
 
-        Dim HoeheScaleBereich As Int32 = CM_WOCHENANZEIGE
+        Dim HoeheScaleBereich As Int32 = 15
 
         Panel_TerminInfo.Size = New Size(180, 200)
 
@@ -614,19 +614,19 @@ Partial Public Class FormKalenderV2
         Dim aBMP As New Bitmap(Panel_TerminInfo.Width, Panel_TerminInfo.Height)
 
         Dim bgra_Full As Graphics = Graphics.FromImage(aBMP)
-        Dim myFont_Medium As Font = MaskStyle.Font(CM_PATIENT_AUFRUFEN)
+        Dim myFont_Medium As Font = MaskStyle.Font(10)
         Dim pRec As Rectangle
 
         pRec = New Rectangle(0, 0, pb_TerminInfo.Width, pb_TerminInfo.Height)
         bgra_Full.FillRectangle(Brushes.Silver, pRec)
 
-        pRec = New Rectangle(CM_WOCHENANZEIGE, 5, pb_TerminInfo.Width - CM_WOCHENANZEIGE, CM_WOCHENANZEIGE)
+        pRec = New Rectangle(15, 5, pb_TerminInfo.Width - 15, 15)
         bgra_Full.DrawString(te.getDatumVon.ToShortDateString & " " & te.getDatumVon.ToShortTimeString, myFont_Medium, Brushes.Black, pRec)
 
-        pRec = New Rectangle(CM_WOCHENANZEIGE, 20, pb_TerminInfo.Width - CM_WOCHENANZEIGE, CM_WOCHENANZEIGE)
+        pRec = New Rectangle(15, 20, pb_TerminInfo.Width - 15, 15)
         bgra_Full.DrawString(te.getDatumBis.ToShortDateString & " " & te.getDatumBis.ToShortTimeString, myFont_Medium, Brushes.Black, pRec)
 
-        pRec = New Rectangle(CM_WOCHENANZEIGE, 50, pb_TerminInfo.Width - CM_WOCHENANZEIGE, pb_TerminInfo.Height - 50)
+        pRec = New Rectangle(15, 50, pb_TerminInfo.Width - 15, pb_TerminInfo.Height - 50)
         bgra_Full.DrawString((te.PatName_text.Trim & vbNewLine & vbNewLine & te.getText.Trim).Trim, myFont_Medium, Brushes.Black, pRec)
 
         ' The bitmap stays in use by the picture box. The bitmap it replaces, the Graphics and the
@@ -644,7 +644,7 @@ Partial Public Class FormKalenderV2
         ' The outline draws the text area from BreiteTextbereich to the right edge. The points at
         ' the left form a pointer toward x = 0, which aims at the appointment the panel sits next
         ' to.
-        myPath.AddLines(New Point() {New Point(offset_x + BreiteTextbereich, offset_y), New Point(offset_x + BreiteTextbereich, offset_y + CM_PATIENT_AUFRUFEN), New Point(offset_x, offset_y + CM_PATIENT_AUFRUFEN + HoeheScaleBereich), New Point(offset_x + BreiteTextbereich, offset_y + CM_PATIENT_AUFRUFEN + HoeheScaleBereich + HoeheScaleBereich), New Point(offset_x + BreiteTextbereich, offset_y + myH), New Point(offset_x + myW, offset_y + myH), New Point(offset_x + myW, offset_y)})
+        myPath.AddLines(New Point() {New Point(offset_x + BreiteTextbereich, offset_y), New Point(offset_x + BreiteTextbereich, offset_y + 10), New Point(offset_x, offset_y + 10 + HoeheScaleBereich), New Point(offset_x + BreiteTextbereich, offset_y + 10 + HoeheScaleBereich + HoeheScaleBereich), New Point(offset_x + BreiteTextbereich, offset_y + myH), New Point(offset_x + myW, offset_y + myH), New Point(offset_x + myW, offset_y)})
 
         myPath.CloseFigure()
         ' Only the area inside the path stays visible and clickable.

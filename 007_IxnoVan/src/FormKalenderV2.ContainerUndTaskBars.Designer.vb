@@ -256,7 +256,7 @@ Partial Class FormKalenderV2
         Me.SimpleTaskBar_Toolbox.FrameGradientMode = System.Drawing.Drawing2D.LinearGradientMode.Horizontal
         Me.SimpleTaskBar_Toolbox.FrameShadowColor = System.Drawing.Color.White
         Me.SimpleTaskBar_Toolbox.FrameStyle = Text3D.eFrameStyle.None
-        Me.SimpleTaskBar_Toolbox.FreeBackHeader = CM_SEP_UNTEN
+        Me.SimpleTaskBar_Toolbox.FreeBackHeader = 11
         Me.SimpleTaskBar_Toolbox.FreeBorder = CType(0, Short)
         Me.SimpleTaskBar_Toolbox.FreeBorderFrame = CType(0, Short)
         Me.SimpleTaskBar_Toolbox.GammaCorrection = Text3D.eGammaCorrection.None
@@ -605,7 +605,7 @@ Partial Class FormKalenderV2
                     Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.pb_Sync.Location = New System.Drawing.Point(30, 17)
         Me.pb_Sync.Name = "pb_Sync"
-        Me.pb_Sync.Size = New System.Drawing.Size(129, CM_PATIENT_AUFRUFEN)
+        Me.pb_Sync.Size = New System.Drawing.Size(129, 10)
         Me.pb_Sync.Style = System.Windows.Forms.ProgressBarStyle.Continuous
         Me.pb_Sync.TabIndex = 7
         Me.pb_Sync.Visible = False
@@ -648,7 +648,7 @@ Partial Class FormKalenderV2
         Me.SimpleTaskBar_Navigation.ButtonActivePicture = CType(0, Short)
         Me.SimpleTaskBar_Navigation.ButtonAlphaBlending = CType(255, Byte)
         Me.SimpleTaskBar_Navigation.ButtonAnimationEnabled = False
-        Me.SimpleTaskBar_Navigation.ButtonAnimationInterval = CM_PATIENT_AUFRUFEN
+        Me.SimpleTaskBar_Navigation.ButtonAnimationInterval = 10
         Me.SimpleTaskBar_Navigation.ButtonAnimationMode = Text3D.eAnimationMode.None
         Me.SimpleTaskBar_Navigation.ButtonArcMode = Text3D.eArcMode.SmallTopBottom
         Me.SimpleTaskBar_Navigation.ButtonAutoTransparency = False
@@ -743,7 +743,7 @@ Partial Class FormKalenderV2
         Me.SimpleTaskBar_Navigation.FrameGradientMode = System.Drawing.Drawing2D.LinearGradientMode.Horizontal
         Me.SimpleTaskBar_Navigation.FrameShadowColor = System.Drawing.Color.White
         Me.SimpleTaskBar_Navigation.FrameStyle = Text3D.eFrameStyle.None
-        Me.SimpleTaskBar_Navigation.FreeBackHeader = CM_SEP_UNTEN
+        Me.SimpleTaskBar_Navigation.FreeBackHeader = 11
         Me.SimpleTaskBar_Navigation.FreeBorder = CType(0, Short)
         Me.SimpleTaskBar_Navigation.FreeBorderFrame = CType(0, Short)
         Me.SimpleTaskBar_Navigation.GammaCorrection = Text3D.eGammaCorrection.None
@@ -807,7 +807,7 @@ Partial Class FormKalenderV2
         Me.ll_MonthCalendarErweitern.AutoSize = True
         Me.ll_MonthCalendarErweitern.Location = New System.Drawing.Point(130, 26)
         Me.ll_MonthCalendarErweitern.Name = "ll_MonthCalendarErweitern"
-        Me.ll_MonthCalendarErweitern.Size = New System.Drawing.Size(60, CM_EINSTELLUNGEN)
+        Me.ll_MonthCalendarErweitern.Size = New System.Drawing.Size(60, 13)
         Me.ll_MonthCalendarErweitern.TabIndex = 7
         Me.ll_MonthCalendarErweitern.TabStop = True
         Me.ll_MonthCalendarErweitern.Text = "Erweitern..."

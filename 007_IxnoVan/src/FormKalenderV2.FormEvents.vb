@@ -92,7 +92,7 @@ Partial Public Class FormKalenderV2
         Try
             ModuleGlobal.RecallFontHeight = Convert.ToInt32(ModuleINI.getSetting(ModuleGlobal.getAppPath & "Kalender.ini", "Allgemein", "RecallFontHeight"))
         Catch ex As Exception
-            ModuleGlobal.RecallFontHeight = CM_PATIENT_AUFRUFEN
+            ModuleGlobal.RecallFontHeight = 10
             ModuleINI.setSetting(ModuleGlobal.getAppPath & "Kalender.ini", "Allgemein", "RecallFontHeight", CType(ModuleGlobal.RecallFontHeight, String))
         End Try
 
@@ -285,7 +285,7 @@ Partial Public Class FormKalenderV2
             Case 7
                 Call ToolStripButton_7Tage_Click(ToolStripButton_7Tage, New System.EventArgs())
                 btn_7.Checked = True
-            Case CM_SEP_GANZUNTEN
+            Case 14
                 Call ToolStripButton_14Tage_Click(ToolStripButton_14Tage, New System.EventArgs())
                 btn_14.Checked = True
             Case 31
@@ -296,7 +296,7 @@ Partial Public Class FormKalenderV2
                 btn_1.Checked = True
         End Select
 
-        Timer_Uhrzeit_AddOn.Interval = CM_PATIENT_AUFRUFEN
+        Timer_Uhrzeit_AddOn.Interval = 10
         Try
             Timer_Uhrzeit_AddOn.Interval = CInt(Convert.ToInt64(ModuleINI.getSetting(ModuleGlobal.getAppPath & "Kalender.ini", "Allgemein", "UhrzeitAddOnWaitms")))
         Catch ex As Exception

@@ -384,7 +384,7 @@ Partial Public Class FormKalenderV2
         btn_heute.Location = New Point(posx + btn_links.Width + pb_Trenner1.Width, btnheight)
         pb_Trenner2.Location = New Point(posx + btn_links.Width + pb_Trenner1.Width + btn_heute.Width, btnheight)
         btn_rechts.Location = New Point(posx + btn_links.Width + pb_Trenner1.Width + btn_heute.Width + pb_Trenner2.Width, btnheight)
-        txt_Nav_DatVonBis.Location = New Point(btn_rechts.Location.X + btn_rechts.Width + CM_PATIENT_AUFRUFEN, btnheight)
+        txt_Nav_DatVonBis.Location = New Point(btn_rechts.Location.X + btn_rechts.Width + 10, btnheight)
         ' The date text fills the space up to btn_1, so btn_1 must already be positioned before
         ' this line.
         txt_Nav_DatVonBis.Width = btn_1.Location.X - txt_Nav_DatVonBis.Location.X
@@ -454,7 +454,7 @@ Partial Public Class FormKalenderV2
             SetFlaechen = 0
             SetStartY = 60
             SetFahneredu = 30
-            SetNavTop = CM_PATIENT_AUFRUFEN
+            SetNavTop = 10
 
             Dim SetTopfahneDate, SetTopListCal, SetHeightList As Integer
             ' The month calendar top is 60 + mask height + 5 + 30. For example, a mask height of
@@ -538,7 +538,7 @@ Partial Public Class FormKalenderV2
             ToolStripContainer1.Region = vrpolYExample
             gr.Dispose()
 
-            FormTools.abrunden(MonthCalendar1, 3, 3, MonthCalendar1.Width - 6, MonthCalendar1.Height - 6, CM_PATIENT_AUFRUFEN)
+            FormTools.abrunden(MonthCalendar1, 3, 3, MonthCalendar1.Width - 6, MonthCalendar1.Height - 6, 10)
         Catch ex As Exception
             MessageBox.Show(ex.Message)
         Finally

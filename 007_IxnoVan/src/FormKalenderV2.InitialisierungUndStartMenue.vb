@@ -96,9 +96,9 @@ Partial Public Class FormKalenderV2
         Do Until löschergebnis = True Or counter >= 9999
             löschergebnis = DBStart(False, "")
             counter = counter + 1
-            ' The prompt appears only after counter passes CM_PATIENT_AUFRUFEN, and only while
+            ' The prompt appears only after counter passes 10, and only while
             ' DBStart keeps failing.
-            If löschergebnis = False And counter > CM_PATIENT_AUFRUFEN Then
+            If löschergebnis = False And counter > 10 Then
                 If MessageBox.Show("Es wurde 10 mal erfolglos versucht die Datenbank zu öffnen. Wollen Sie es weiter versuchen?", "DBStart", MessageBoxButtons.RetryCancel, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button1) = DialogResult.Retry Then
                     counter = 0
                 Else

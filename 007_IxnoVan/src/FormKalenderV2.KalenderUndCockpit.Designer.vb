@@ -110,7 +110,7 @@ Partial Class FormKalenderV2
         Me.SimpleTaskBar_Ressourcen.FrameGradientMode = System.Drawing.Drawing2D.LinearGradientMode.Horizontal
         Me.SimpleTaskBar_Ressourcen.FrameShadowColor = System.Drawing.Color.White
         Me.SimpleTaskBar_Ressourcen.FrameStyle = Text3D.eFrameStyle.None
-        Me.SimpleTaskBar_Ressourcen.FreeBackHeader = CM_SEP_UNTEN
+        Me.SimpleTaskBar_Ressourcen.FreeBackHeader = 11
         Me.SimpleTaskBar_Ressourcen.FreeBorder = 0
         Me.SimpleTaskBar_Ressourcen.FreeBorderFrame = 0
         Me.SimpleTaskBar_Ressourcen.GammaCorrection = Text3D.eGammaCorrection.None
@@ -282,7 +282,7 @@ Partial Class FormKalenderV2
         Me.pb_Trenner5.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.pb_Trenner5.Location = New System.Drawing.Point(196, 6)
         Me.pb_Trenner5.Name = "pb_Trenner5"
-        Me.pb_Trenner5.Size = New System.Drawing.Size(CM_PATIENT_AUFRUFEN, 17)
+        Me.pb_Trenner5.Size = New System.Drawing.Size(10, 17)
         Me.pb_Trenner5.TabIndex = 4
         Me.pb_Trenner5.TabStop = False
         '
@@ -291,7 +291,7 @@ Partial Class FormKalenderV2
         Me.pb_Trenner4.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.pb_Trenner4.Location = New System.Drawing.Point(183, 5)
         Me.pb_Trenner4.Name = "pb_Trenner4"
-        Me.pb_Trenner4.Size = New System.Drawing.Size(CM_PATIENT_AUFRUFEN, 17)
+        Me.pb_Trenner4.Size = New System.Drawing.Size(10, 17)
         Me.pb_Trenner4.TabIndex = 4
         Me.pb_Trenner4.TabStop = False
         '
@@ -300,7 +300,7 @@ Partial Class FormKalenderV2
         Me.pb_Trenner3.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.pb_Trenner3.Location = New System.Drawing.Point(172, 5)
         Me.pb_Trenner3.Name = "pb_Trenner3"
-        Me.pb_Trenner3.Size = New System.Drawing.Size(CM_PATIENT_AUFRUFEN, 17)
+        Me.pb_Trenner3.Size = New System.Drawing.Size(10, 17)
         Me.pb_Trenner3.TabIndex = 4
         Me.pb_Trenner3.TabStop = False
         '
@@ -308,7 +308,7 @@ Partial Class FormKalenderV2
         '
         Me.pb_Trenner2.Location = New System.Drawing.Point(185, 6)
         Me.pb_Trenner2.Name = "pb_Trenner2"
-        Me.pb_Trenner2.Size = New System.Drawing.Size(CM_PATIENT_AUFRUFEN, 17)
+        Me.pb_Trenner2.Size = New System.Drawing.Size(10, 17)
         Me.pb_Trenner2.TabIndex = 4
         Me.pb_Trenner2.TabStop = False
         '
@@ -316,7 +316,7 @@ Partial Class FormKalenderV2
         '
         Me.pb_Trenner1.Location = New System.Drawing.Point(169, 6)
         Me.pb_Trenner1.Name = "pb_Trenner1"
-        Me.pb_Trenner1.Size = New System.Drawing.Size(CM_PATIENT_AUFRUFEN, 17)
+        Me.pb_Trenner1.Size = New System.Drawing.Size(10, 17)
         Me.pb_Trenner1.TabIndex = 4
         Me.pb_Trenner1.TabStop = False
         '
@@ -483,7 +483,7 @@ Partial Class FormKalenderV2
         Me.lbl_Uhrzeit_AddOn.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
         Me.lbl_Uhrzeit_AddOn.Location = New System.Drawing.Point(99, 37)
         Me.lbl_Uhrzeit_AddOn.Name = "lbl_Uhrzeit_AddOn"
-        Me.lbl_Uhrzeit_AddOn.Size = New System.Drawing.Size(34, CM_EINSTELLUNGEN)
+        Me.lbl_Uhrzeit_AddOn.Size = New System.Drawing.Size(34, 13)
         Me.lbl_Uhrzeit_AddOn.TabIndex = 2
         Me.lbl_Uhrzeit_AddOn.Text = "23:00"
         Me.lbl_Uhrzeit_AddOn.Visible = False
@@ -512,7 +512,7 @@ Partial Class FormKalenderV2
         '
         Me.PicBox_Ueberschrift.Location = New System.Drawing.Point(69, 6)
         Me.PicBox_Ueberschrift.Name = "PicBox_Ueberschrift"
-        Me.PicBox_Ueberschrift.Size = New System.Drawing.Size(100, CM_PATIENT_AUFRUFEN)
+        Me.PicBox_Ueberschrift.Size = New System.Drawing.Size(100, 10)
         Me.PicBox_Ueberschrift.TabIndex = 1
         Me.PicBox_Ueberschrift.TabStop = False
         '
@@ -530,7 +530,7 @@ Partial Class FormKalenderV2
         '
         'PicBox_Ueb_Datum
         '
-        Me.PicBox_Ueb_Datum.Location = New System.Drawing.Point(69, CM_WOCHENANZEIGE)
+        Me.PicBox_Ueb_Datum.Location = New System.Drawing.Point(69, 15)
         Me.PicBox_Ueb_Datum.Name = "PicBox_Ueb_Datum"
         Me.PicBox_Ueb_Datum.Size = New System.Drawing.Size(100, 25)
         Me.PicBox_Ueb_Datum.TabIndex = 1
@@ -595,10 +595,10 @@ Partial Class FormKalenderV2
         'lbl_Status
         '
         Me.lbl_Status.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.lbl_Status.Location = New System.Drawing.Point(164, CM_PATIENT_AUFRUFEN)
+        Me.lbl_Status.Location = New System.Drawing.Point(164, 10)
         Me.lbl_Status.Name = "lbl_Status"
         Me.lbl_Status.Size = New System.Drawing.Size(45, 23)
-        Me.lbl_Status.TabIndex = CM_SEP_UNTEN
+        Me.lbl_Status.TabIndex = 11
         Me.lbl_Status.Text = "0"
         Me.lbl_Status.Visible = False
         '
@@ -607,17 +607,17 @@ Partial Class FormKalenderV2
         Me.picBox_onlineSyncInProgress_silent.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.picBox_onlineSyncInProgress_silent.BackColor = System.Drawing.Color.White
         Me.picBox_onlineSyncInProgress_silent.Image = CType(resources.GetObject("picBox_onlineSyncInProgress_silent.Image"), System.Drawing.Image)
-        Me.picBox_onlineSyncInProgress_silent.Location = New System.Drawing.Point(215, CM_EINSTELLUNGEN)
+        Me.picBox_onlineSyncInProgress_silent.Location = New System.Drawing.Point(215, 13)
         Me.picBox_onlineSyncInProgress_silent.Name = "picBox_onlineSyncInProgress_silent"
         Me.picBox_onlineSyncInProgress_silent.Size = New System.Drawing.Size(20, 20)
-        Me.picBox_onlineSyncInProgress_silent.TabIndex = CM_PATIENT_AUFRUFEN
+        Me.picBox_onlineSyncInProgress_silent.TabIndex = 10
         Me.picBox_onlineSyncInProgress_silent.TabStop = False
         '
         'picbox_onlineSyncInProgress
         '
         Me.picbox_onlineSyncInProgress.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.picbox_onlineSyncInProgress.Image = CType(resources.GetObject("picbox_onlineSyncInProgress.Image"), System.Drawing.Image)
-        Me.picbox_onlineSyncInProgress.Location = New System.Drawing.Point(215, CM_EINSTELLUNGEN)
+        Me.picbox_onlineSyncInProgress.Location = New System.Drawing.Point(215, 13)
         Me.picbox_onlineSyncInProgress.Name = "picbox_onlineSyncInProgress"
         Me.picbox_onlineSyncInProgress.Size = New System.Drawing.Size(20, 20)
         Me.picbox_onlineSyncInProgress.TabIndex = 9
@@ -652,7 +652,7 @@ Partial Class FormKalenderV2
         Me.pb_Trenner7.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.pb_Trenner7.Location = New System.Drawing.Point(186, 249)
         Me.pb_Trenner7.Name = "pb_Trenner7"
-        Me.pb_Trenner7.Size = New System.Drawing.Size(CM_PATIENT_AUFRUFEN, 17)
+        Me.pb_Trenner7.Size = New System.Drawing.Size(10, 17)
         Me.pb_Trenner7.TabIndex = 8
         Me.pb_Trenner7.TabStop = False
         '
@@ -661,7 +661,7 @@ Partial Class FormKalenderV2
         Me.pb_Trenner6.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.pb_Trenner6.Location = New System.Drawing.Point(170, 249)
         Me.pb_Trenner6.Name = "pb_Trenner6"
-        Me.pb_Trenner6.Size = New System.Drawing.Size(CM_PATIENT_AUFRUFEN, 17)
+        Me.pb_Trenner6.Size = New System.Drawing.Size(10, 17)
         Me.pb_Trenner6.TabIndex = 8
         Me.pb_Trenner6.TabStop = False
         '

@@ -483,8 +483,7 @@ Partial Public Class FormKalenderV2
                     Me.StartOnlineSync()
                 Else
                     picBox_onlineSyncInProgress_silent.BackColor = System.Drawing.Color.Red
-                    ' The last argument is CM_PATIENT_AUFRUFEN, which is 10.
-                    SolvaNex.FormTools.abrunden(picBox_onlineSyncInProgress_silent, 0, 0, picBox_onlineSyncInProgress_silent.Width, picBox_onlineSyncInProgress_silent.Height, CM_PATIENT_AUFRUFEN)
+                    SolvaNex.FormTools.abrunden(picBox_onlineSyncInProgress_silent, 0, 0, picBox_onlineSyncInProgress_silent.Width, picBox_onlineSyncInProgress_silent.Height, 10)
                 End If
         End Select
 

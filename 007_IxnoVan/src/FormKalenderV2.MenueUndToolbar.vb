@@ -41,7 +41,7 @@ Partial Public Class FormKalenderV2
 
     Private Sub ToolStripButton_14Tage_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton_14Tage.Click, btn_14.ButtonWurdeGeklickt
         FilterSetStandard()
-        AnzahlTageAnzeigen = CM_SEP_GANZUNTEN
+        AnzahlTageAnzeigen = 14
         MySettings.AnzahlTageAnzeigen = AnzahlTageAnzeigen
         SetMenueItemBold(sender)
 
@@ -97,7 +97,7 @@ Partial Public Class FormKalenderV2
     End Sub
 
     Private Sub MonateToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MonateToolStripMenuItem1.Click
-        StartPrintTerminzettel(CM_TERMIN_LOE)
+        StartPrintTerminzettel(12)
     End Sub
 
     Private Sub MonateToolStripMenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MonateToolStripMenuItem2.Click
@@ -417,8 +417,8 @@ Partial Public Class FormKalenderV2
         ' The first grid fills the upper half of the page.
         formGraphics.DrawImage(BMP_KalGrid(0), e.MarginBounds.X, e.MarginBounds.Y, w, y)
 
-        ' The second grid starts below the first, offset by its height plus CM_PATIENT_AUFRUFEN.
-        formGraphics.DrawImage(BMP_KalGrid(1), e.MarginBounds.X, e.MarginBounds.Y + y + CM_PATIENT_AUFRUFEN, w, y)
+        ' The second grid starts below the first, offset by its height plus 10.
+        formGraphics.DrawImage(BMP_KalGrid(1), e.MarginBounds.X, e.MarginBounds.Y + y + 10, w, y)
     End Sub
 
 
@@ -459,8 +459,8 @@ Partial Public Class FormKalenderV2
         ' added so the search window covers the calendar area right of the splitter.
         If Me.WindowState = FormWindowState.Maximized Then
             QSCH.x = SplitContainer1.SplitterDistance + 3
-            QSCH.y = Me.Location.Y + CM_PATIENT_AUFRUFEN
-            QSCH.w = Me.Width - QSCH.x - CM_WOCHENANZEIGE
+            QSCH.y = Me.Location.Y + 10
+            QSCH.w = Me.Width - QSCH.x - 15
             QSCH.h = Me.Height - 20
         Else
             QSCH.x = SplitContainer1.SplitterDistance + 3 + Me.Location.X

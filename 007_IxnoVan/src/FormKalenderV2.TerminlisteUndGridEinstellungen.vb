@@ -52,9 +52,9 @@ Partial Public Class FormKalenderV2
 
         Dim NotizContainer As contrNotizContainer = New contrNotizContainer
         NotizContainer.Location = New System.Drawing.Point(6, 30)
-        ' The note container is inset inside the overlay by CM_TERMIN_LOE (12) in width and 36 in
+        ' The note container is inset inside the overlay by 12 in width and 36 in
         ' height.
-        NotizContainer.Width = Me.Panel_bittewarten.Width - CM_TERMIN_LOE
+        NotizContainer.Width = Me.Panel_bittewarten.Width - 12
         NotizContainer.Height = Me.Panel_bittewarten.Height - 36
         NotizContainer.MyUser = MyUser
         NotizContainer.refresh(True, False)

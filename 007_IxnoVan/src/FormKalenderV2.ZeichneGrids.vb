@@ -59,8 +59,7 @@ Partial Public Class FormKalenderV2
                 Return Nothing
             Else
                 ListViewRessIsNothing = False
-                ' The date strip is 20 px high, and UeberschriftDatumZeichnen fills 15 px of it
-                ' (CM_WOCHENANZEIGE).
+                ' The date strip is 20 px high, and UeberschriftDatumZeichnen fills 15 px of it.
                 ' 32-bit bitmaps: Mono's libgdiplus shows 24-bit ones blank in a PictureBox.
                 Dim BMPCont As New Bitmap(BMP_Breite, BMP_Hoehe, System.Drawing.Imaging.PixelFormat.Format32bppRgb)
                 Dim grCont As Graphics = Graphics.FromImage(BMPCont)
@@ -398,7 +397,7 @@ Partial Public Class FormKalenderV2
                             SyncLock PicBox_Ueb_Datum
                                 PicBox_Ueb_Datum.Image = BMPContUD.Clone
                                 PicBox_Ueb_Datum.Height = BMPContUD.Height + 40
-                                PicBox_Ueb_Datum.Width = BMPContUD.Width + CM_PATIENT_AUFRUFEN
+                                PicBox_Ueb_Datum.Width = BMPContUD.Width + 10
                                 PicBox_Ueb_Datum.Location = New System.Drawing.Point(0, 0)
                             End SyncLock
 
@@ -510,7 +509,7 @@ Partial Public Class FormKalenderV2
     End Function
 
     ''' <summary>
-    ''' Fills a strip CM_WOCHENANZEIGE high, b wide from posx, and centres Txt in it. A gradient
+    ''' Fills a strip 15 px high, b wide from posx, and centres Txt in it. A gradient
     ''' with the same colour at both ends fills it with one solid colour.
     ''' </summary>
     Private Sub UeberschriftDatumZeichnen(ByVal Txt As String, ByVal grCont As Graphics, ByVal Farbe As Color, ByVal posx As Int32, ByVal b As Int32)
@@ -528,7 +527,7 @@ Partial Public Class FormKalenderV2
             .FormatFlags = StringFormatFlags.NoWrap Or StringFormatFlags.NoClip
             .Alignment = StringAlignment.Center
         End With
-        Dim LineHoch As Int32 = CM_WOCHENANZEIGE
+        Dim LineHoch As Int32 = 15
 
         Dim rectDatum As New RectangleF(posx, 0, b, LineHoch)
 
