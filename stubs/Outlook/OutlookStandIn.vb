@@ -1,6 +1,6 @@
 ' Stand-in for the Microsoft Outlook object library (Microsoft.Office.Interop.Outlook), with only the
 ' members that 007_IxnoVan's Outlook sync calls (Mod_Synchronisation.vb, FormSyncSettings.vb,
-' FormKalenderV2.17.vb). There is no Outlook here: the default calendar folder, its subfolders and
+' FormKalenderV2.MenueInteraktionenUndOnlineSync.vb). There is no Outlook here: the default calendar folder, its subfolders and
 ' their appointments live in the XML file <LocalApplicationData>\Outlook\Kalender.xml of the user's
 ' profile (on Mono ~/.local/share/Outlook/Kalender.xml). A sync saves items there and a later sync,
 ' in a new Application, reads them back. The file is created with an empty "Kalender" folder when
