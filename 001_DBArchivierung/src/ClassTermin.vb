@@ -360,7 +360,7 @@ Public Class ClassTermin
 		Do While temp.IndexOf(vbCrLf) >= 0
 
 			' erhalte die neue Zeile bis zum CrLf
-			tempStr(2) = CStr(temp.Substring(0, temp.IndexOf(vbCrLf)))
+			tempStr(2) = temp.Substring(0, temp.IndexOf(vbCrLf))
 
 			' hänge das gerade Bearbeite an die Liste an
 			tempList.Add(tempStr.Clone)
@@ -371,7 +371,7 @@ Public Class ClassTermin
 			' unchanged.
 			tempStr(1) = ""
             ' +2 skips the two characters of vbCrLf.
-            temp = CStr(temp.Substring(temp.IndexOf(vbCrLf) + 2))
+            temp = temp.Substring(temp.IndexOf(vbCrLf) + 2)
 
 			' Ressources-Teil löschen
 			tempStr(3) = ""

@@ -97,7 +97,7 @@ Public Class DBCheck
         For Each myXMLTable In myXMLTables
             ' Every table element needs a tablename attribute; without one, Value on Nothing
             ' throws.
-            tabName = CStr(myXMLTable.Attributes("tablename").Value)
+            tabName = myXMLTable.Attributes("tablename").Value
 
             If Me.existsTable(tabName) Then
                 'table exists: check for columns
@@ -113,7 +113,7 @@ Public Class DBCheck
 
                     'loop for each column
                     For Each myXMLColumn In myXMLColumns
-                        colName = CStr(myXMLColumn.Attributes("name").Value)
+                        colName = myXMLColumn.Attributes("name").Value
                         If Me.existsColumn(tabName, colName) Then
 
                             'column exists
@@ -349,7 +349,7 @@ Public Class DBCheck
             OleDbDatR = OleDbCom.ExecuteReader(CommandBehavior.Default)
 
             While OleDbDatR.Read()
-                realCount = CInt(OleDbDatR.GetInt32(0))
+                realCount = OleDbDatR.GetInt32(0)
             End While
 
             ' The reader must be closed before the same connection runs the next command.

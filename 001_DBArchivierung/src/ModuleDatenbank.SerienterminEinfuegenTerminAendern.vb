@@ -191,7 +191,7 @@ Module ModuleDatenbank
                 Throw New Exception("InsertTermin FEHLER DatumVON: " & CType(termin.getDatumVon, String) & "/" & CType(pruefTermin.getDatumVon, String))
             End If
             If termin.getText <> pruefTermin.getText Then
-                Throw New Exception("InsertTermin FEHLER Text: " & CType(termin.getText, String) & "/" & CType(pruefTermin.getText, String))
+                Throw New Exception("InsertTermin FEHLER Text: " & termin.getText & "/" & pruefTermin.getText)
             End If
             If termin.getFarbe <> pruefTermin.getFarbe Then
                 Throw New Exception("InsertTermin FEHLER Farbe: " & CType(termin.getFarbe, String) & "/" & CType(pruefTermin.getFarbe, String))
