@@ -83,16 +83,16 @@ Public Class FormStart
 
             'Mach die Reorg mit der JET.DLL
             Dim justEngine As JRO.JetEngine = New JRO.JetEngineClass
-            Dim strSourceCS As String
-            Dim strDestCs As String
+            Dim strDBCS As String
+            Dim strTempCS As String
 
-            strDestCs = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & DB_Pfad & "\ReorgTemp.mdb;"
-            strSourceCS = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & DB_Pfad & "\" & DB_Datei & ";"
+            strTempCS = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & DB_Pfad & "\ReorgTemp.mdb;"
+            strDBCS = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & DB_Pfad & "\" & DB_Datei & ";"
 
             ' CompactDatabase takes the source first and the target second. The renamed
             ' ReorgTemp.mdb is the source and the original name becomes the new compacted file.
             ' The target must not exist, which is why the original was moved away first.
-            justEngine.CompactDatabase(strDestCs, strSourceCS)
+            justEngine.CompactDatabase(strTempCS, strDBCS)
             ' The compacted database is in place again, so a later failure must not replace it
             ' with ReorgTemp.mdb.
             verschoben = False
