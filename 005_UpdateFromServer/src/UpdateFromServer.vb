@@ -127,9 +127,9 @@ Public Class UpdateFromServer
 
         ' The calendar starts once every row is done, even if some rows failed.
         If cbx_StartKalender.Checked Then
-            Dim strProgrammLocation As New Diagnostics.Process
-            strProgrammLocation.StartInfo.FileName = IO.Path.Combine(System.Windows.Forms.Application.StartupPath, "IxnoVan.exe")
-            strProgrammLocation.Start()
+            Dim processProg As New Diagnostics.Process
+            processProg.StartInfo.FileName = IO.Path.Combine(System.Windows.Forms.Application.StartupPath, "IxnoVan.exe")
+            processProg.Start()
             Me.Close()
         End If
     End Sub
