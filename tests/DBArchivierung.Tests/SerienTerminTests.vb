@@ -5,7 +5,7 @@ Imports Xunit
 
 ''' <summary>
 ''' Which days a series appointment falls on (achherrje), as the archive run loads series with it.
-''' ClassTermin compares days through "dd.MM.yyyy" strings, so the program's German culture is set.
+''' The tests run under the German culture the program is used in.
 ''' </summary>
 Public Class SerienTerminTests
     Implements IDisposable
