@@ -126,7 +126,7 @@ Module ModuleDBErzeugen
         DBSwitchToArchiv()
         'Übernehmen der neuen Termine
         For i As Integer = 0 To Termine.Count - 1
-            curTermin = CType(Termine(i), ClassTermin)
+            curTermin = Termine(i)
             neueID = curTermin.getID
             ' The ID is cleared for the archive insert and restored afterwards, so the later
             ' delete in the source uses the original ID.
@@ -142,7 +142,7 @@ Module ModuleDBErzeugen
 
         'Löschen der alten Termine
         For i As Integer = Termine.Count - 1 To 0 Step -1
-            curTermin = CType(Termine(i), ClassTermin)
+            curTermin = Termine(i)
             ' Appointments ending after datumBis are archived but kept in the source and only
             ' logged. With datumBis on the 31st and an end on the 2nd of the next month, DateDiff
             ' is -2. Log needs StartLog to have succeeded.
