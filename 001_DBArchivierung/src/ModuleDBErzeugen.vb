@@ -115,7 +115,7 @@ Module ModuleDBErzeugen
     ''' <remarks>Darf nur aufgerufen werden, wenn alle Termine im Bereich abgeschlossen sind</remarks>
     Public Function DBUebernehmeTermine(ByVal datumVon As Date, ByVal datumBis As Date) As Boolean
         Dim Termine As ClassTerminCollection
-        Dim neueID As Int32
+        Dim alteID As Int32
 
         Dim curTermin As ClassTermin
 
@@ -127,7 +127,7 @@ Module ModuleDBErzeugen
         'Übernehmen der neuen Termine
         For i As Integer = 0 To Termine.Count - 1
             curTermin = Termine(i)
-            neueID = curTermin.getID
+            alteID = curTermin.getID
             ' The ID is cleared for the archive insert and restored afterwards, so the later
             ' delete in the source uses the original ID.
             curTermin.setID(0)
@@ -135,7 +135,7 @@ Module ModuleDBErzeugen
                 ' A failed insert returns before anything has been deleted from the source.
                 Return False
             End If
-            curTermin.setID(neueID)
+            curTermin.setID(alteID)
         Next
 
         DBSwitchToSource()
