@@ -37,7 +37,7 @@ Module ModuleDBErzeugen
         ' DBARCHIV1000.mdb.
         While System.IO.File.Exists(pfad)
             nr = nr + 1
-            pfad = gibDatenbankpfad() & "ARCHIV\" & ARCHIVNAME & Format(nr, "000") & DBENDUNG
+            pfad = gibDatenbankpfad() & ARCHIVPFAD & ARCHIVNAME & Format(nr, "000") & DBENDUNG
         End While
 
 
