@@ -145,7 +145,7 @@ Module ModuleDBErzeugen
             curTermin = Termine(i)
             ' Appointments ending after datumBis are archived but kept in the source and only
             ' logged. With datumBis on the 31st and an end on the 2nd of the next month, DateDiff
-            ' is -2. Log needs StartLog to have succeeded.
+            ' is -2.
             If DateDiff(DateInterval.Day, curTermin.getDatumBis.Date, datumBis) < 0 Then
                 Log("Überlappender Termin: " & curTermin.getEintragListeKurz)
             Else
