@@ -35,8 +35,8 @@ Partial Module ModuleDatenbank
 
         'Nachdem die Termine gelöscht wurden Ressource löschen und RessourcenZuordnung löschen
 
-        Dim deleteTerminRessourcenCommand As System.Data.IDbCommand
-        Dim deleteSecondaryPrimaryCommand As System.Data.IDbCommand
+        Dim checkTerminAnzahlCommand As System.Data.IDbCommand
+        Dim deleteTerminRessourceCommand As System.Data.IDbCommand
 
         Dim itTerminID As System.Collections.ArrayList = New ArrayList()
         Dim terminPrimaryIDs As System.Collections.ArrayList = New ArrayList()
@@ -47,7 +47,7 @@ Partial Module ModuleDatenbank
         Dim sqlGetTermin As String
         Dim sqlGetPrimary As String
         Dim sqlCheckTerminAnzahl As String
-        Dim sqlDeleteTermin As String
+        Dim sqlDeleteTerminRessource As String
         Dim sqlDeleteRessource As String
         Dim sqlDeleteGruppe As String
         Dim sqlDeleteSecondaryPrimary As String
@@ -70,7 +70,7 @@ Partial Module ModuleDatenbank
         sqlGetPrimary = "SELECT * FROM Tbl_TerminePrimaryRessourcen WHERE ressource_id = " & resID
 
         sqlCheckTerminAnzahl = "SELECT count(*) FROM Tbl_TermineRessourcen WHERE termin_id = @p_t_id"
-        sqlDeleteTermin = "DELETE FROM Tbl_TermineRessourcen WHERE ressource_id = @p_r_id AND termin_id = @p_t_id"
+        sqlDeleteTerminRessource = "DELETE FROM Tbl_TermineRessourcen WHERE ressource_id = @p_r_id AND termin_id = @p_t_id"
         sqlDeleteRessource = "DELETE FROM Tbl_Ressourcen WHERE ressource_id = " & resID
         sqlDeleteGruppe = "DELETE FROM Tbl_GruppenRessourcen WHERE ressource_id = " & resID
         sqlDeleteSecondaryPrimary = "DELETE FROM Tbl_SecondaryPrimaryRessourcen WHERE secondary_id = " & resID
@@ -84,29 +84,29 @@ Partial Module ModuleDatenbank
                 Case DBTYP_MYSQL
                     command = New MySql.Data.MySqlClient.MySqlCommand()
                     command.Connection = globaleConnection
-                    ' This command runs the count query sqlCheckTerminAnzahl, not a delete; its
-                    ' only parameter takes the appointment ID.
-                    deleteTerminRessourcenCommand = New MySql.Data.MySqlClient.MySqlCommand(sqlCheckTerminAnzahl)
-                    deleteTerminRessourcenCommand.Connection = globaleConnection
-                    deleteTerminRessourcenCommand.Parameters.Add(New MySql.Data.MySqlClient.MySqlParameter("@p_t_id", MySql.Data.MySqlClient.MySqlDbType.Int32))
-                    ' This command runs sqlDeleteTermin, which removes one resource-appointment
-                    ' link. Parameter 0 takes the resource ID and parameter 1 the appointment ID,
-                    ' in placeholder order.
-                    deleteSecondaryPrimaryCommand = New MySql.Data.MySqlClient.MySqlCommand(sqlDeleteTermin)
-                    deleteSecondaryPrimaryCommand.Connection = globaleConnection
-                    deleteSecondaryPrimaryCommand.Parameters.Add(New MySql.Data.MySqlClient.MySqlParameter("@p_r_id", MySql.Data.MySqlClient.MySqlDbType.Int32))
-                    deleteSecondaryPrimaryCommand.Parameters.Add(New MySql.Data.MySqlClient.MySqlParameter("@p_t_id", MySql.Data.MySqlClient.MySqlDbType.Int32))
+                    ' This command runs the count query sqlCheckTerminAnzahl; its only parameter
+                    ' takes the appointment ID.
+                    checkTerminAnzahlCommand = New MySql.Data.MySqlClient.MySqlCommand(sqlCheckTerminAnzahl)
+                    checkTerminAnzahlCommand.Connection = globaleConnection
+                    checkTerminAnzahlCommand.Parameters.Add(New MySql.Data.MySqlClient.MySqlParameter("@p_t_id", MySql.Data.MySqlClient.MySqlDbType.Int32))
+                    ' This command runs sqlDeleteTerminRessource, which removes one
+                    ' resource-appointment link. Parameter 0 takes the resource ID and parameter 1 the
+                    ' appointment ID, in placeholder order.
+                    deleteTerminRessourceCommand = New MySql.Data.MySqlClient.MySqlCommand(sqlDeleteTerminRessource)
+                    deleteTerminRessourceCommand.Connection = globaleConnection
+                    deleteTerminRessourceCommand.Parameters.Add(New MySql.Data.MySqlClient.MySqlParameter("@p_r_id", MySql.Data.MySqlClient.MySqlDbType.Int32))
+                    deleteTerminRessourceCommand.Parameters.Add(New MySql.Data.MySqlClient.MySqlParameter("@p_t_id", MySql.Data.MySqlClient.MySqlDbType.Int32))
 
                 Case DBTYP_OLEDB
                     command = New OleDbCommand()
                     command.Connection = globaleConnection
-                    deleteTerminRessourcenCommand = New OleDbCommand(sqlCheckTerminAnzahl)
-                    deleteTerminRessourcenCommand.Connection = globaleConnection
-                    deleteTerminRessourcenCommand.Parameters.Add(New OleDbParameter("@p_t_id", OleDbType.Integer))
-                    deleteSecondaryPrimaryCommand = New OleDbCommand(sqlDeleteTermin)
-                    deleteSecondaryPrimaryCommand.Connection = globaleConnection
-                    deleteSecondaryPrimaryCommand.Parameters.Add(New OleDbParameter("@p_r_id", OleDbType.Integer))
-                    deleteSecondaryPrimaryCommand.Parameters.Add(New OleDbParameter("@p_t_id", OleDbType.Integer))
+                    checkTerminAnzahlCommand = New OleDbCommand(sqlCheckTerminAnzahl)
+                    checkTerminAnzahlCommand.Connection = globaleConnection
+                    checkTerminAnzahlCommand.Parameters.Add(New OleDbParameter("@p_t_id", OleDbType.Integer))
+                    deleteTerminRessourceCommand = New OleDbCommand(sqlDeleteTerminRessource)
+                    deleteTerminRessourceCommand.Connection = globaleConnection
+                    deleteTerminRessourceCommand.Parameters.Add(New OleDbParameter("@p_r_id", OleDbType.Integer))
+                    deleteTerminRessourceCommand.Parameters.Add(New OleDbParameter("@p_t_id", OleDbType.Integer))
             End Select
 
             'Termine als SecondaryRessource eingebunden checken
@@ -187,9 +187,9 @@ Partial Module ModuleDatenbank
                     For i = 0 To itTerminID.Count - 1
                         terminID = itTerminID(i)
 
-                        deleteTerminRessourcenCommand.Parameters(0).Value = terminID
+                        checkTerminAnzahlCommand.Parameters(0).Value = terminID
 
-                        reader = deleteTerminRessourcenCommand.ExecuteReader(CommandBehavior.Default)
+                        reader = checkTerminAnzahlCommand.ExecuteReader(CommandBehavior.Default)
                         While reader.Read()
                             terminRessourcen = reader.GetInt32(0)
                         End While
@@ -201,10 +201,10 @@ Partial Module ModuleDatenbank
                         ' one is this resource, so the whole appointment is deleted.
                         If terminRessourcen > 1 Then
                             'Ressource auf dem Termin zugeordnet die gelöscht werden soll löschen
-                            deleteSecondaryPrimaryCommand.Parameters(0).Value = resID
-                            deleteSecondaryPrimaryCommand.Parameters(1).Value = terminID
+                            deleteTerminRessourceCommand.Parameters(0).Value = resID
+                            deleteTerminRessourceCommand.Parameters(1).Value = terminID
 
-                            deleteSecondaryPrimaryCommand.ExecuteNonQuery()
+                            deleteTerminRessourceCommand.ExecuteNonQuery()
                         ElseIf terminRessourcen = 1 Then
                             ' Termin löschen
                             If DBDeleteTermin(terminID) = False Then
