@@ -418,9 +418,9 @@ Public Class ClassTermin
     ''' </summary>
     Overridable Function isAfter(ByVal Referenztermin As ClassTermin, ByVal Referenzdatum As Date) As Boolean
         If Referenztermin.istSerie Then
-            If CType(Referenztermin, ClassSerienTermin).achherrje(Me.getDatumVon.Date) Then
+            If CType(Referenztermin, ClassSerienTermin).findetStattAm(Me.getDatumVon.Date) Then
                 ' TimeValue of the string drops the date, so only clock times are compared. A
-                ' start of 09:30 is after a series end of 09:00 on any day achherrje accepts.
+                ' start of 09:30 is after a series end of 09:00 on any day findetStattAm accepts.
                 If DateDiff(DateInterval.Minute, TimeValue(CStr(Referenztermin.getDatumBis)), TimeValue(CStr(Me.getDatumVon))) >= 0 Then Return True
                 Return False
             End If
@@ -432,7 +432,7 @@ Public Class ClassTermin
 
     Overridable Function isBefore(ByVal Referenztermin As ClassTermin, ByVal Referenzdatum As Date) As Boolean
         If Referenztermin.istSerie Then
-            If CType(Referenztermin, ClassSerienTermin).achherrje(Me.getDatumBis.Date) Then
+            If CType(Referenztermin, ClassSerienTermin).findetStattAm(Me.getDatumBis.Date) Then
                 ' Mirror of isAfter: the end of this must not be later than the reference start's
                 ' clock time.
                 If DateDiff(DateInterval.Minute, TimeValue(CStr(Me.getDatumBis)), TimeValue(CStr(Referenztermin.getDatumVon))) >= 0 Then Return True
@@ -451,7 +451,7 @@ Public Class ClassTermin
     Overridable Function isOverlapping(ByVal Referenztermin As ClassTermin, ByVal Referenzdatum As Date) As Boolean
         If isAfter(Referenztermin, Referenzdatum) Then Return False
         If isBefore(Referenztermin, Referenzdatum) Then Return False
-        If Referenztermin.istSerie AndAlso Not CType(Referenztermin, ClassSerienTermin).achherrje(Me.getDatumVon.Date) AndAlso Not CType(Referenztermin, ClassSerienTermin).achherrje(Me.getDatumBis.Date) Then Return False
+        If Referenztermin.istSerie AndAlso Not CType(Referenztermin, ClassSerienTermin).findetStattAm(Me.getDatumVon.Date) AndAlso Not CType(Referenztermin, ClassSerienTermin).findetStattAm(Me.getDatumBis.Date) Then Return False
         Return True
     End Function
 

@@ -216,7 +216,7 @@ Public Class ClassSerienTermin
     ''' Decides whether the series has an occurrence on the day of zeitpunkt; the base class check
     ''' must pass first, and an unknown pattern value gives False.
     ''' </summary>
-    Public Function achherrje(ByVal zeitpunkt As Date) As Boolean
+    Public Function findetStattAm(ByVal zeitpunkt As Date) As Boolean
         If Not MyBase.isValidAt(zeitpunkt) Then
             Return False
         End If
@@ -590,7 +590,7 @@ Public Class ClassSerienTermin
                 Return False
             End If
         Else
-            If achherrje(Referenztermin.getDatumBis().Date) Then
+            If findetStattAm(Referenztermin.getDatumBis().Date) Then
                 If DateDiff(DateInterval.Minute, TimeValue(Referenztermin.getDatumBis()), TimeValue(getDatumVon())) >= 0 Then
                     Return True
                 Else
@@ -610,7 +610,7 @@ Public Class ClassSerienTermin
                 Return False
             End If
         Else
-            If achherrje(Referenztermin.getDatumVon().Date) Then
+            If findetStattAm(Referenztermin.getDatumVon().Date) Then
                 If DateDiff(DateInterval.Minute, TimeValue(getDatumBis()), TimeValue(Referenztermin.getDatumVon())) >= 0 Then
                     Return True
                 Else
@@ -627,7 +627,7 @@ Public Class ClassSerienTermin
     ''' reference on days this series does not occur on never overlaps.
     ''' </summary>
     Public Overrides Function isOverlapping(ByVal Referenztermin As ClassTermin, ByVal Referenzdatum As Date) As Boolean
-        If Not Referenztermin.istSerie() AndAlso Not achherrje(Referenztermin.getDatumVon().Date) AndAlso Not achherrje(Referenztermin.getDatumBis().Date) Then
+        If Not Referenztermin.istSerie() AndAlso Not findetStattAm(Referenztermin.getDatumVon().Date) AndAlso Not findetStattAm(Referenztermin.getDatumBis().Date) Then
             Return False
         End If
 

@@ -718,8 +718,8 @@ Public Class ClassTermin
         ' (end 10:00, start 10:00) count as after, so back-to-back appointments do not overlap.
         If Referenztermin.istSerie Then
             ' For a series, only the time of day of its end is compared with this start, and only
-            ' if achherrje accepts this appointment's date. Otherwise the result is False.
-            If CType(Referenztermin, ClassSerienTermin).achherrje(Me.getDatumVon.Date) Then
+            ' if findetStattAm accepts this appointment's date. Otherwise the result is False.
+            If CType(Referenztermin, ClassSerienTermin).findetStattAm(Me.getDatumVon.Date) Then
                 If DateDiff(DateInterval.Minute, TimeValue(CStr(Referenztermin.getDatumBis)), TimeValue(CStr(Me.getDatumVon)), vbSunday, vbFirstJan1) >= 0 Then
                     isAfter = True
                 Else
@@ -745,7 +745,7 @@ Public Class ClassTermin
     Public Overridable Function isBefore(ByVal Referenztermin As ClassTermin, ByVal Referenzdatum As Date) As Boolean
         If Referenztermin.istSerie Then
 
-            If CType(Referenztermin, ClassSerienTermin).achherrje(Me.getDatumBis.Date) Then
+            If CType(Referenztermin, ClassSerienTermin).findetStattAm(Me.getDatumBis.Date) Then
                 If DateDiff(DateInterval.Minute, TimeValue(CStr(Me.getDatumBis)), TimeValue(CStr(Referenztermin.getDatumVon)), vbSunday, vbFirstJan1) >= 0L Then
                     isBefore = True
                 Else
@@ -771,7 +771,7 @@ Public Class ClassTermin
     Public Overridable Function isOverlapping(ByVal Referenztermin As ClassTermin, ByVal Referenzdatum As Date) As Boolean
         If Me.isAfter(Referenztermin, Referenzdatum) Then Return False
         If Me.isBefore(Referenztermin, Referenzdatum) Then Return False
-        If Referenztermin.istSerie AndAlso Not CType(Referenztermin, ClassSerienTermin).achherrje(Me.getDatumVon.Date) AndAlso Not CType(Referenztermin, ClassSerienTermin).achherrje(Me.getDatumBis.Date) Then Return False
+        If Referenztermin.istSerie AndAlso Not CType(Referenztermin, ClassSerienTermin).findetStattAm(Me.getDatumVon.Date) AndAlso Not CType(Referenztermin, ClassSerienTermin).findetStattAm(Me.getDatumBis.Date) Then Return False
 
         Return True
     End Function
@@ -878,14 +878,14 @@ Public Class ClassTerminComparer
 
 
         Dim dif As Double
-        ' A series is compared by time of day only, through TimeValue. If achherrje rejects the
+        ' A series is compared by time of day only, through TimeValue. If findetStattAm rejects the
         ' single appointment's start, dif is set to -1 or 1 so that the single appointment sorts
         ' before the series.
         If Bild1.istSerie Then
             If Bild2.istSerie Then
                 dif = DateDiff(DateInterval.Minute, TimeValue(CStr(Bild1.getDatumVon)), TimeValue(CStr(Bild2.getDatumVon)), vbSunday, vbFirstJan1)
             Else
-                If CType(Bild1, ClassSerienTermin).achherrje(Bild2.getDatumVon) Then
+                If CType(Bild1, ClassSerienTermin).findetStattAm(Bild2.getDatumVon) Then
                     dif = DateDiff(DateInterval.Minute, TimeValue(CStr(Bild1.getDatumVon)), TimeValue(CStr(Bild2.getDatumVon)), vbSunday, vbFirstJan1)
                 Else
                     dif = -1
@@ -895,7 +895,7 @@ Public Class ClassTerminComparer
 
         Else
             If Bild2.istSerie Then
-                If CType(Bild2, ClassSerienTermin).achherrje(Bild1.getDatumVon) Then
+                If CType(Bild2, ClassSerienTermin).findetStattAm(Bild1.getDatumVon) Then
                     dif = DateDiff(DateInterval.Minute, TimeValue(CStr(Bild1.getDatumVon)), TimeValue(CStr(Bild2.getDatumVon)), vbSunday, vbFirstJan1)
                 Else
                     dif = 1

@@ -433,7 +433,7 @@ Partial Public Class FormKalenderV2
                                 If Termin.GetType Is SerienTermin.GetType Then
                                     SerienTermin = CType(Termin, ClassSerienTermin)
                                     'Prüfe achh rje anzeigen
-                                    If SerienTermin.achherrje(TmpTermin.Datum) Then
+                                    If SerienTermin.findetStattAm(TmpTermin.Datum) Then
                                         ' An occurrence on the grid date is moved to that date and
                                         ' keeps its time of day. A series at 9:00–9:30 shown on
                                         ' grid date D becomes D 9:00–D 9:30. The appointment

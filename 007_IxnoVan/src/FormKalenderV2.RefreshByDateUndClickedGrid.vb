@@ -76,9 +76,9 @@ Partial Public Class FormKalenderV2
                                     'termin auf zwängen / einschränken
                                     If termin2.GetType Is _StPR.GetType Then
                                         _StPR = CType(termin2, ClassSerienTermin)
-                                        ' Series entries for which achherrje returns False are
+                                        ' Series entries for which findetStattAm returns False are
                                         ' left out of this day.
-                                        If _StPR.achherrje(_TerminGrid.Datum) Then
+                                        If _StPR.findetStattAm(_TerminGrid.Datum) Then
 
                                             'so stellen da der neue termin der gleiche von..bis ist
                                             termin2.setDatumVon(New Date(_TerminGrid.Datum.Year, _TerminGrid.Datum.Month, _TerminGrid.Datum.Day, termin2.getDatumVon.Hour, termin2.getDatumVon.Minute, termin2.getDatumVon.Second))
@@ -203,7 +203,7 @@ Partial Public Class FormKalenderV2
                     'termin auf zwängen / einschränken
                     If termin2.GetType Is _StPR.GetType Then
                         _StPR = CType(termin2, ClassSerienTermin)
-                        If _StPR.achherrje(_TerminGrid.Datum) Then
+                        If _StPR.findetStattAm(_TerminGrid.Datum) Then
 
                             'so stellen da der neue termin der gleiche von..bis ist
                             termin2.setDatumVon(New Date(_TerminGrid.Datum.Year, _TerminGrid.Datum.Month, _TerminGrid.Datum.Day, termin2.getDatumVon.Hour, termin2.getDatumVon.Minute, termin2.getDatumVon.Second))
@@ -312,7 +312,7 @@ Partial Public Class FormKalenderV2
                     'termin auf zwängen / einschränken
                     If termin2.GetType Is _StPR.GetType Then
                         _StPR = CType(termin2, ClassSerienTermin)
-                        If _StPR.achherrje(_TerminGrid.Datum) Then
+                        If _StPR.findetStattAm(_TerminGrid.Datum) Then
 
                             'so stellen da der neue termin der gleiche von..bis ist
                             termin2.setDatumVon(New Date(_TerminGrid.Datum.Year, _TerminGrid.Datum.Month, _TerminGrid.Datum.Day, termin2.getDatumVon.Hour, termin2.getDatumVon.Minute, termin2.getDatumVon.Second))

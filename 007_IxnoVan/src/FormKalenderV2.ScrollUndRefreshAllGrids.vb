@@ -285,12 +285,12 @@ Partial Public Class FormKalenderV2
                                                                     Dim st As New ClassSerienTermin
                                                                     For Each x As ClassTermin In termine
                                                                         ' Is compares exact runtime types, so only objects
-                                                                        ' of exactly ClassSerienTermin go through achherrje;
+                                                                        ' of exactly ClassSerienTermin go through findetStattAm;
                                                                         ' a subclass of it is added unchanged like a single
                                                                         ' appointment.
                                                                         If x.GetType Is st.GetType Then
                                                                             st = x
-                                                                            If st.achherrje(tmp.Datum) Then
+                                                                            If st.findetStattAm(tmp.Datum) Then
                                                                                 'diesen Termin anzeigen , auf den Tag beziehen
                                                                                 x.setDatumVon(New DateTime(tmp.Datum.Year, tmp.Datum.Month, tmp.Datum.Day, x.getDatumVon.Hour, x.getDatumVon.Minute, x.getDatumVon.Second))
                                                                                 x.setDatumBis(New DateTime(tmp.Datum.Year, tmp.Datum.Month, tmp.Datum.Day, x.getDatumBis.Hour, x.getDatumBis.Minute, x.getDatumBis.Second))
@@ -428,7 +428,7 @@ Partial Public Class FormKalenderV2
                                     For Each x As ClassTermin In termine
                                         If x.GetType Is st.GetType Then
                                             st = x
-                                            If st.achherrje(tmp.Datum) Then
+                                            If st.findetStattAm(tmp.Datum) Then
                                                 'diesen Termin anzeigen , auf den Tag beziehen
                                                 x.setDatumVon(New DateTime(tmp.Datum.Year, tmp.Datum.Month, tmp.Datum.Day, x.getDatumVon.Hour, x.getDatumVon.Minute, x.getDatumVon.Second))
                                                 x.setDatumBis(New DateTime(tmp.Datum.Year, tmp.Datum.Month, tmp.Datum.Day, x.getDatumBis.Hour, x.getDatumBis.Minute, x.getDatumBis.Second))

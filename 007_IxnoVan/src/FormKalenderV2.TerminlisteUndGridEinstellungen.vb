@@ -530,10 +530,10 @@ Partial Public Class FormKalenderV2
 
                     If checkbox.Checked Then
                         If termin.isVorhanden(getRessourceZuName(checkbox.Text)) Then
-                            ' A series appointment is kept only if achherrje holds for
+                            ' A series appointment is kept only if findetStattAm holds for
                             ' aktuellerTag.
                             If termin.istSerie Then     'Test ob termin die aktuelle Serie enthält
-                                If CType(termin, ClassSerienTermin).achherrje(aktuellerTag) Then
+                                If CType(termin, ClassSerienTermin).findetStattAm(aktuellerTag) Then
                                     tmpListTermine.Add(termin)
                                 End If
                             Else

@@ -193,12 +193,12 @@ Partial Public Class FormKalenderV2
                                 For Each Termin As ClassTermin In TerminColl
                                     ' The match is on the exact type, so only objects whose
                                     ' runtime type is ClassSerienTermin count as series. A series
-                                    ' appears only when achherrje is True for the shown day. Its
+                                    ' appears only when findetStattAm is True for the shown day. Its
                                     ' start and end keep their clock time, seconds included, but
                                     ' move to that day.
                                     If Termin.GetType Is SerieTerm.GetType Then
                                         SerieTerm = CType(Termin, ClassSerienTermin)
-                                        If SerieTerm.achherrje(StartDatum.AddDays(Days - 1)) = True Then
+                                        If SerieTerm.findetStattAm(StartDatum.AddDays(Days - 1)) = True Then
                                             Termin.setDatumVon(New DateTime(StartDatum.AddDays(Days - 1).Year, _
                                                                             StartDatum.AddDays(Days - 1).Month, _
                                                                             StartDatum.AddDays(Days - 1).Day, _
@@ -310,7 +310,7 @@ Partial Public Class FormKalenderV2
 
                                         If Termin.GetType Is TerminTemp.GetType Then
                                             TerminTemp = CType(Termin, ClassSerienTermin)
-                                            If TerminTemp.achherrje(StartDatum.AddDays(Days - 1)) = True Then
+                                            If TerminTemp.findetStattAm(StartDatum.AddDays(Days - 1)) = True Then
 
                                                 Termin.setDatumVon(New DateTime(StartDatum.AddDays(Days - 1).Year, _
                                                                                 StartDatum.AddDays(Days - 1).Month, _

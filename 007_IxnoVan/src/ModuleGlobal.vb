@@ -396,7 +396,7 @@ Module ModuleGlobal
         For Each t As ClassTermin In Termine
             If t.getID <> Termin.getID And hatRessource(t, RessID) And t.getDatumVon.Hour = Zeitpunkt.Hour Then
                 If t.istSerie Then
-                    If CType(t, ClassSerienTermin).achherrje(Zeitpunkt.Date) Then Anzahl += 1
+                    If CType(t, ClassSerienTermin).findetStattAm(Zeitpunkt.Date) Then Anzahl += 1
                 ElseIf t.getDatumVon.Date = Zeitpunkt.Date Then
                     Anzahl += 1
                 End If

@@ -291,8 +291,8 @@ Module ModuleTermine
         For i = 0 To myList.Count - 1
             Dim TempTermin As ClassTermin = myList.Item(i)
             If TempTermin.istSerie Then
-                ' A series entry only blocks on days achherrje accepts for the candidate's date.
-                If DirectCast(TempTermin, ClassSerienTermin).achherrje(neuerTermin.getDatumVon.Date) Then
+                ' A series entry only blocks on days findetStattAm accepts for the candidate's date.
+                If DirectCast(TempTermin, ClassSerienTermin).findetStattAm(neuerTermin.getDatumVon.Date) Then
                     If neuerTermin.isOverlapping(TempTermin, neuerTermin.getDatumVon.Date) Then
                         neuerTermin.setDatumVon(TempTermin.getDatumBis)
                         neuerTermin.setDatumBis(DateAdd(DateInterval.Minute, aktResIntervall, neuerTermin.getDatumVon))

@@ -351,11 +351,11 @@ Partial Public Class contrTerminGrid
             ' series. st1 serves first as a type sample and is then overwritten.
             If termin.GetType Is st1.GetType Then
                 st1 = CType(termin, ClassSerienTermin)
-                ' A series is shown only when achherrje accepts the displayed day. Its start and
+                ' A series is shown only when findetStattAm accepts the displayed day. Its start and
                 ' end are then moved onto that day, keeping the time of day: 08:15–08:45 on its
                 ' first date is shown as 08:15–08:45 on StartDatum. This changes the objects in
                 ' AlleTermine.
-                If st1.achherrje(StartDatum) Then
+                If st1.findetStattAm(StartDatum) Then
                     termin.setDatumVon(New DateTime(StartDatum.Year, StartDatum.Month, StartDatum.Day, termin.getDatumVon.Hour, termin.getDatumVon.Minute, termin.getDatumVon.Second))
                     termin.setDatumBis(New DateTime(StartDatum.Year, StartDatum.Month, StartDatum.Day, termin.getDatumBis.Hour, termin.getDatumBis.Minute, termin.getDatumBis.Second))
                     TcAllowedList.Add(termin)

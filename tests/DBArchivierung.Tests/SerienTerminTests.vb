@@ -4,7 +4,7 @@ Imports DBArchivierung
 Imports Xunit
 
 ''' <summary>
-''' Which days a series appointment falls on (achherrje), as the archive run loads series with it.
+''' Which days a series appointment falls on (findetStattAm), as the archive run loads series with it.
 ''' The tests run under the German culture the program is used in.
 ''' </summary>
 Public Class SerienTerminTests
@@ -31,9 +31,9 @@ Public Class SerienTerminTests
         st.setEnde(ClassSerienTermin.endewerte.anzahl)
         st.setAnzahl(3)
 
-        Assert.True(st.achherrje(#3/6/2026#))
-        Assert.False(st.achherrje(#3/3/2026#))
-        Assert.False(st.achherrje(#3/8/2026#))
+        Assert.True(st.findetStattAm(#3/6/2026#))
+        Assert.False(st.findetStattAm(#3/3/2026#))
+        Assert.False(st.findetStattAm(#3/8/2026#))
     End Sub
 
     <Fact>
@@ -43,10 +43,10 @@ Public Class SerienTerminTests
         st.setzeMontag()
         st.setzeDonnerstag()
 
-        Assert.True(st.achherrje(#3/5/2026#))
-        Assert.False(st.achherrje(#3/9/2026#))
-        Assert.False(st.achherrje(#3/12/2026#))
-        Assert.True(st.achherrje(#3/16/2026#))
+        Assert.True(st.findetStattAm(#3/5/2026#))
+        Assert.False(st.findetStattAm(#3/9/2026#))
+        Assert.False(st.findetStattAm(#3/12/2026#))
+        Assert.True(st.findetStattAm(#3/16/2026#))
     End Sub
 
     <Fact>
@@ -54,9 +54,9 @@ Public Class SerienTerminTests
         Dim st = Serie(#1/20/2026#, ClassSerienTermin.musterwerte.monatlich, 2)
         st.setTagDesMonats(15)
 
-        Assert.True(st.achherrje(#2/15/2026#))
-        Assert.False(st.achherrje(#3/15/2026#))
-        Assert.True(st.achherrje(#4/15/2026#))
+        Assert.True(st.findetStattAm(#2/15/2026#))
+        Assert.False(st.findetStattAm(#3/15/2026#))
+        Assert.True(st.findetStattAm(#4/15/2026#))
     End Sub
 
     <Fact>
@@ -67,9 +67,9 @@ Public Class SerienTerminTests
         st.setEnde(ClassSerienTermin.endewerte.anzahl)
         st.setAnzahl(1)
 
-        Assert.True(st.achherrje(#3/10/2027#))
-        Assert.False(st.achherrje(#4/10/2027#))
-        Assert.False(st.achherrje(#3/10/2028#))
+        Assert.True(st.findetStattAm(#3/10/2027#))
+        Assert.False(st.findetStattAm(#4/10/2027#))
+        Assert.False(st.findetStattAm(#3/10/2028#))
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose

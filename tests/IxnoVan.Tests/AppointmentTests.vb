@@ -176,8 +176,8 @@ Public Class AppointmentTests
         ' The grid draws a series in the colour of its resource, so it needs its resources.
         Assert.Equal(1, geladen.countRessourcen)
         Assert.True(geladen.isPrimary)
-        Assert.True(geladen.achherrje(dienstag))
-        Assert.False(geladen.achherrje(dienstag.AddDays(1)))
+        Assert.True(geladen.findetStattAm(dienstag))
+        Assert.False(geladen.findetStattAm(dienstag.AddDays(1)))
     End Sub
 
     ' A series saved before the patient columns were added has NULL there (pat_nr_ais, pat_name_text,
@@ -201,10 +201,10 @@ Public Class AppointmentTests
     Public Sub Serienende_NachAnzahlUndNachDatum()
         Dim woechentlich As ClassSerienTermin = Serie()
         For Each tag As Integer In {14, 15, 21, 22}
-            Assert.True(woechentlich.achherrje(New Date(2026, 12, tag)), "Dezember " & tag)
+            Assert.True(woechentlich.findetStattAm(New Date(2026, 12, tag)), "Dezember " & tag)
         Next
-        Assert.False(woechentlich.achherrje(New Date(2026, 12, 16)))
-        Assert.False(woechentlich.achherrje(New Date(2026, 12, 28)))
+        Assert.False(woechentlich.findetStattAm(New Date(2026, 12, 16)))
+        Assert.False(woechentlich.findetStattAm(New Date(2026, 12, 28)))
 
         Dim taeglich As New ClassSerienTermin
         taeglich.setDatumVon(New Date(2026, 12, 16, 15, 0, 0))
@@ -212,9 +212,9 @@ Public Class AppointmentTests
         taeglich.setMuster(ClassSerienTermin.musterwerte.taeglich)
         taeglich.setSchrittweite(1)
         taeglich.setEnde(ClassSerienTermin.endewerte.datum)
-        Assert.False(taeglich.achherrje(New Date(2026, 12, 15)))
-        Assert.True(taeglich.achherrje(New Date(2026, 12, 18)))
-        Assert.False(taeglich.achherrje(New Date(2026, 12, 19)))
+        Assert.False(taeglich.findetStattAm(New Date(2026, 12, 15)))
+        Assert.True(taeglich.findetStattAm(New Date(2026, 12, 18)))
+        Assert.False(taeglich.findetStattAm(New Date(2026, 12, 19)))
     End Sub
 
     <Fact>
@@ -227,10 +227,10 @@ Public Class AppointmentTests
         monatlich.setSchrittweite(1)
         monatlich.setTagDesMonats(31)
         monatlich.setEnde(ClassSerienTermin.endewerte.kein)
-        Assert.True(monatlich.achherrje(New Date(2027, 1, 31)))
-        Assert.True(monatlich.achherrje(New Date(2027, 3, 31)))
-        Assert.True(monatlich.achherrje(New Date(2027, 5, 31)))
-        Assert.False(monatlich.achherrje(New Date(2027, 4, 30)))
+        Assert.True(monatlich.findetStattAm(New Date(2027, 1, 31)))
+        Assert.True(monatlich.findetStattAm(New Date(2027, 3, 31)))
+        Assert.True(monatlich.findetStattAm(New Date(2027, 5, 31)))
+        Assert.False(monatlich.findetStattAm(New Date(2027, 4, 30)))
 
         ' Yearly on 24 December (the step holds the month), starting on that very day.
         Dim jaehrlich As New ClassSerienTermin
@@ -241,9 +241,9 @@ Public Class AppointmentTests
         jaehrlich.setTagDesMonats(24)
         jaehrlich.setEnde(ClassSerienTermin.endewerte.anzahl)
         jaehrlich.setAnzahl(2)
-        Assert.True(jaehrlich.achherrje(New Date(2026, 12, 24)))
-        Assert.True(jaehrlich.achherrje(New Date(2027, 12, 24)))
-        Assert.False(jaehrlich.achherrje(New Date(2028, 12, 24)))
+        Assert.True(jaehrlich.findetStattAm(New Date(2026, 12, 24)))
+        Assert.True(jaehrlich.findetStattAm(New Date(2027, 12, 24)))
+        Assert.False(jaehrlich.findetStattAm(New Date(2028, 12, 24)))
     End Sub
 
     <Fact>
