@@ -383,8 +383,14 @@ Partial Module ModuleDatenbank
 
             ' The updates run only after the reader is closed. They use the same globaleConnection
             ' the reader was using.
+            ' The list is untyped, so each entry is passed to the overload of its own kind: a
+            ' single appointment keeps serie = 0, a series keeps its series fields.
             For I = 0 To myTerminMngList.Count - 1
-                DBUpdateTermin(myTerminMngList.Item(I))
+                If TypeOf myTerminMngList.Item(I) Is ClassSerienTermin Then
+                    DBUpdateTermin(DirectCast(myTerminMngList.Item(I), ClassSerienTermin))
+                Else
+                    DBUpdateTermin(DirectCast(myTerminMngList.Item(I), ClassTermin))
+                End If
             Next
 
             tw.WriteLine("-------------------------------------------------------------")

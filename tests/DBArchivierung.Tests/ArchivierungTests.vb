@@ -1,5 +1,6 @@
 Imports System.IO
 Imports System.Windows.Forms
+Imports MySql.Data.MySqlClient
 Imports Xunit
 
 ' The form tests share Kalender.ini in the program folder and the module state, so tests run one at a time.
@@ -119,6 +120,44 @@ Public Class ArchivierungTests
 
         ' Past the checks the tables step runs; without Access the first copy step fails.
         Assert.Equal("Hintergrund übernehmen", Status())
+    End Sub
+
+    <Fact>
+    Public Sub Datumspruefung_ordnet_einen_Termin_ohne_Ressource_zu()
+        ' On the suite's MariaDB test catalog, built afresh with the tables the check reads and writes.
+        Dim server As String = "127.0.0.1;CommandInterceptors=MariaDBCompat.ShowCollation,MariaDBCompat"
+        File.WriteAllText(programmOrdner & "Kalender.ini", "<?xml version=""1.0"" encoding=""UTF-8"" standalone=""yes""?>" &
+            "<Settings><Datenbank><Typ>MYSQL</Typ><MYSQL><Datasource>" & server & "</Datasource><Database>ixnovan_test</Database>" &
+            "<User>ixnovan</User><Password>ixnovan</Password></MYSQL></Datenbank></Settings>")
+        Dim modul As Type = GetType(DBArchivierung.Form1).Assembly.GetType("DBArchivierung.ModuleDatenbank", True)
+        Using con As New MySqlConnection("server=" & server & ";user id=ixnovan;password=ixnovan")
+            con.Open()
+            For Each sql As String In {"DROP DATABASE IF EXISTS ixnovan_test", "CREATE DATABASE ixnovan_test", "USE ixnovan_test",
+                    "CREATE TABLE Tbl_Kategorien (kategorie_id INT AUTO_INCREMENT PRIMARY KEY, bezeichnung TEXT)",
+                    "INSERT INTO Tbl_Kategorien (bezeichnung) VALUES ('Personal')",
+                    "CREATE TABLE Tbl_Ressourcen (ressource_id INT AUTO_INCREMENT PRIMARY KEY, kategorie_id INT, stufe INT, name TEXT, farbe INT, anzahlPrimary INT, reihenfolge INT, zeitintervall INT)",
+                    "CREATE TABLE Tbl_SecondaryPrimaryRessourcen (secondary_id INT, primary_id INT)",
+                    "CREATE TABLE Tbl_Termine (termin_id INT AUTO_INCREMENT PRIMARY KEY, datumVon DATETIME, datumBis DATETIME, inhalt TEXT, farbe INT, erledigt INT, erinnern INT, " &
+                    "erinnernZeit INT, wiederErinnernZeit INT, serie INT, anzahl INT, ende INT, muster INT, nurArbeitstage INT, schrittweite INT, tagDesMonats INT, wochentage INT)",
+                    "CREATE TABLE Tbl_TermineRessourcen (termin_id INT, ressource_id INT)",
+                    "CREATE TABLE Tbl_TerminePrimaryRessourcen (termin_id INT, ressource_id INT)",
+                    "INSERT INTO Tbl_Termine VALUES (1, '2024-03-04 09:00', '2024-03-04 09:15', 'Kontrolle', 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 1, 0, 0)"}
+                Call New MySqlCommand(sql, con).ExecuteNonQuery()
+            Next
+            Try
+                Assert.True(CBool(modul.GetMethod("DBStart").Invoke(Nothing, Nothing)))
+                Assert.Equal(1, CInt(modul.GetMethod("DBCheckTermine").Invoke(Nothing, Nothing)))
+                modul.GetMethod("DBStop").Invoke(Nothing, Nothing)
+
+                ' The single appointment now belongs to the placeholder resource and is still no series.
+                Assert.Equal(0, meldungen)
+                Assert.Equal(1, CInt(New MySqlCommand("SELECT count(*) FROM Tbl_TermineRessourcen tr JOIN Tbl_Ressourcen r ON r.ressource_id = tr.ressource_id " &
+                    "WHERE tr.termin_id = 1 AND r.name = 'Nicht zugeordnete Termine'", con).ExecuteScalar()))
+                Assert.Equal(0, CInt(New MySqlCommand("SELECT serie FROM Tbl_Termine WHERE termin_id = 1", con).ExecuteScalar()))
+            Finally
+                File.Delete(programmOrdner & "Terminliste.txt")
+            End Try
+        End Using
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
