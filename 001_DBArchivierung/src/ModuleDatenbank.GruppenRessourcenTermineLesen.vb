@@ -582,7 +582,11 @@ Partial Module ModuleDatenbank
         ' Runs outside the Try, after every reader is closed. It also runs when loading stopped
         ' with an error, for the entries queued up to that point.
         For handleLater = 0 To loeschListe.Count - 1
-            DBUpdateTermin(loeschListe.Item(handleLater))
+            If TypeOf loeschListe.Item(handleLater) Is ClassSerienTermin Then
+                DBUpdateTermin(DirectCast(loeschListe.Item(handleLater), ClassSerienTermin))
+            Else
+                DBUpdateTermin(DirectCast(loeschListe.Item(handleLater), ClassTermin))
+            End If
         Next
 
         ' The query only tests the stored span, and whether an entry counts for datum is left to
