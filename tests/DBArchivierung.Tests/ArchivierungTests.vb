@@ -124,15 +124,15 @@ Public Class ArchivierungTests
 
     <Fact>
     Public Sub Datumspruefung_ordnet_einen_Termin_ohne_Ressource_zu()
-        ' On the suite's MariaDB test catalog, built afresh with the tables the check reads and writes.
+        ' On its own MariaDB test catalog, built afresh with the tables the check reads and writes.
         Dim server As String = "127.0.0.1;CommandInterceptors=MariaDBCompat.ShowCollation,MariaDBCompat"
         File.WriteAllText(programmOrdner & "Kalender.ini", "<?xml version=""1.0"" encoding=""UTF-8"" standalone=""yes""?>" &
-            "<Settings><Datenbank><Typ>MYSQL</Typ><MYSQL><Datasource>" & server & "</Datasource><Database>ixnovan_test</Database>" &
+            "<Settings><Datenbank><Typ>MYSQL</Typ><MYSQL><Datasource>" & server & "</Datasource><Database>dbarchivierung_test</Database>" &
             "<User>ixnovan</User><Password>ixnovan</Password></MYSQL></Datenbank></Settings>")
         Dim modul As Type = GetType(DBArchivierung.Form1).Assembly.GetType("DBArchivierung.ModuleDatenbank", True)
         Using con As New MySqlConnection("server=" & server & ";user id=ixnovan;password=ixnovan")
             con.Open()
-            For Each sql As String In {"DROP DATABASE IF EXISTS ixnovan_test", "CREATE DATABASE ixnovan_test", "USE ixnovan_test",
+            For Each sql As String In {"DROP DATABASE IF EXISTS dbarchivierung_test", "CREATE DATABASE dbarchivierung_test", "USE dbarchivierung_test",
                     "CREATE TABLE Tbl_Kategorien (kategorie_id INT AUTO_INCREMENT PRIMARY KEY, bezeichnung TEXT)",
                     "INSERT INTO Tbl_Kategorien (bezeichnung) VALUES ('Personal')",
                     "CREATE TABLE Tbl_Ressourcen (ressource_id INT AUTO_INCREMENT PRIMARY KEY, kategorie_id INT, stufe INT, name TEXT, farbe INT, anzahlPrimary INT, reihenfolge INT, zeitintervall INT)",
