@@ -414,7 +414,11 @@ Partial Module ModuleDatenbank
             ' cannot execute another command while a data reader is still open on it. That is why
             ' the rows are first collected in liste.
             For i = 0 To liste.Count - 1
-                Call DBUpdateTermin(liste.Item(i))
+                If TypeOf liste.Item(i) Is ClassSerienTermin Then
+                    Call DBUpdateTermin(DirectCast(liste.Item(i), ClassSerienTermin))
+                Else
+                    Call DBUpdateTermin(DirectCast(liste.Item(i), ClassTermin))
+                End If
             Next
             sw.WriteLine("-------------------------------------------------------------")
             sw.WriteLine(i18n("%0 corrupted dates found.", ausgabe))
