@@ -477,16 +477,16 @@ Public Class uc_Ressource
 
     ''' <summary>
     ''' _ProgBar must already be set through SetStatusProgressBar. The panel is only removed if the
-    ''' deletion reports success.
+    ''' deletion reports success. The controls are changed on the UI thread.
     ''' </summary>
     Private Sub thr_DelRessource()
-        _ProgBar.Visible = True
+        _ProgBar.Invoke(Sub() _ProgBar.Visible = True)
 
         If DBDeleteRessource(MyRessource, _ProgBar) Then
-            Me.Dispose()
+            Me.Invoke(Sub() Me.Dispose())
         End If
 
-        _ProgBar.Visible = False
+        _ProgBar.Invoke(Sub() _ProgBar.Visible = False)
     End Sub
 #End Region
 
