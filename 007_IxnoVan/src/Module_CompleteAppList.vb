@@ -195,6 +195,7 @@ Friend Module Module_CompleteAppList
         Dim searchString As String = ""
         Dim einTermin As ClassTermin
 
+        SyncLock colAlleTermine_pub
         For Each Termin As ClassTermin In colAlleTermine_pub
             searchString = Termin.getText.ToUpper + " " + Termin.Pat_NR_AIS.ToUpper + " " + Termin.PatName_text.ToUpper
 
@@ -211,6 +212,7 @@ Friend Module Module_CompleteAppList
                 End If
             End If
         Next
+        End SyncLock
 
         ' Sortieren
 
@@ -250,15 +252,15 @@ Friend Module Module_CompleteAppList
             Try
                 ' Iterates backwards so Remove(i) does not shift items still to be visited. Only
                 ' the first match from the end is removed.
+                SyncLock colAlleTermine_pub
                 For i = colAlleTermine_pub.Count - 1 To 0 Step -1
                     AktuellerTermin = colAlleTermine_pub.Item(i)
                     If Termin.getID = AktuellerTermin.getID Then
-                        SyncLock colAlleTermine_pub
-                            colAlleTermine_pub.Remove(i)
-                        End SyncLock
+                        colAlleTermine_pub.Remove(i)
                         Exit Sub
                     End If
                 Next
+                End SyncLock
             Catch ex As Exception
                 MessageBox.Show("Fehler ComplAppList_DelAppointment" + vbNewLine + ex.Message)
             End Try
@@ -269,17 +271,17 @@ Friend Module Module_CompleteAppList
     End Sub
 
     Sub ComplAppList_DelDay(Day As Date)
+        SyncLock colAlleTermine_pub
         With colAlleTermine_pub
             For i = .Count - 1 To 0 Step -1
                 Dim curTermin As ClassTermin = colAlleTermine_pub.Item(i)
                 ' Compares short date strings, so the time of day is ignored.
                 If curTermin.getDatumVon.ToShortDateString = Day.ToShortDateString Then
-                    SyncLock colAlleTermine_pub
-                        colAlleTermine_pub.Remove(i)
-                    End SyncLock
+                    colAlleTermine_pub.Remove(i)
                 End If
             Next
         End With
+        End SyncLock
     End Sub
 
     ''' <summary>
