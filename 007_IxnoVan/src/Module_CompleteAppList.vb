@@ -95,7 +95,7 @@ Friend Module Module_CompleteAppList
 
         iCountTermine = 0
 
-        LastChangeId = DBGlobTermList_GetLastChangeIndex() ' 1st: Get last changeindex BEFORE loading all termine from db.  Thus no termine are missed at load time.
+        Dim ladeChangeId As Integer = DBGlobTermList_GetLastChangeIndex() ' 1st: Get last changeindex BEFORE loading all termine from db.  Thus no termine are missed at load time.
 
         For Each Uebler As ClassRessource In RessListe
             ' Loads each resource's appointments from StartDatum to StartDatum plus Tage days.
@@ -127,9 +127,15 @@ Friend Module Module_CompleteAppList
         Next
 
         SyncLock colAlleTermine_pub
-            ' The list is built locally and assigned only when complete. Searches running
-            ' meanwhile iterate the previous list, not a half-filled one.
-            colAlleTermine_pub = DirectCast(alteTermineListe.Clone, ClassTerminCollection)
+            ' The list is built locally and taken over only when complete, into the same object,
+            ' so every SyncLock on colAlleTermine_pub guards the one list. LastChangeId goes back
+            ' to the index read before the load, so ComplAppList_AddChanges applies again the
+            ' changes made during the load, which the new list may lack.
+            colAlleTermine_pub.Clear()
+            For Each einTermin As ClassTermin In alteTermineListe
+                DirectCast(colAlleTermine_pub, IList).Add(einTermin)
+            Next
+            LastChangeId = ladeChangeId
         End SyncLock
 
         If ShowForm Then
@@ -140,7 +146,7 @@ Friend Module Module_CompleteAppList
 
         complAppListRenew_Running = False
         AlleTermineGeladen = True ' Modified to indicate if month thread is already started 
-        ' Set only after the new list is assigned, so ComplAppList_AddChanges does not apply
+        ' Set only after the new list is taken over, so ComplAppList_AddChanges does not apply
         ' changes before the full list is in place.
         StartFinished = True
 
@@ -166,6 +172,9 @@ Friend Module Module_CompleteAppList
                     Exit Function
                 End If
 
+                ' Under the list's lock, so a renew cannot take over its list and reset LastChangeId
+                ' while these changes are applied.
+                SyncLock colAlleTermine_pub
                 For Each Datarow As ClassTermin In DBGlobTermList_GetTermineFromLastIndex(LastChangeId)
                     iTermId = Datarow.getID
                     ' The old copy is removed first, so a changed appointment replaces its entry
@@ -179,6 +188,7 @@ Friend Module Module_CompleteAppList
 
                 ' Advanced only after every change since the old index has been applied.
                 LastChangeId = NewChangeId
+                End SyncLock
             End If
         Catch ex As Exception
 
