@@ -94,6 +94,7 @@ Public Class Form_RessourcenAdmin
         AddHandler tmp_uc_Ressource.ItemMoveUp_click, AddressOf MoveControlUp
         AddHandler tmp_uc_Ressource.ItemMoveDown_click, AddressOf MoveControlDown
         tmp_uc_Ressource.SetAsNewRessource(isSecondary)
+        tmp_uc_Ressource.SetStatusProgressBar(ProgBar)
         ' The panel has no licence check when adding. The links are only re-enabled or disabled by
         ' CheckLicenceSettings, which runs once a second on Timer_Licence.
         Flow_Ressourcen.Controls.Add(tmp_uc_Ressource)
