@@ -37,6 +37,28 @@ Public Class SettingsTests
     End Sub
 
     <Fact>
+    Public Sub Ressource_NeuAngelegtUndGespeichertWirdGeloescht()
+        Using form As New Form_RessourcenAdmin
+            form.Show()
+            DatenbankFixture.Rufe(form, "ll_neuPrimäre_LinkClicked", Nothing, Nothing)
+            Dim liste As FlowLayoutPanel = CType(DatenbankFixture.Teil(form, "Flow_Ressourcen"), FlowLayoutPanel)
+            Dim eintrag As uc_Ressource = CType(liste.Controls(liste.Controls.Count - 1), uc_Ressource)
+            CType(DatenbankFixture.Teil(eintrag, "txt_RessName"), TextBox).Text = "Röntgen"
+            DatenbankFixture.Rufe(eintrag, "ll_Save_LinkClicked", Nothing, Nothing)
+            Assert.Equal(1, DatenbankFixture.Zahl("SELECT count(*) FROM Tbl_Ressourcen WHERE name = 'Röntgen'"))
+            ' The confirmed delete runs on the worker, which shows the form's progress bar.
+            DatenbankFixture.Rufe(eintrag, "DeleteRessource")
+            Dim worker As Threading.Thread = CType(DatenbankFixture.Teil(eintrag, "DelWorker"), Threading.Thread)
+            While Not worker.Join(50)
+                Application.DoEvents()
+            End While
+            Application.DoEvents()
+            Assert.Equal(0, DatenbankFixture.Zahl("SELECT count(*) FROM Tbl_Ressourcen WHERE name = 'Röntgen'"))
+            Assert.True(eintrag.IsDisposed)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub Kalenderzeiten_WochentageSindSichtbar()
         DatenbankFixture.Rufe("ModuleRessourcen", "initRessourcen")
         Using form As New HintergrundOptik
