@@ -13,8 +13,8 @@ Partial Module ModuleDatenbank
     ''' <summary>
     ''' Returns every appointment linked to resID whose span overlaps the day starting at datum. It
     ''' reads twice: through the resource links, then through the primary-resource links. MyConn
-    ''' overrides the global connection. Any error is swallowed, and whatever was loaded up to that
-    ''' point is returned, possibly an empty collection.
+    ''' overrides the global connection. After an error a message is shown, and whatever was loaded
+    ''' up to that point is returned, possibly an empty collection.
     ''' </summary>
     Public Function DBGetTermineZuRessourceUndDatumNeu(ByVal resID As Integer, ByVal datum As Date, Optional ByVal MyConn As IDbConnection = Nothing, Optional OldMethod As Boolean = False) As ClassTerminCollection
 
@@ -405,7 +405,7 @@ Partial Module ModuleDatenbank
             End If
 
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message, "Fehler in DBGetTermineZuRessourceUndDatumNeu", MessageBoxButtons.OK, MessageBoxIcon.Warning)
         Finally
             ' The reader is still Nothing if a failure happens before the first ExecuteReader.
             If Not reader Is Nothing Then

@@ -309,6 +309,9 @@ Partial Module ModuleDatenbank
             End If
 
         Catch ex As Exception
+            ' The appointments read up to the error are still returned; the message tells the user
+            ' that they may be incomplete.
+            MessageBox.Show(ex.Message, "Fehler in DBGetTermineZuRessourceUndDatumsintervall", MessageBoxButtons.OK, MessageBoxIcon.Warning)
         Finally
             ' DBResult is still Nothing if the failure happened before the first ExecuteReader. It
             ' may also already be closed by the normal path.

@@ -136,6 +136,25 @@ Public Class SearchAndPrintTests
         Assert.Null(Rufe("ModuleGlobal", "convertToPrintlines", New ArrayList))
     End Sub
 
+    <Fact>
+    Public Sub Terminliste_LadefehlerWirdGemeldet()
+        ' The connection is gone (never opened here): both loaders tell the user instead of
+        ' returning an empty day as if nothing were booked.
+        Dim meldungen As New List(Of String)
+        Using schliessen As New Timer With {.Interval = 200}, weg As New MySqlConnection
+            AddHandler schliessen.Tick, Sub()
+                                            For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
+                                                If f.Modal Then meldungen.Add(f.Text) : f.Close()
+                                            Next
+                                        End Sub
+            schliessen.Start()
+            Dim tag As New Date(2031, 4, 10)
+            Rufe("ModuleDatenbank", "DBGetTermineZuRessourceUndDatumsintervall", 1, tag, tag.AddDays(1), weg, False)
+            Rufe("ModuleDatenbank", "DBGetTermineZuRessourceUndDatumNeu", 1, tag, weg, False)
+        End Using
+        Assert.Equal({"Fehler in DBGetTermineZuRessourceUndDatumsintervall", "Fehler in DBGetTermineZuRessourceUndDatumNeu"}, meldungen)
+    End Sub
+
     Private Shared Function DunklePunkte(ByVal vorschau As PreviewPrintController) As Integer
         Dim seiten() As PreviewPageInfo = vorschau.GetPreviewPageInfo()
         Assert.Single(seiten)
