@@ -74,6 +74,7 @@ Partial Module ModuleDatenbank
             If readerDB IsNot Nothing AndAlso Not readerDB.IsClosed Then
                 readerDB.Close()
             End If
+            System.Windows.Forms.MessageBox.Show(ex.Message, "Fehler: DBPat_LoadAllPatient")
         End Try
         Return ergListe
     End Function
@@ -134,6 +135,7 @@ Partial Module ModuleDatenbank
             If readerDB IsNot Nothing AndAlso Not readerDB.IsClosed Then
                 readerDB.Close()
             End If
+            System.Windows.Forms.MessageBox.Show(ex.Message, "Fehler: DBPat_LoadAllPatientWhereOnline")
         End Try
         Return ergListe
     End Function
