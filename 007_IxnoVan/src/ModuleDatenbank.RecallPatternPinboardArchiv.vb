@@ -152,7 +152,6 @@ Partial Module ModuleDatenbank
                 myTransaction = globaleConnection.BeginTransaction()
                 insertCMD.Transaction = myTransaction
                 insertCMD.ExecuteNonQuery()
-                myTransaction.Commit()
 
                 'PatternID holen
                 If gibDatenbanktyp() = ModuleDatenbank.DBTYP_MYSQL Then
@@ -189,9 +188,12 @@ Partial Module ModuleDatenbank
                             insertRelationCMDMySql.Parameters.Add(New OleDb.OleDbParameter("@2", RecallPatternItem.id))
                     End Select
 
+                    insertRelationCMDMySql.Transaction = myTransaction
                     insertRelationCMDMySql.ExecuteNonQuery()
                 Next
 
+                ' The pattern row and its relations are committed together, as in the update above.
+                myTransaction.Commit()
                 success = True
 
             Catch exep As Exception
