@@ -492,6 +492,7 @@ Partial Public Class FormKalenderV2
             PatientJustClicked = False
             ModuleGlobal.ForceChange = False
         Catch ex As Exception
+            RefreshRunning = False
         End Try
     End Sub
     ''' <summary>
