@@ -476,7 +476,8 @@ Partial Public Class FormKalenderV2
                                     BMP_KalGrid(Index) = CType(b.Clone, Bitmap)
                                 End SyncLock
                                 SyncLock PicBox_Kalender
-                                    Me.PicBox_Kalender.Image = CType(b.Clone, Image)
+                                    Dim img As Image = CType(b.Clone, Image)
+                                    Me.BeginInvoke(New MethodInvoker(Sub() Me.PicBox_Kalender.Image = img))
                                 End SyncLock
                             ElseIf Index <> Me.BMP_Count_Akt Then
                             End If
