@@ -57,6 +57,10 @@ Public Class FormHintergrund
     Private anzahlSichtbareZeilen As Integer = 18
 
     Private db_Connection As OleDb.OleDbConnection
+    ''' <summary>
+    ''' Transaction of the list being saved; its delete and inserts run in it.
+    ''' </summary>
+    Private hgTransaktion As IDbTransaction
     Private myFont As Font
 
     Private flagAenderungKZ As Boolean = False ' = Änderung KZ
@@ -112,24 +116,30 @@ Public Class FormHintergrund
         If flagAenderungKZ Or flagAenderungSonst Then
             If flagAenderungKZ Then
                 ' Delete comes before insert: all rows of this resource and status are replaced by
-                ' the list. If an insert fails, the rows already inserted remain and the flag
-                ' stays set.
+                ' the list in one transaction. If an insert fails, the delete and the inserts are
+                ' rolled back and the flag stays set.
                 If rb_Kernzeit.Checked Then hintergrundAuswerten(hgKernzeit)
+                hgTransaktion = globaleConnection.BeginTransaction()
                 If hintergrundLoeschen(True) = True Then
                     If hintergrundSpeichern(hgKernzeit) = True Then
+                        hgTransaktion.Commit()
                         erfolg = True
                         flagAenderungKZ = False
                     End If
                 End If
+                If flagAenderungKZ Then hgTransaktion.Rollback()
             End If
             If flagAenderungSonst Then
                 If rb_sonstige.Checked Then hintergrundAuswerten(hgSonstige)
+                hgTransaktion = globaleConnection.BeginTransaction()
                 If hintergrundLoeschen(False) = True Then
                     If hintergrundSpeichern(hgSonstige) = True Then
+                        hgTransaktion.Commit()
                         erfolg = True
                         flagAenderungSonst = False
                     End If
                 End If
+                If flagAenderungSonst Then hgTransaktion.Rollback()
             End If
 
         Else
@@ -1179,6 +1189,7 @@ Public Class FormHintergrund
             ' status is "kz" or "rz", the same values hintergrundAuswerten writes, depending on
             ' the mode.
             myCommand = DBSetSQLCommand("DELETE FROM Hintergrund WHERE status = '" & status & "' AND ressource = " & resID, globaleConnection)
+            myCommand.Transaction = hgTransaktion
 
             myCommand.ExecuteNonQuery()
 
@@ -1212,6 +1223,7 @@ Public Class FormHintergrund
 
         Try
             myCommand = DBSetSQLCommand(strSQL, globaleConnection)
+            myCommand.Transaction = hgTransaktion
             myCommand.ExecuteNonQuery()
 
         Catch ex As Exception

@@ -113,4 +113,44 @@ Public Class SettingsTests
             DatenbankFixture.Zahl("DELETE FROM Hintergrund WHERE ressource = @p0; DELETE FROM Tbl_Ressourcen WHERE ressource_id = @p0; SELECT 0", r.getID)
         End Try
     End Sub
+
+    <Fact>
+    Public Sub Kalenderzeiten_FehlgeschlagenesSpeichernBehaeltDieGespeichertenZeiten()
+        Dim r As New ClassRessource
+        r.setName("Speicherfehler Test")
+        r.setKat_ID(1)
+        r.setLevel(1)
+        r.setReihenfolge(1)
+        r.setIntervall(15)
+        DatenbankFixture.Rufe("ModuleDatenbank", "DBInsertRessource", r)
+        DatenbankFixture.Rufe("ModuleRessourcen", "initRessourcen")
+        Dim meldungen As New System.Windows.Forms.Timer With {.Interval = 200}
+        AddHandler meldungen.Tick, Sub()
+                                       For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+                                           If f.Modal Then f.Close()
+                                       Next
+                                   End Sub
+        Try
+            Using form As New FormHintergrund
+                form.Show()
+                Dim ressourcen As ComboBox = CType(DatenbankFixture.Teil(form, "cmb_Ressourcen"), ComboBox)
+                ressourcen.SelectedIndex = ressourcen.Items.IndexOf("Speicherfehler Test")
+                Dim zeilen As ArrayList = CType(DatenbankFixture.Teil(form, "meineLabels"), ArrayList)
+                ' Monday 08:00 is saved as core time; then 09:00 is added and the next save fails in
+                ' the database.
+                For Each zeile As Integer In {32, 36}
+                    If zeile = 36 Then DatenbankFixture.Zahl("CREATE TRIGGER hg_fehler BEFORE INSERT ON Hintergrund FOR EACH ROW SIGNAL SQLSTATE '45000' SET MESSAGE_TEXT = 'Fehler'; SELECT 0")
+                    Dim zelle As Object = CType(zeilen(zeile), ArrayList)(0)
+                    DatenbankFixture.Rufe(form, "labels_MouseDown", zelle, New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
+                    DatenbankFixture.Rufe(form, "labels_MouseUp", zelle, New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
+                    meldungen.Start()
+                    DatenbankFixture.Rufe(form, "btn_save_Click", Nothing, EventArgs.Empty)
+                Next
+            End Using
+            Assert.Equal(1, DatenbankFixture.Zahl("SELECT count(*) FROM Hintergrund WHERE ressource = @p0 AND status = 'kz' AND StartZeit = '08:00'", r.getID))
+        Finally
+            meldungen.Dispose()
+            DatenbankFixture.Zahl("DROP TRIGGER IF EXISTS hg_fehler; DELETE FROM Hintergrund WHERE ressource = @p0; DELETE FROM Tbl_Ressourcen WHERE ressource_id = @p0; SELECT 0", r.getID)
+        End Try
+    End Sub
 End Class
