@@ -395,8 +395,8 @@ Public Class HintergrundOptik
         Dim svon, sbis As String
         Dim wochentag As Date
 
-        ' Nothing is written when Check_Eingabe fails, but the grid is still reloaded below, and
-        ' that also clears the inputs.
+        ' Nothing is written when Check_Eingabe fails; the inputs then stay as entered so they
+        ' can be corrected.
         If Check_Eingabe() = True Then 'wenn der rückgabewert (also checkeingabe) positiv ist, die Datenbank updaten, ansonsten nicht
 
             ' With "s" this inserts one row per selected weekday. With "u" the first pass updates
@@ -494,6 +494,8 @@ Public Class HintergrundOptik
             picFarbanzeige.BackColor = Color.FromArgb(-2039837)
             LbxWochentag.SelectedIndex = -1
 
+        Else
+            Exit Sub
         End If
         'Errechnung der Termine für kommenden Zeitraum ---> auf starten des Hauptprogrammes delegiert.
 

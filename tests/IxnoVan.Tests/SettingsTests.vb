@@ -75,6 +75,44 @@ Public Class SettingsTests
     End Sub
 
     <Fact>
+    Public Sub Kalenderzeiten_UngueltigeEingabeBleibtStehen()
+        Dim r As New ClassRessource
+        r.setName("Eingabe Test")
+        r.setKat_ID(1)
+        r.setLevel(1)
+        r.setReihenfolge(1)
+        r.setIntervall(15)
+        DatenbankFixture.Rufe("ModuleDatenbank", "DBInsertRessource", r)
+        DatenbankFixture.Rufe("ModuleRessourcen", "initRessourcen")
+        ' The check's message box is closed as soon as it shows.
+        Dim meldungen As New System.Windows.Forms.Timer With {.Interval = 200}
+        AddHandler meldungen.Tick, Sub()
+                                       For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+                                           If f.Modal Then f.Close()
+                                       Next
+                                   End Sub
+        Try
+            Using form As New HintergrundOptik
+                form.Show()
+                Dim ressourcen As ComboBox = CType(DatenbankFixture.Teil(form, "combRessource"), ComboBox)
+                ressourcen.SelectedIndex = ressourcen.Items.IndexOf("Eingabe Test")
+                ' No weekday is picked, so the check refuses the new entry.
+                Dim text As TextBox = CType(DatenbankFixture.Teil(form, "txtZusatztext"), TextBox)
+                text.Text = "Mittagspause"
+                CType(DatenbankFixture.Teil(form, "combZeitEndeH"), ComboBox).SelectedIndex = 9
+                meldungen.Start()
+                DatenbankFixture.Rufe(form, "btnTerminEintragen_Click", Nothing, EventArgs.Empty)
+                Assert.Equal("Mittagspause", text.Text)
+                Assert.Equal(9, CType(DatenbankFixture.Teil(form, "combZeitEndeH"), ComboBox).SelectedIndex)
+            End Using
+            Assert.Equal(0, DatenbankFixture.Zahl("SELECT count(*) FROM Hintergrund WHERE ressource = @p0", r.getID))
+        Finally
+            meldungen.Dispose()
+            DatenbankFixture.Zahl("DELETE FROM Hintergrund WHERE ressource = @p0; DELETE FROM Tbl_Ressourcen WHERE ressource_id = @p0; SELECT 0", r.getID)
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub Kalenderzeiten_KernzeitBleibtNachDemWechselZuSonstigenGespeichert()
         Dim r As New ClassRessource
         r.setName("Kernzeit Test")
