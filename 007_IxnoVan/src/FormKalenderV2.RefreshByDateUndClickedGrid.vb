@@ -121,7 +121,8 @@ Partial Public Class FormKalenderV2
                                     End SyncLock
 
                                     SyncLock PicBox_Kalender
-                                        PicBox_Kalender.Image = CType(BMP.Clone, Bitmap)
+                                        Dim img As Image = CType(BMP.Clone, Bitmap)
+                                        Me.BeginInvoke(New MethodInvoker(Sub() Me.PicBox_Kalender.Image = img))
                                     End SyncLock
 
                                 ElseIf counter > 0 And counter < BMP_PicCount Then
@@ -245,7 +246,8 @@ Partial Public Class FormKalenderV2
                     End SyncLock
 
                     SyncLock PicBox_Kalender
-                        PicBox_Kalender.Image = CType(BMP.Clone, Bitmap)
+                        Dim img As Image = CType(BMP.Clone, Bitmap)
+                        Me.BeginInvoke(New MethodInvoker(Sub() Me.PicBox_Kalender.Image = img))
                     End SyncLock
 
                 ElseIf counter_Akt > 0 And counter_Akt < BMP_PicCount Then
@@ -351,7 +353,8 @@ Partial Public Class FormKalenderV2
                     End SyncLock
 
                     SyncLock PicBox_Kalender
-                        PicBox_Kalender.Image = CType(BMP.Clone, Bitmap)
+                        Dim img As Image = CType(BMP.Clone, Bitmap)
+                        Me.BeginInvoke(New MethodInvoker(Sub() Me.PicBox_Kalender.Image = img))
                     End SyncLock
 
                 ElseIf counter_Akt > 0 And counter_Akt < BMP_PicCount Then

@@ -333,7 +333,8 @@ Partial Public Class FormKalenderV2
                                                                     If Me.BMP_Count_Akt = I And Me.BMP_Count_Akt_s = I Then
                                                                         ' Wenn eines der Bilder zu einem der aktuell angezeigten Bilder gehört, 
                                                                         SyncLock PicBox_Kalender
-                                                                            PicBox_Kalender.Image = CType(bmp_new.Clone, Bitmap)
+                                                                            Dim img As Image = CType(bmp_new.Clone, Bitmap)
+                                                                            Me.BeginInvoke(New MethodInvoker(Sub() Me.PicBox_Kalender.Image = img))
                                                                         End SyncLock
                                                                     End If
                                                                 End If
@@ -464,7 +465,8 @@ Partial Public Class FormKalenderV2
                                             ' The picture box gets its own clone, so drawing
                                             ' further grids into bmp_new does not change the shown
                                             ' image until the next grid is stored.
-                                            PicBox_Kalender.Image = CType(bmp_new.Clone, Bitmap)
+                                            Dim img As Image = CType(bmp_new.Clone, Bitmap)
+                                            Me.BeginInvoke(New MethodInvoker(Sub() Me.PicBox_Kalender.Image = img))
                                         End SyncLock
                                     Else
                                         'ist das Bild größer gleich 0 und kleiner als PicCount, dann existiert es als BMP und wird unabhängig von der Anzeige gespeichert
