@@ -268,21 +268,35 @@ Partial Public Class Form_WebApp
         worker.IsBackground = True
         worker.Start()
     End Sub
+
+    ''' <summary>
+    ''' The worker threads reach the form's controls through these two: on the UI thread
+    ''' while the window exists, directly once it is gone.
+    ''' </summary>
+    Private Sub UI(ByVal a As Action)
+        If Me.InvokeRequired AndAlso Me.IsHandleCreated Then Me.Invoke(a) Else a()
+    End Sub
+
+    Private Function UIWert(ByVal f As Func(Of Object)) As Object
+        If Me.InvokeRequired AndAlso Me.IsHandleCreated Then Return Me.Invoke(f)
+        Return f()
+    End Function
+
     Private Sub thr_Publish()
         ' Deleting runs on this same thread and finishes before any slot of the range is added.
-        If cbx_VorherLoeschen.Checked Then
+        If CBool(UIWert(Function() cbx_VorherLoeschen.Checked)) Then
             Me.thr_delDay()
             System.Threading.Thread.Sleep(1000)
         End If
 
-        btn_publish.Enabled = False
-        btn_DelDay.Enabled = False
+        UI(Sub() btn_publish.Enabled = False)
+        UI(Sub() btn_DelDay.Enabled = False)
 
 
         Dim WebService As New WebServiceApp
 
-        Dim VonDatum As DateTime = New DateTime(dtp_von.Value.Year, dtp_von.Value.Month, dtp_von.Value.Day, 1, 1, 1)
-        Dim BisDatum As DateTime = New DateTime(dtp_bis.Value.Year, dtp_bis.Value.Month, dtp_bis.Value.Day, 1, 1, 1)
+        Dim VonDatum As DateTime = CDate(UIWert(Function() New DateTime(dtp_von.Value.Year, dtp_von.Value.Month, dtp_von.Value.Day, 1, 1, 1)))
+        Dim BisDatum As DateTime = CDate(UIWert(Function() New DateTime(dtp_bis.Value.Year, dtp_bis.Value.Month, dtp_bis.Value.Day, 1, 1, 1)))
 
         Dim TimeFrom As String = ""
         Dim TimeTo As String = ""
@@ -291,8 +305,10 @@ Partial Public Class Form_WebApp
 
         Dim feiertag As TypeFeiertag
 
+        Try
         Do While VonDatum <= BisDatum
 
+            UI(Sub()
             Select Case VonDatum.DayOfWeek
                 Case DayOfWeek.Monday
                     TimeFrom = Me.combo_Mo_von.Text
@@ -330,8 +346,9 @@ Partial Public Class Form_WebApp
                     Len = CInt(Int(Me.combo_So_Len.Text))
                     erlaubter_tag = Me.cbx_So.Checked
             End Select
+            End Sub)
 
-            For Each feiertag In FormKalenderV2.GetErlaubteFeiertageFromJahr(VonDatum.Year)
+            For Each feiertag In CType(UIWert(Function() FormKalenderV2.GetErlaubteFeiertageFromJahr(VonDatum.Year)), TypeFeiertag())
                 ' The round trip through the short date string drops the time of day, so only the
                 ' date is compared with the holiday.
                 If feiertag.DatumA = Convert.ToDateTime(VonDatum.ToShortDateString) Then
@@ -343,7 +360,7 @@ Partial Public Class Form_WebApp
             If erlaubter_tag = True Then
 
                 ' The resource is fetched again for every allowed day.
-                Dim Ressource As Class_Ressource = WebService.RessourceGetByID(Integer.Parse(Me.txt_Ress.Text), WebKal.ID)
+                Dim Ressource As Class_Ressource = WebService.RessourceGetByID(Integer.Parse(CStr(UIWert(Function() Me.txt_Ress.Text))), WebKal.ID)
                 Dim ist_kernzeit As Boolean = False
                 Dim EndDatum As DateTime
 
@@ -352,10 +369,10 @@ Partial Public Class Form_WebApp
                 EndDatum = New DateTime(VonDatum.Year, VonDatum.Month, VonDatum.Day, Int(TimeTo.Substring(0, 2)), Int(TimeTo.Substring(3, 2)), 0)
                 VonDatum = New DateTime(VonDatum.Year, VonDatum.Month, VonDatum.Day, Int(TimeFrom.Substring(0, 2)), Int(TimeFrom.Substring(3, 2)), 0)
 
-                ' solange die Neu anzulegende Serientermin-Startzeit < als die ende zeit ist
-                Do While VonDatum < EndDatum
+                ' solange die Neu anzulegende Serientermin-Startzeit < als die ende zeit ist (und die Länge > 0)
+                Do While VonDatum < EndDatum AndAlso Len > 0
                     ist_kernzeit = False
-                    If Me.cbx_KernzeitBenutzen.Checked Then
+                    If CBool(UIWert(Function() Me.cbx_KernzeitBenutzen.Checked)) Then
 
                         Dim EndTime As DateTime
                         ' Len - 1 checks the slot's last minute rather than the next slot's first.
@@ -379,10 +396,10 @@ Partial Public Class Form_WebApp
                     End If
 
 
-                    Me.txt_Status.Text = "Termin veröffentlichen: " & VonDatum.ToString
+                    UI(Sub() Me.txt_Status.Text = "Termin veröffentlichen: " & VonDatum.ToString)
                     Dim Termin As New Class_Termin
                     Termin.WebKalID = WebKal.ID
-                    Termin.RessourceID = CInt(Me.txt_Ress.Text)
+                    UI(Sub() Termin.RessourceID = CInt(Me.txt_Ress.Text))
                     Termin.DateBegin = VonDatum
                     Termin.Len = Len
                     Termin.Reserviert = New DateTime(2900, 1, 1, 0, 0, 0)
@@ -399,7 +416,7 @@ Partial Public Class Form_WebApp
                     If isDateOverlapping2(myTermin, Ressource.KalRessID) = False Then
 
                         'Termin in die Webdatenbank schreiben
-                        If Me.cbx_KernzeitBenutzen.Checked Then
+                        If CBool(UIWert(Function() Me.cbx_KernzeitBenutzen.Checked)) Then
                             If ist_kernzeit Then
                                 Try
                                     WebService.AppointmentAdd(Termin)
@@ -428,10 +445,13 @@ Partial Public Class Form_WebApp
             ' and skip the 5th without this line.
             BisDatum = New DateTime(BisDatum.Year, BisDatum.Month, BisDatum.Day, VonDatum.Hour, VonDatum.Minute, VonDatum.Second)
         Loop
+        Catch ex As Exception
+            MessageBox.Show("Fehler beim Veröffentlichen der Termine." & vbNewLine & ex.Message)
+        End Try
 
-        btn_publish.Enabled = True
-        btn_DelDay.Enabled = True
-        Me.txt_Status.Text = "Fertig"
+        UI(Sub() btn_publish.Enabled = True)
+        UI(Sub() btn_DelDay.Enabled = True)
+        UI(Sub() Me.txt_Status.Text = "Fertig")
     End Sub
 
     Private Sub cbx_KernzeitBenutzen_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbx_KernzeitBenutzen.CheckedChanged
@@ -482,26 +502,30 @@ Partial Public Class Form_WebApp
     End Sub
 
     Private Sub thr_delDay()
-        btn_publish.Enabled = False
-        btn_DelDay.Enabled = False
+        UI(Sub() btn_publish.Enabled = False)
+        UI(Sub() btn_DelDay.Enabled = False)
 
         Dim WebService As New WebServiceApp
-        Dim VonDatum As DateTime = New DateTime(dtp_von.Value.Year, dtp_von.Value.Month, dtp_von.Value.Day, 1, 1, 1)
-        Dim BisDatum As DateTime = New DateTime(dtp_bis.Value.Year, dtp_bis.Value.Month, dtp_bis.Value.Day, 1, 1, 1)
+        Dim VonDatum As DateTime = CDate(UIWert(Function() New DateTime(dtp_von.Value.Year, dtp_von.Value.Month, dtp_von.Value.Day, 1, 1, 1)))
+        Dim BisDatum As DateTime = CDate(UIWert(Function() New DateTime(dtp_bis.Value.Year, dtp_bis.Value.Month, dtp_bis.Value.Day, 1, 1, 1)))
 
+        Try
         Do While VonDatum <= BisDatum
 
-            Me.txt_Status.Text = "Lösche Tag: " & VonDatum.ToShortDateString
+            UI(Sub() Me.txt_Status.Text = "Lösche Tag: " & VonDatum.ToShortDateString)
             ' The date is passed as a culture-formatted string and still carries the 01:01:01
             ' time.
-            WebService.AppointmentDeleteCompleteDay(WebKal.ID, CInt(Me.txt_Ress.Text), CStr(VonDatum))
+            WebService.AppointmentDeleteCompleteDay(WebKal.ID, CInt(UIWert(Function() Me.txt_Ress.Text)), CStr(VonDatum))
             VonDatum = VonDatum.AddDays(1)
 
         Loop
+        Catch ex As Exception
+            MessageBox.Show("Fehler beim Löschen der Termine." & vbNewLine & ex.Message)
+        End Try
 
 
-        btn_publish.Enabled = True
-        btn_DelDay.Enabled = True
+        UI(Sub() btn_publish.Enabled = True)
+        UI(Sub() btn_DelDay.Enabled = True)
 
     End Sub
     Private Sub ll_GoToWebSite_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles ll_GoToWebSite.LinkClicked

@@ -287,7 +287,7 @@ End Select
             If SyncRunning Then
                 Logs.Add(Text)
             Else
-                lbox_Status.Items.Add(Text)
+                UI(Sub() lbox_Status.Items.Add(Text))
             End If
         Catch ex As Exception
 

@@ -2,14 +2,27 @@ Public Class Form_Webappointment
     Dim worker As Threading.Thread
     Dim workerDel As Threading.Thread
     ''' <summary>
-    ''' Runs once when the form opens. Turning off the cross-thread check lets the worker threads
-    ''' below write to control properties directly.
+    ''' Runs once when the form opens. The cross-thread check is turned off for the whole program;
+    ''' the worker threads below still reach the controls through UI and UIWert.
     ''' </summary>
     Private Sub Form_Webappointment_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         CheckForIllegalCrossThreadCalls = False
         txt_Ress.Text = 0
         txt_Mand.Text = 0
     End Sub
+
+    ''' <summary>
+    ''' Runs a control access of the worker threads on the UI thread while the window exists,
+    ''' directly once it is gone.
+    ''' </summary>
+    Private Sub UI(ByVal a As Action)
+        If Me.InvokeRequired AndAlso Me.IsHandleCreated Then Me.Invoke(a) Else a()
+    End Sub
+
+    Private Function UIWert(ByVal f As Func(Of Object)) As Object
+        If Me.InvokeRequired AndAlso Me.IsHandleCreated Then Return Me.Invoke(f)
+        Return f()
+    End Function
 
     Private Sub btn_publish_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_publish.Click
         worker = New Threading.Thread(AddressOf thr_Publish)
@@ -24,11 +37,11 @@ Public Class Form_Webappointment
     Private Sub thr_Publish()
         ' Both buttons stay disabled until the loop finishes, so a publish and a delete never run
         ' at the same time.
-        btn_publish.Enabled = False
-        btn_DelDay.Enabled = False
+        UI(Sub() btn_publish.Enabled = False)
+        UI(Sub() btn_DelDay.Enabled = False)
         ' Both dates get the same time of day, so the loop condition compares the dates only.
-        Dim dt_von As New DateTime(dtp_von.Value.Year, dtp_von.Value.Month, dtp_von.Value.Day, 1, 1, 1)
-        Dim dt_bis As New DateTime(dtp_bis.Value.Year, dtp_bis.Value.Month, dtp_bis.Value.Day, 1, 1, 1)
+        Dim dt_von As DateTime = CDate(UIWert(Function() New DateTime(dtp_von.Value.Year, dtp_von.Value.Month, dtp_von.Value.Day, 1, 1, 1)))
+        Dim dt_bis As DateTime = CDate(UIWert(Function() New DateTime(dtp_bis.Value.Year, dtp_bis.Value.Month, dtp_bis.Value.Day, 1, 1, 1)))
         Dim dt_end As DateTime
         Dim Tstring_bis As String = ""
         Dim Tstring_von As String = ""
@@ -36,9 +49,11 @@ Public Class Form_Webappointment
         Dim taganzeige As Boolean = False
         Dim webapp As New de.ixnovan.online.WebServiceApp
         Dim terminRet As Integer
+        Try
         While dt_von <= dt_bis
 
             ' DayOfWeek counts Sunday as 0 and Monday as 1.
+            UI(Sub()
             Select Case dt_von.DayOfWeek
                 Case 1
                     Tstring_von = combo_Mo_von.Text
@@ -77,6 +92,7 @@ Public Class Form_Webappointment
                     taganzeige = cbx_So.Checked
 
             End Select
+            End Sub)
             If taganzeige Then
                 ' The times must be in "HH:mm" form: the hour is read from characters 0–1 and the
                 ' minutes from 3–4. For example, "08:00" gives 8 and 0.
@@ -85,12 +101,12 @@ Public Class Form_Webappointment
 
                 ' Each slot must start before the end time. With 08:00–10:00 and a length of 15,
                 ' this makes eight slots, from 08:00 to 09:45. If the end is not after the start,
-                ' no slots are made.
-                While dt_von < dt_end
-                    txt_Status.Text = dt_von.ToString
+                ' or the length is not above 0, no slots are made.
+                While dt_von < dt_end AndAlso terminL > 0
+                    UI(Sub() txt_Status.Text = dt_von.ToString)
                     Dim termin As New de.ixnovan.online.Class_Termin
-                    termin.WebKalID = txt_Mand.Text
-                    termin.RessourceID = txt_Ress.Text
+                    UI(Sub() termin.WebKalID = txt_Mand.Text)
+                    UI(Sub() termin.RessourceID = txt_Ress.Text)
                     termin.DateBegin = dt_von
                     termin.Len = terminL
                     terminRet = webapp.AppointmentAdd(termin)
@@ -105,9 +121,12 @@ Public Class Form_Webappointment
             ' keeps the final date inside the range.
             dt_bis = New DateTime(dt_bis.Year, dt_bis.Month, dt_bis.Day, dt_von.Hour, dt_von.Minute, dt_von.Second)
         End While
-        btn_publish.Enabled = True
-        btn_DelDay.Enabled = True
-        txt_Status.Text = "Status"
+        Catch ex As Exception
+            MessageBox.Show("Fehler beim Veröffentlichen der Termine." & vbNewLine & ex.Message)
+        End Try
+        UI(Sub() btn_publish.Enabled = True)
+        UI(Sub() btn_DelDay.Enabled = True)
+        UI(Sub() txt_Status.Text = "Status")
     End Sub
 
     Private Sub btn_DelDay_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_DelDay.Click
@@ -117,20 +136,24 @@ Public Class Form_Webappointment
     End Sub
 
     Private Sub thr_delDay()
-        btn_publish.Enabled = False
-        btn_DelDay.Enabled = False
-        Dim dt_von As New DateTime(dtp_von.Value.Year, dtp_von.Value.Month, dtp_von.Value.Day, 1, 1, 1)
-        Dim dt_bis As New DateTime(dtp_bis.Value.Year, dtp_bis.Value.Month, dtp_bis.Value.Day, 1, 1, 1)
+        UI(Sub() btn_publish.Enabled = False)
+        UI(Sub() btn_DelDay.Enabled = False)
+        Dim dt_von As DateTime = CDate(UIWert(Function() New DateTime(dtp_von.Value.Year, dtp_von.Value.Month, dtp_von.Value.Day, 1, 1, 1)))
+        Dim dt_bis As DateTime = CDate(UIWert(Function() New DateTime(dtp_bis.Value.Year, dtp_bis.Value.Month, dtp_bis.Value.Day, 1, 1, 1)))
         Dim webapp As New de.ixnovan.online.WebServiceApp
 
         ' Sends one delete request per date, both ends of the range included.
+        Try
         While dt_von <= dt_bis
-            txt_Status.Text = dt_von.ToShortDateString
-            webapp.AppointmentDeleteCompleteDay(txt_Mand.Text, txt_Ress.Text, dt_von)
+            UI(Sub() txt_Status.Text = dt_von.ToShortDateString)
+            webapp.AppointmentDeleteCompleteDay(UIWert(Function() txt_Mand.Text), UIWert(Function() txt_Ress.Text), dt_von)
             dt_von = dt_von.AddDays(1)
         End While
-        btn_publish.Enabled = True
-        btn_DelDay.Enabled = True
+        Catch ex As Exception
+            MessageBox.Show("Fehler beim Löschen der Termine." & vbNewLine & ex.Message)
+        End Try
+        UI(Sub() btn_publish.Enabled = True)
+        UI(Sub() btn_DelDay.Enabled = True)
     End Sub
 
     Private Sub ll_GoToWebSite_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles ll_GoToWebSite.LinkClicked

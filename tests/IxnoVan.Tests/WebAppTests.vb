@@ -151,9 +151,9 @@ Public Class WebAppTests
         Return New IxnoVan.Form_WebApp
     End Function
 
-    Private Sub Adresse()
+    Private Sub Adresse(Optional ByVal Url As String = Nothing)
         Dim Einstellungen As Global.System.Configuration.ApplicationSettingsBase = CType(GetType(WebServiceApp).Assembly.GetType("IxnoVan.My.MySettings", True).GetProperty("Default").GetValue(Nothing), Global.System.Configuration.ApplicationSettingsBase)
-        Einstellungen("IxnoVan_de_ixnovan_online_WebServiceApp") = Dienst.Url
+        Einstellungen("IxnoVan_de_ixnovan_online_WebServiceApp") = If(Url, Dienst.Url)
     End Sub
 
     Private Shared Function Rufe(ByVal F As Object, ByVal Methode As String, ByVal ParamArray Args() As Object) As Object
@@ -282,6 +282,86 @@ Public Class WebAppTests
 
         Dim Beginne As Date() = Array.ConvertAll(Dienst.Client.Appointment_GetAll_ByRess(W.ID, RessID), Function(t) t.DateBegin)
         Assert.Equal({Tag.AddHours(10), Tag.AddHours(10).AddMinutes(20), Tag.AddHours(10).AddMinutes(40)}, Beginne)
+    End Sub
+
+    Private Shared Function Feld(ByVal F As Object, ByVal Name As String) As Windows.Forms.Control
+        Return CType(F.GetType.GetProperty(Name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(F), Windows.Forms.Control)
+    End Function
+
+    ' Form_Webappointment with one weekday a week ahead ticked for 10:00-11:00, slots of Laenge minutes.
+    Private Function AltesFormular(ByVal W As Class_WebKal, ByVal RessID As Integer, ByVal Laenge As String) As IxnoVan.Form_Webappointment
+        Dim F As New IxnoVan.Form_Webappointment
+        Dim Tag As Date = Date.Today.AddDays(7)
+        Dim K As String = {"So", "Mo", "Di", "Mi", "Do", "Fr", "Sa"}(CInt(Tag.DayOfWeek))
+        Feld(F, "txt_Mand").Text = W.ID.ToString
+        Feld(F, "txt_Ress").Text = RessID.ToString
+        CType(Feld(F, "dtp_von"), Windows.Forms.DateTimePicker).Value = Tag
+        CType(Feld(F, "dtp_bis"), Windows.Forms.DateTimePicker).Value = Tag
+        CType(Feld(F, "cbx_" & K), Windows.Forms.CheckBox).Checked = True
+        Feld(F, "combo_" & K & "_von").Text = "10:00"
+        Feld(F, "combo_" & K & "_bis").Text = "11:00"
+        Feld(F, "combo_" & K & "_Len").Text = Laenge
+        Return F
+    End Function
+
+    ' A slot length of 0 publishes nothing for that day and the run ends.
+    <Fact>
+    Public Sub AltesFormular_LaengeNullEndet()
+        Adresse()
+        Dim W As Class_WebKal = NeuerKalender("LIC-N")
+        Dim RessID As Integer = NeueRessource(W)
+        Dim F As IxnoVan.Form_Webappointment = AltesFormular(W, RessID, "0")
+        Dim Lauf As Task = Task.Run(Sub() Rufe(F, "thr_Publish"))
+        Assert.True(Lauf.Wait(20000))
+        Assert.Empty(Dienst.Client.Appointment_GetAll_ByRess(W.ID, RessID))
+    End Sub
+
+    ' Runs Aktion and closes each message box it shows; gives back how many there were.
+    Private Shared Function Meldungen(ByVal Aktion As Action) As Integer
+        Dim Anzahl As Integer = 0
+        Using Uhr As New Windows.Forms.Timer With {.Interval = 200}
+            AddHandler Uhr.Tick, Sub()
+                                     For Each Box As Windows.Forms.Form In Windows.Forms.Application.OpenForms.Cast(Of Windows.Forms.Form).ToArray()
+                                         If Box.GetType.Name = "MessageBoxForm" Then
+                                             Anzahl += 1
+                                             Box.Close()
+                                         End If
+                                     Next
+                                 End Sub
+            Uhr.Start()
+            Aktion()
+        End Using
+        Return Anzahl
+    End Function
+
+    ' An empty length box is reported, and both buttons work again.
+    <Fact>
+    Public Sub AltesFormular_LeereLaengeWirdGemeldet()
+        Adresse()
+        Dim W As Class_WebKal = NeuerKalender("LIC-E")
+        Dim F As IxnoVan.Form_Webappointment = AltesFormular(W, NeueRessource(W), "")
+        Assert.Equal(1, Meldungen(Sub() Rufe(F, "thr_Publish")))
+        Assert.True(Feld(F, "btn_publish").Enabled)
+        Assert.True(Feld(F, "btn_DelDay").Enabled)
+    End Sub
+
+    ' btn_DelDay with the web service out of reach: the error is reported, and both buttons work again.
+    <Fact>
+    Public Sub AltesFormular_LoeschenOhneDienstWirdGemeldet()
+        Dim W As Class_WebKal = NeuerKalender("LIC-X")
+        Dim F As IxnoVan.Form_Webappointment = AltesFormular(W, NeueRessource(W), "20")
+        Dim Frei As New TcpListener(IPAddress.Loopback, 0)
+        Frei.Start()
+        Dim Tot As String = "http://127.0.0.1:" & CType(Frei.LocalEndpoint, IPEndPoint).Port & "/webserviceapp.asmx"
+        Frei.Stop()
+        Adresse(Tot)
+        Try
+            Assert.Equal(1, Meldungen(Sub() Rufe(F, "thr_delDay")))
+        Finally
+            Adresse()
+        End Try
+        Assert.True(Feld(F, "btn_publish").Enabled)
+        Assert.True(Feld(F, "btn_DelDay").Enabled)
     End Sub
 
 End Class
