@@ -176,7 +176,8 @@ Public Class Form_Webappointment
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         Dim req As Net.HttpWebRequest = Net.WebRequest.Create("http://freegeoip.appspot.com/csv/203.0.113.10")
-        Dim str As IO.Stream = req.GetRequestStream
-        MessageBox.Show(req.GetRequestStream.Length)
+        Dim str As IO.Stream = req.GetResponse.GetResponseStream
+        MessageBox.Show(New IO.StreamReader(str).ReadToEnd.Length)
+        str.Close()
     End Sub
 End Class

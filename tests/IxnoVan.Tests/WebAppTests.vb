@@ -364,4 +364,32 @@ Public Class WebAppTests
         Assert.True(Feld(F, "btn_DelDay").Enabled)
     End Sub
 
+    ' Button1 asks the geo service with a GET and shows what came back.
+    <Fact>
+    Public Sub AltesFormular_Button1LiestAntwort()
+        Dim Proxy As New TcpListener(IPAddress.Loopback, 0)
+        Proxy.Start()
+        Dim Anfrage As String = Nothing
+        Dim Antwort As Task = Task.Run(Sub()
+                                           Using C As TcpClient = Proxy.AcceptTcpClient(), S As NetworkStream = C.GetStream(), R As New StreamReader(S)
+                                               Anfrage = R.ReadLine()
+                                               Do Until R.ReadLine() = ""
+                                               Loop
+                                               Dim B As Byte() = Text.Encoding.ASCII.GetBytes("HTTP/1.1 200 OK" & vbCrLf & "Content-Length: 5" & vbCrLf & "Connection: close" & vbCrLf & vbCrLf & "DE,AT")
+                                               S.Write(B, 0, B.Length)
+                                           End Using
+                                       End Sub)
+        Dim Vorher As IWebProxy = WebRequest.DefaultWebProxy
+        WebRequest.DefaultWebProxy = New WebProxy("http://127.0.0.1:" & CType(Proxy.LocalEndpoint, IPEndPoint).Port)
+        Try
+            Dim F As New IxnoVan.Form_Webappointment
+            Assert.Equal(1, Meldungen(Sub() Rufe(F, "Button1_Click", F, EventArgs.Empty)))
+        Finally
+            WebRequest.DefaultWebProxy = Vorher
+            Proxy.Stop()
+        End Try
+        Assert.True(Antwort.Wait(5000))
+        Assert.StartsWith("GET http://freegeoip.appspot.com/csv/203.0.113.10 ", Anfrage)
+    End Sub
+
 End Class
