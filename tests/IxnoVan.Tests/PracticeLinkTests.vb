@@ -323,16 +323,7 @@ Public Class PracticeLinkTests
         Assert.True(CBool(Rufe("ModuleDatenbank", "DBStart", False, "")))
         DatenbankFixture.Zahl("INSERT INTO Tbl_Patient (pat_nr_ais, pat_anrede, pat_titel, pat_name, pat_vorname, pat_gebdat, pat_str, pat_plz, pat_ort) " &
              "VALUES ('4730', 'Frau', '', 'Ohne', 'Telefon', '1975-05-06', 'Weg 3', '12345', 'Musterstadt'); SELECT 0")
-        Dim meldungen As New List(Of String)
-        Using schliessen As New Timer With {.Interval = 200}
-            AddHandler schliessen.Tick, Sub()
-                                            For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
-                                                If f.Modal Then meldungen.Add(f.Text) : f.Close()
-                                            Next
-                                        End Sub
-            schliessen.Start()
-            Rufe("ModuleDatenbank", "DBPat_LoadAllPatient")
-        End Using
+        Dim meldungen As List(Of String) = DatenbankFixture.Meldungen(Sub() Rufe("ModuleDatenbank", "DBPat_LoadAllPatient"))
         DatenbankFixture.Zahl("DELETE FROM Tbl_Patient WHERE pat_nr_ais = '4730'; SELECT 0")
         Assert.Equal({"Fehler: DBPat_LoadAllPatient"}, meldungen)
     End Sub

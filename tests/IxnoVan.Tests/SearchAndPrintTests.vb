@@ -140,17 +140,13 @@ Public Class SearchAndPrintTests
     Public Sub Terminliste_LadefehlerWirdGemeldet()
         ' The connection is gone (never opened here): both loaders tell the user instead of
         ' returning an empty day as if nothing were booked.
-        Dim meldungen As New List(Of String)
-        Using schliessen As New Timer With {.Interval = 200}, weg As New MySqlConnection
-            AddHandler schliessen.Tick, Sub()
-                                            For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
-                                                If f.Modal Then meldungen.Add(f.Text) : f.Close()
-                                            Next
-                                        End Sub
-            schliessen.Start()
+        Dim meldungen As List(Of String)
+        Using weg As New MySqlConnection
             Dim tag As New Date(2031, 4, 10)
-            Rufe("ModuleDatenbank", "DBGetTermineZuRessourceUndDatumsintervall", 1, tag, tag.AddDays(1), weg, False)
-            Rufe("ModuleDatenbank", "DBGetTermineZuRessourceUndDatumNeu", 1, tag, weg, False)
+            meldungen = DatenbankFixture.Meldungen(Sub()
+                                                       Rufe("ModuleDatenbank", "DBGetTermineZuRessourceUndDatumsintervall", 1, tag, tag.AddDays(1), weg, False)
+                                                       Rufe("ModuleDatenbank", "DBGetTermineZuRessourceUndDatumNeu", 1, tag, weg, False)
+                                                   End Sub)
         End Using
         Assert.Equal({"Fehler in DBGetTermineZuRessourceUndDatumsintervall", "Fehler in DBGetTermineZuRessourceUndDatumNeu"}, meldungen)
     End Sub

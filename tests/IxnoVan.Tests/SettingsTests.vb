@@ -76,21 +76,7 @@ Public Class SettingsTests
 
     <Fact>
     Public Sub Kalenderzeiten_UngueltigeEingabeBleibtStehen()
-        Dim r As New ClassRessource
-        r.setName("Eingabe Test")
-        r.setKat_ID(1)
-        r.setLevel(1)
-        r.setReihenfolge(1)
-        r.setIntervall(15)
-        DatenbankFixture.Rufe("ModuleDatenbank", "DBInsertRessource", r)
-        DatenbankFixture.Rufe("ModuleRessourcen", "initRessourcen")
-        ' The check's message box is closed as soon as it shows.
-        Dim meldungen As New System.Windows.Forms.Timer With {.Interval = 200}
-        AddHandler meldungen.Tick, Sub()
-                                       For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
-                                           If f.Modal Then f.Close()
-                                       Next
-                                   End Sub
+        Dim r As ClassRessource = NeueRessource("Eingabe Test")
         Try
             Using form As New HintergrundOptik
                 form.Show()
@@ -100,35 +86,20 @@ Public Class SettingsTests
                 Dim text As TextBox = CType(DatenbankFixture.Teil(form, "txtZusatztext"), TextBox)
                 text.Text = "Mittagspause"
                 CType(DatenbankFixture.Teil(form, "combZeitEndeH"), ComboBox).SelectedIndex = 9
-                meldungen.Start()
-                DatenbankFixture.Rufe(form, "btnTerminEintragen_Click", Nothing, EventArgs.Empty)
+                ' The check's message box is closed as soon as it shows.
+                DatenbankFixture.Meldungen(Sub() DatenbankFixture.Rufe(form, "btnTerminEintragen_Click", Nothing, EventArgs.Empty))
                 Assert.Equal("Mittagspause", text.Text)
                 Assert.Equal(9, CType(DatenbankFixture.Teil(form, "combZeitEndeH"), ComboBox).SelectedIndex)
             End Using
             Assert.Equal(0, DatenbankFixture.Zahl("SELECT count(*) FROM Hintergrund WHERE ressource = @p0", r.getID))
         Finally
-            meldungen.Dispose()
             DatenbankFixture.Zahl("DELETE FROM Hintergrund WHERE ressource = @p0; DELETE FROM Tbl_Ressourcen WHERE ressource_id = @p0; SELECT 0", r.getID)
         End Try
     End Sub
 
     <Fact>
     Public Sub Kalenderzeiten_KernzeitBleibtNachDemWechselZuSonstigenGespeichert()
-        Dim r As New ClassRessource
-        r.setName("Kernzeit Test")
-        r.setKat_ID(1)
-        r.setLevel(1)
-        r.setReihenfolge(1)
-        r.setIntervall(15)
-        DatenbankFixture.Rufe("ModuleDatenbank", "DBInsertRessource", r)
-        DatenbankFixture.Rufe("ModuleRessourcen", "initRessourcen")
-        ' Save confirms with a message box; it is closed as soon as it shows.
-        Dim meldungen As New System.Windows.Forms.Timer With {.Interval = 200}
-        AddHandler meldungen.Tick, Sub()
-                                       For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
-                                           If f.Modal Then f.Close()
-                                       Next
-                                   End Sub
+        Dim r As ClassRessource = NeueRessource("Kernzeit Test")
         Try
             Using form As New FormHintergrund
                 form.Show()
@@ -141,33 +112,19 @@ Public Class SettingsTests
                 DatenbankFixture.Rufe(form, "labels_MouseDown", zelle, New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
                 DatenbankFixture.Rufe(form, "labels_MouseUp", zelle, New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
                 CType(DatenbankFixture.Teil(form, "rb_sonstige"), RadioButton).Checked = True
-                meldungen.Start()
-                DatenbankFixture.Rufe(form, "btn_save_Click", Nothing, EventArgs.Empty)
+                ' Save confirms with a message box; it is closed as soon as it shows.
+                DatenbankFixture.Meldungen(Sub() DatenbankFixture.Rufe(form, "btn_save_Click", Nothing, EventArgs.Empty))
             End Using
             Assert.Equal(1, DatenbankFixture.Zahl("SELECT count(*) FROM Hintergrund WHERE ressource = @p0 AND status = 'kz' AND StartZeit = '08:00'", r.getID))
             Assert.Equal(0, DatenbankFixture.Zahl("SELECT count(*) FROM Hintergrund WHERE ressource = @p0 AND status = 'rz'", r.getID))
         Finally
-            meldungen.Dispose()
             DatenbankFixture.Zahl("DELETE FROM Hintergrund WHERE ressource = @p0; DELETE FROM Tbl_Ressourcen WHERE ressource_id = @p0; SELECT 0", r.getID)
         End Try
     End Sub
 
     <Fact>
     Public Sub Kalenderzeiten_FehlgeschlagenesSpeichernBehaeltDieGespeichertenZeiten()
-        Dim r As New ClassRessource
-        r.setName("Speicherfehler Test")
-        r.setKat_ID(1)
-        r.setLevel(1)
-        r.setReihenfolge(1)
-        r.setIntervall(15)
-        DatenbankFixture.Rufe("ModuleDatenbank", "DBInsertRessource", r)
-        DatenbankFixture.Rufe("ModuleRessourcen", "initRessourcen")
-        Dim meldungen As New System.Windows.Forms.Timer With {.Interval = 200}
-        AddHandler meldungen.Tick, Sub()
-                                       For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
-                                           If f.Modal Then f.Close()
-                                       Next
-                                   End Sub
+        Dim r As ClassRessource = NeueRessource("Speicherfehler Test")
         Try
             Using form As New FormHintergrund
                 form.Show()
@@ -181,14 +138,24 @@ Public Class SettingsTests
                     Dim zelle As Object = CType(zeilen(zeile), ArrayList)(0)
                     DatenbankFixture.Rufe(form, "labels_MouseDown", zelle, New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
                     DatenbankFixture.Rufe(form, "labels_MouseUp", zelle, New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
-                    meldungen.Start()
-                    DatenbankFixture.Rufe(form, "btn_save_Click", Nothing, EventArgs.Empty)
+                    DatenbankFixture.Meldungen(Sub() DatenbankFixture.Rufe(form, "btn_save_Click", Nothing, EventArgs.Empty))
                 Next
             End Using
             Assert.Equal(1, DatenbankFixture.Zahl("SELECT count(*) FROM Hintergrund WHERE ressource = @p0 AND status = 'kz' AND StartZeit = '08:00'", r.getID))
         Finally
-            meldungen.Dispose()
             DatenbankFixture.Zahl("DROP TRIGGER IF EXISTS hg_fehler; DELETE FROM Hintergrund WHERE ressource = @p0; DELETE FROM Tbl_Ressourcen WHERE ressource_id = @p0; SELECT 0", r.getID)
         End Try
     End Sub
+    ' A resource of the default category, known to the resource lists.
+    Private Shared Function NeueRessource(ByVal name As String) As ClassRessource
+        Dim r As New ClassRessource
+        r.setName(name)
+        r.setKat_ID(1)
+        r.setLevel(1)
+        r.setReihenfolge(1)
+        r.setIntervall(15)
+        DatenbankFixture.Rufe("ModuleDatenbank", "DBInsertRessource", r)
+        DatenbankFixture.Rufe("ModuleRessourcen", "initRessourcen")
+        Return r
+    End Function
 End Class

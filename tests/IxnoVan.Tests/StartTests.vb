@@ -60,6 +60,21 @@ Public Class DatenbankFixture
         End Using
     End Function
 
+    ''' <summary>Runs aktion and closes each modal box it shows; gives back their titles.</summary>
+    Public Shared Function Meldungen(ByVal aktion As Action) As List(Of String)
+        Dim titel As New List(Of String)
+        Using uhr As New Timer With {.Interval = 200}
+            AddHandler uhr.Tick, Sub()
+                                     For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
+                                         If f.Modal Then titel.Add(f.Text) : f.Close()
+                                     Next
+                                 End Sub
+            uhr.Start()
+            aktion()
+        End Using
+        Return titel
+    End Function
+
     Public Shared Function Verbindung() As MySqlConnection
         Dim con As New MySqlConnection("server=" & Server & ";port=3306;user id=" & User & ";password=" & Pass)
         con.Open()

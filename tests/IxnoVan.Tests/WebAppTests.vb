@@ -316,31 +316,13 @@ Public Class WebAppTests
         Assert.Empty(Dienst.Client.Appointment_GetAll_ByRess(W.ID, RessID))
     End Sub
 
-    ' Runs Aktion and closes each message box it shows; gives back how many there were.
-    Private Shared Function Meldungen(ByVal Aktion As Action) As Integer
-        Dim Anzahl As Integer = 0
-        Using Uhr As New Windows.Forms.Timer With {.Interval = 200}
-            AddHandler Uhr.Tick, Sub()
-                                     For Each Box As Windows.Forms.Form In Windows.Forms.Application.OpenForms.Cast(Of Windows.Forms.Form).ToArray()
-                                         If Box.GetType.Name = "MessageBoxForm" Then
-                                             Anzahl += 1
-                                             Box.Close()
-                                         End If
-                                     Next
-                                 End Sub
-            Uhr.Start()
-            Aktion()
-        End Using
-        Return Anzahl
-    End Function
-
     ' An empty length box is reported, and both buttons work again.
     <Fact>
     Public Sub AltesFormular_LeereLaengeWirdGemeldet()
         Adresse()
         Dim W As Class_WebKal = NeuerKalender("LIC-E")
         Dim F As IxnoVan.Form_Webappointment = AltesFormular(W, NeueRessource(W), "")
-        Assert.Equal(1, Meldungen(Sub() Rufe(F, "thr_Publish")))
+        Assert.Equal(1, DatenbankFixture.Meldungen(Sub() Rufe(F, "thr_Publish")).Count)
         Assert.True(Feld(F, "btn_publish").Enabled)
         Assert.True(Feld(F, "btn_DelDay").Enabled)
     End Sub
@@ -356,7 +338,7 @@ Public Class WebAppTests
         Frei.Stop()
         Adresse(Tot)
         Try
-            Assert.Equal(1, Meldungen(Sub() Rufe(F, "thr_delDay")))
+            Assert.Equal(1, DatenbankFixture.Meldungen(Sub() Rufe(F, "thr_delDay")).Count)
         Finally
             Adresse()
         End Try
@@ -383,7 +365,7 @@ Public Class WebAppTests
         WebRequest.DefaultWebProxy = New WebProxy("http://127.0.0.1:" & CType(Proxy.LocalEndpoint, IPEndPoint).Port)
         Try
             Dim F As New IxnoVan.Form_Webappointment
-            Assert.Equal(1, Meldungen(Sub() Rufe(F, "Button1_Click", F, EventArgs.Empty)))
+            Assert.Equal(1, DatenbankFixture.Meldungen(Sub() Rufe(F, "Button1_Click", F, EventArgs.Empty)).Count)
         Finally
             WebRequest.DefaultWebProxy = Vorher
             Proxy.Stop()
