@@ -181,11 +181,7 @@ Partial Module ModuleDatenbank
         ' The updates run outside the Try, after every reader is closed, and they run even when an
         ' error was reported above. ret holds only appointments that got the fallback resource.
         For j = 0 To ret.Count - 1
-            If TypeOf ret(j) Is ClassSerienTermin Then
-                DBUpdateTermin(DirectCast(ret(j), ClassSerienTermin))
-            Else
-                DBUpdateTermin(DirectCast(ret(j), ClassTermin))
-            End If
+            DBUpdateTermin(ret(j))
         Next
 
 

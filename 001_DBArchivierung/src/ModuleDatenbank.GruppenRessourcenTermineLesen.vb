@@ -582,11 +582,7 @@ Partial Module ModuleDatenbank
         ' Runs outside the Try, after every reader is closed. It also runs when loading stopped
         ' with an error, for the entries queued up to that point.
         For handleLater = 0 To loeschListe.Count - 1
-            If TypeOf loeschListe.Item(handleLater) Is ClassSerienTermin Then
-                DBUpdateTermin(DirectCast(loeschListe.Item(handleLater), ClassSerienTermin))
-            Else
-                DBUpdateTermin(DirectCast(loeschListe.Item(handleLater), ClassTermin))
-            End If
+            DBUpdateTermin(loeschListe.Item(handleLater))
         Next
 
         ' The query only tests the stored span, and whether an entry counts for datum is left to

@@ -247,7 +247,7 @@ Module ModuleDatenbank
     ''' in one transaction. It returns False after a rollback and a message box, and never lets an
     ''' exception escape.
     ''' </summary>
-    Private Function DBUpdateTermin(ByVal termin As ClassTermin) As Boolean
+    Public Function DBUpdateTermin(ByVal termin As ClassTermin) As Boolean
 
         ' variablen
         Dim conTermin As IDbCommand

@@ -4,7 +4,7 @@ Partial Module ModuleDatenbank
     ''' Writes every field of termin, marks the row as a series and replaces both its resource and
     ''' primary resource links.
     ''' </summary>
-    Private Function DBUpdateTermin(ByVal termin As ClassSerienTermin) As Boolean
+    Public Function DBUpdateTermin(ByVal termin As ClassSerienTermin) As Boolean
         Dim ret As Boolean = True
 
         Dim lTerminCommand As IDbCommand
@@ -383,14 +383,8 @@ Partial Module ModuleDatenbank
 
             ' The updates run only after the reader is closed. They use the same globaleConnection
             ' the reader was using.
-            ' The list is untyped, so each entry is passed to the overload of its own kind: a
-            ' single appointment keeps serie = 0, a series keeps its series fields.
             For I = 0 To myTerminMngList.Count - 1
-                If TypeOf myTerminMngList.Item(I) Is ClassSerienTermin Then
-                    DBUpdateTermin(DirectCast(myTerminMngList.Item(I), ClassSerienTermin))
-                Else
-                    DBUpdateTermin(DirectCast(myTerminMngList.Item(I), ClassTermin))
-                End If
+                DBUpdateTermin(myTerminMngList.Item(I))
             Next
 
             tw.WriteLine("-------------------------------------------------------------")

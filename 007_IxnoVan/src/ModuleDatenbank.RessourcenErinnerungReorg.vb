@@ -559,11 +559,7 @@ Partial Module ModuleDatenbank
         For wiederholungen = 0 To arliNotRess.Count - 1
             ' Write-backs happen only after every reader on globaleConnection is closed. They also
             ' run when the block above stopped with an error.
-            If TypeOf arliNotRess.Item(wiederholungen) Is ClassSerienTermin Then
-                DBUpdateTermin(DirectCast(arliNotRess.Item(wiederholungen), ClassSerienTermin))
-            Else
-                DBUpdateTermin(DirectCast(arliNotRess.Item(wiederholungen), ClassTermin))
-            End If
+            DBUpdateTermin(arliNotRess.Item(wiederholungen))
         Next
 
         ' The date filter comes last, so entries removed here may already have had their fallback

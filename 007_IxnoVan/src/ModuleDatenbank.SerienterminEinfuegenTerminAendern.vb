@@ -250,7 +250,7 @@ Partial Module ModuleDatenbank
 #End Region
 
     'UPDATE--------------------------------------------------------
-    Private Function DBUpdateTermin(ByVal termin As ClassTermin, Optional ByVal SkipComplAppList As Boolean = False) As Boolean
+    Public Function DBUpdateTermin(ByVal termin As ClassTermin, Optional ByVal SkipComplAppList As Boolean = False) As Boolean
         Dim cmd, cmdTRRel As IDbCommand
         Dim trnsact As IDbTransaction
         Dim i As Integer

@@ -21,7 +21,7 @@ Partial Module ModuleDatenbank
     ''' transaction. Errors are shown in a message box and not rethrown, so the caller only sees
     ''' False.
     ''' </summary>
-    Private Function DBUpdateTermin(ByVal termin As ClassSerienTermin, Optional ByVal SkipComplAppList As Boolean = False) As Boolean
+    Public Function DBUpdateTermin(ByVal termin As ClassSerienTermin, Optional ByVal SkipComplAppList As Boolean = False) As Boolean
         Dim i As Integer
         Dim command As IDbCommand
         Dim commandInsRess As IDbCommand
@@ -414,11 +414,7 @@ Partial Module ModuleDatenbank
             ' cannot execute another command while a data reader is still open on it. That is why
             ' the rows are first collected in liste.
             For i = 0 To liste.Count - 1
-                If TypeOf liste.Item(i) Is ClassSerienTermin Then
-                    Call DBUpdateTermin(DirectCast(liste.Item(i), ClassSerienTermin))
-                Else
-                    Call DBUpdateTermin(DirectCast(liste.Item(i), ClassTermin))
-                End If
+                Call DBUpdateTermin(liste.Item(i))
             Next
             sw.WriteLine("-------------------------------------------------------------")
             sw.WriteLine(i18n("%0 corrupted dates found.", ausgabe))
