@@ -146,6 +146,7 @@ Public Class SettingsTests
             DatenbankFixture.Zahl("DROP TRIGGER IF EXISTS hg_fehler; DELETE FROM Hintergrund WHERE ressource = @p0; DELETE FROM Tbl_Ressourcen WHERE ressource_id = @p0; SELECT 0", r.getID)
         End Try
     End Sub
+
     ' A resource of the default category, known to the resource lists.
     Private Shared Function NeueRessource(ByVal name As String) As ClassRessource
         Dim r As New ClassRessource
